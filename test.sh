@@ -1,0 +1,6 @@
+#!/usr/bin/env bash
+# Builds every part and runs every test (forms under a virtual X display).
+set -euo pipefail
+cd "$(dirname "$0")"
+dotnet build Parts.slnx
+xvfb-run -a dotnet test Parts.slnx --no-build
