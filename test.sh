@@ -3,4 +3,6 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build Parts.slnx
+trap 'bash sites.sh stop' EXIT
+bash sites.sh
 xvfb-run -a dotnet test Parts.slnx --no-build

@@ -32,11 +32,11 @@ Public Class RegistrationPage
         lblSummary.Text = "Welcome, " & Server.HtmlEncode(txtAlias.Text)
     End Sub
 
-    Protected Sub WebForm1_Load(ByVal Sender As System.Object, ByVal e As System.EventArgs)
+    Protected Sub WebForm1_Load(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles WebForm1.Load
         lblSummary.Text = ""
     End Sub
 
-    Protected Sub WebForm1_Init(ByVal Sender As System.Object, ByVal e As System.EventArgs)
+    Protected Sub WebForm1_Init(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles WebForm1.Init
         InitializeComponent()
     End Sub
 

@@ -66,7 +66,7 @@ namespace Outlook
 		/// other processes.
 		///</summary>		
 		#region event Application.ApplicationEventsHelpers.Quit
-		public override event ApplicationEvents_QuitEventHandler Quit
+		public virtual new event ApplicationEvents_QuitEventHandler Quit
 		{
 			add 
             {
@@ -153,7 +153,7 @@ namespace Outlook
 		/// the ideal event in which to write code to run on startup.
 		///</summary>		
 		#region event Application.ApplicationEventsHelpers.Startup
-		public override event ApplicationEvents_StartupEventHandler Startup
+		public virtual event ApplicationEvents_StartupEventHandler Startup
 		{
 			add 
 			{
@@ -229,7 +229,7 @@ namespace Outlook
 		/// is not a recommended method of adding pages.
 		///</summary>		
 		#region event Application.ApplicationEventsHelpers.OptionsPagesAdd
-		public override event ApplicationEvents_OptionsPagesAddEventHandler OptionsPagesAdd
+		public virtual event ApplicationEvents_OptionsPagesAddEventHandler OptionsPagesAdd
 		{
 			add 
             {
@@ -300,7 +300,7 @@ namespace Outlook
 		/// Occurs when a reminder has been fired.
 		///</summary>		
 		#region event Application.ApplicationEventsHelpers.Reminder
-		public override event ApplicationEvents_ReminderEventHandler Reminder
+		public virtual event ApplicationEvents_ReminderEventHandler Reminder
 		{
 			add 
             {
@@ -372,7 +372,7 @@ namespace Outlook
 		/// rules and macros.
 		///</summary>		
 		#region event Application.ApplicationEventsHelpers.NewMail
-		public override event ApplicationEvents_NewMailEventHandler NewMail
+		public virtual event ApplicationEvents_NewMailEventHandler NewMail
 		{
 			add 
             {
@@ -446,7 +446,7 @@ namespace Outlook
 		/// edited further.
 		///</summary>		
 		#region event Application.ApplicationEventsHelpers.ItemSend
-		public override event ApplicationEvents_ItemSendEventHandler ItemSend
+		public virtual event ApplicationEvents_ItemSendEventHandler ItemSend
 		{
 			add 
             {
@@ -540,7 +540,7 @@ namespace Outlook
 		/// Occurs when the Outlook object model MAPI session is established.
 		///</summary>		
 		#region event Application.ApplicationEvents_10Helpers.MAPILogonComplete
-		public override event ApplicationEvents_10_MAPILogonCompleteEventHandler MAPILogonComplete
+		public virtual event ApplicationEvents_10_MAPILogonCompleteEventHandler MAPILogonComplete
 		{
 			add 
             {
@@ -616,7 +616,7 @@ namespace Outlook
 		/// programmatically by using the Search.Stop method.
 		///</summary>		
 		#region event Application.ApplicationEvents_10Helpers.AdvancedSearchStopped
-		public override event ApplicationEvents_10_AdvancedSearchStoppedEventHandler AdvancedSearchStopped
+		public virtual event ApplicationEvents_10_AdvancedSearchStoppedEventHandler AdvancedSearchStopped
 		{
 			add 
             {
@@ -687,7 +687,7 @@ namespace Outlook
 		/// Occurs when an Advanced Search has completed.
 		///</summary>		
 		#region event Application.ApplicationEvents_10Helpers.AdvancedSearchComplete
-		public override event ApplicationEvents_10_AdvancedSearchCompleteEventHandler AdvancedSearchComplete
+		public virtual event ApplicationEvents_10_AdvancedSearchCompleteEventHandler AdvancedSearchComplete
 		{
 			add 
             {
@@ -760,7 +760,7 @@ namespace Outlook
 		/// other processes.
 		///</summary>		
 		#region event Application.ApplicationEvents_10Helpers.Quit
-		public override event ApplicationEvents_10_QuitEventHandler ApplicationEvents_10_Quit
+		public virtual event ApplicationEvents_10_QuitEventHandler ApplicationEvents_10_Quit
 		{
 			add 
             {
@@ -830,7 +830,7 @@ namespace Outlook
 		/// the ideal event in which to write code to run on startup.
 		///</summary>		
 		#region event Application.ApplicationEvents_10Helpers.Startup
-		public override event ApplicationEvents_10_StartupEventHandler ApplicationEvents_10_Startup
+		public virtual event ApplicationEvents_10_StartupEventHandler ApplicationEvents_10_Startup
 		{
 			add 
             {
@@ -900,7 +900,7 @@ namespace Outlook
 		/// is not a recommended method of adding pages.
 		///</summary>		
 		#region event Application.ApplicationEvents_10Helpers.OptionsPagesAdd
-		public override event ApplicationEvents_10_OptionsPagesAddEventHandler ApplicationEvents_10_OptionsPagesAdd
+		public virtual event ApplicationEvents_10_OptionsPagesAddEventHandler ApplicationEvents_10_OptionsPagesAdd
 		{
 			add 
             {
@@ -969,7 +969,7 @@ namespace Outlook
 		/// Occurs when a reminder has been fired.
 		///</summary>		
 		#region event Application.ApplicationEvents_10Helpers.Reminder
-		public override event ApplicationEvents_10_ReminderEventHandler ApplicationEvents_10_Reminder
+		public virtual event ApplicationEvents_10_ReminderEventHandler ApplicationEvents_10_Reminder
 		{
 			add 
             {
@@ -1039,7 +1039,7 @@ namespace Outlook
 		/// rules and macros.
 		///</summary>		
 		#region event Application.ApplicationEvents_10Helpers.NewMail
-		public override event ApplicationEvents_10_NewMailEventHandler ApplicationEvents_10_NewMail
+		public virtual event ApplicationEvents_10_NewMailEventHandler ApplicationEvents_10_NewMail
 		{
 			add 
             {
@@ -1111,7 +1111,7 @@ namespace Outlook
 		/// edited further.
 		///</summary>		
 		#region event Application.ApplicationEvents_10Helpers.ItemSend
-		public override event ApplicationEvents_10_ItemSendEventHandler ApplicationEvents_10_ItemSend
+		public virtual event ApplicationEvents_10_ItemSendEventHandler ApplicationEvents_10_ItemSend
 		{
 			add 
             {

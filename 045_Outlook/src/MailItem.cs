@@ -75,7 +75,7 @@ namespace Outlook
         /// accessor finds the first helper holding an equal delegate, unadvises its cookie and
         /// releases the source after its last helper goes.
         /// </summary>
-        public override event ItemEvents_BeforeAttachmentSaveEventHandler BeforeAttachmentSave
+        public virtual event ItemEvents_BeforeAttachmentSaveEventHandler BeforeAttachmentSave
         {
             add
             {
@@ -160,7 +160,7 @@ namespace Outlook
         /// Keyed on m_AttachmentReadDelegate. A handler also subscribed to BeforeAttachmentSave has
         /// a separate helper and cookie there, and each is removed only through its own event.
         /// </summary>
-        public override event ItemEvents_AttachmentReadEventHandler AttachmentRead
+        public virtual event ItemEvents_AttachmentReadEventHandler AttachmentRead
         {
             add
             {
@@ -215,7 +215,7 @@ namespace Outlook
         /// Keyed on m_AttachmentAddDelegate; advised on the ItemEvents connection point like the
         /// events above.
         /// </summary>
-        public override event ItemEvents_AttachmentAddEventHandler AttachmentAdd
+        public virtual event ItemEvents_AttachmentAddEventHandler AttachmentAdd
         {
             add
             {
@@ -270,7 +270,7 @@ namespace Outlook
         /// Keyed on m_BeforeCheckNamesDelegate; the ItemEvents_10 source has its own
         /// ItemEvents_10_BeforeCheckNames, subscribed separately.
         /// </summary>
-        public override event ItemEvents_BeforeCheckNamesEventHandler BeforeCheckNames
+        public virtual event ItemEvents_BeforeCheckNamesEventHandler BeforeCheckNames
         {
             add
             {
@@ -323,7 +323,7 @@ namespace Outlook
         /// Keyed on m_WriteDelegate. Removing a Write handler scans past helpers of every other
         /// ItemEvents event.
         /// </summary>
-        public override event ItemEvents_WriteEventHandler Write
+        public virtual event ItemEvents_WriteEventHandler Write
         {
             add
             {
@@ -376,7 +376,7 @@ namespace Outlook
         /// Keyed on m_SendDelegate. A separate subscription from ItemEvents_10_Send, which uses the
         /// other connection point and list.
         /// </summary>
-        public override event ItemEvents_SendEventHandler Send
+        public virtual new event ItemEvents_SendEventHandler Send
         {
             add
             {
@@ -429,7 +429,7 @@ namespace Outlook
         /// Keyed on m_ReplyAllDelegate; follows the same add and remove scheme as
         /// BeforeAttachmentSave.
         /// </summary>
-        public override event ItemEvents_ReplyAllEventHandler ReplyAll
+        public virtual new event ItemEvents_ReplyAllEventHandler ReplyAll
         {
             add
             {
@@ -482,7 +482,7 @@ namespace Outlook
         /// Keyed on m_ReplyDelegate. It has nothing to do with ReplyAll; each has its own helpers
         /// and matches only its own field.
         /// </summary>
-        public override event ItemEvents_ReplyEventHandler Reply
+        public virtual new event ItemEvents_ReplyEventHandler Reply
         {
             add
             {
@@ -534,7 +534,7 @@ namespace Outlook
         /// <summary>
         /// Keyed on m_ReadDelegate; advised on the ItemEvents connection point.
         /// </summary>
-        public override event ItemEvents_ReadEventHandler Read
+        public virtual event ItemEvents_ReadEventHandler Read
         {
             add
             {
@@ -587,7 +587,7 @@ namespace Outlook
         /// Keyed on m_PropertyChangeDelegate. CustomPropertyChange is a separate event with its own
         /// field and helpers.
         /// </summary>
-        public override event ItemEvents_PropertyChangeEventHandler PropertyChange
+        public virtual event ItemEvents_PropertyChangeEventHandler PropertyChange
         {
             add
             {
@@ -640,7 +640,7 @@ namespace Outlook
         /// Keyed on m_CloseDelegate. Removing the last ItemEvents handler, whichever event it
         /// served, releases the connection point for Close as well.
         /// </summary>
-        public override event ItemEvents_CloseEventHandler Close
+        public virtual new event ItemEvents_CloseEventHandler Close
         {
             add
             {
@@ -692,7 +692,7 @@ namespace Outlook
         /// <summary>
         /// Keyed on m_ForwardDelegate; same scheme as the events above.
         /// </summary>
-        public override event ItemEvents_ForwardEventHandler Forward
+        public virtual new event ItemEvents_ForwardEventHandler Forward
         {
             add
             {
@@ -745,7 +745,7 @@ namespace Outlook
         /// <summary>
         /// Keyed on m_CustomPropertyChangeDelegate; independent of PropertyChange.
         /// </summary>
-        public override event ItemEvents_CustomPropertyChangeEventHandler CustomPropertyChange
+        public virtual event ItemEvents_CustomPropertyChangeEventHandler CustomPropertyChange
         {
             add
             {
@@ -797,7 +797,7 @@ namespace Outlook
         /// <summary>
         /// Keyed on m_CustomActionDelegate; advised on the ItemEvents connection point.
         /// </summary>
-        public override event ItemEvents_CustomActionEventHandler CustomAction
+        public virtual event ItemEvents_CustomActionEventHandler CustomAction
         {
             add
             {
@@ -849,7 +849,7 @@ namespace Outlook
         /// <summary>
         /// Keyed on m_OpenDelegate; the last event wired through the ItemEvents source.
         /// </summary>
-        public override event ItemEvents_OpenEventHandler Open
+        public virtual event ItemEvents_OpenEventHandler Open
         {
             add
             {
@@ -921,7 +921,7 @@ namespace Outlook
         /// repeat one of the first source carry the ItemEvents_10_ prefix. Keyed on
         /// m_BeforeDeleteDelegate.
         /// </summary>
-        public override event ItemEvents_10_BeforeDeleteEventHandler BeforeDelete
+        public virtual event ItemEvents_10_BeforeDeleteEventHandler BeforeDelete
         {
             add
             {
@@ -983,7 +983,7 @@ namespace Outlook
         /// Subscribing here is separate from BeforeAttachmentSave: a different helper type,
         /// connection point and list. Removing from one never affects the other.
         /// </summary>
-        public override event ItemEvents_10_BeforeAttachmentSaveEventHandler ItemEvents_10_BeforeAttachmentSave
+        public virtual event ItemEvents_10_BeforeAttachmentSaveEventHandler ItemEvents_10_BeforeAttachmentSave
         {
             add
             {
@@ -1036,7 +1036,7 @@ namespace Outlook
         /// Second-source counterpart of AttachmentRead, keyed on m_AttachmentReadDelegate of
         /// ItemEvents_10_SinkHelper.
         /// </summary>
-        public override event ItemEvents_10_AttachmentReadEventHandler ItemEvents_10_AttachmentRead
+        public virtual event ItemEvents_10_AttachmentReadEventHandler ItemEvents_10_AttachmentRead
         {
             add
             {
@@ -1089,7 +1089,7 @@ namespace Outlook
         /// Second-source counterpart of AttachmentAdd; removal searches only the ItemEvents_10
         /// list.
         /// </summary>
-        public override event ItemEvents_10_AttachmentAddEventHandler ItemEvents_10_AttachmentAdd
+        public virtual event ItemEvents_10_AttachmentAddEventHandler ItemEvents_10_AttachmentAdd
         {
             add
             {
@@ -1141,7 +1141,7 @@ namespace Outlook
         /// <summary>
         /// Second-source counterpart of BeforeCheckNames, keyed on m_BeforeCheckNamesDelegate.
         /// </summary>
-        public override event ItemEvents_10_BeforeCheckNamesEventHandler ItemEvents_10_BeforeCheckNames
+        public virtual event ItemEvents_10_BeforeCheckNamesEventHandler ItemEvents_10_BeforeCheckNames
         {
             add
             {
@@ -1194,7 +1194,7 @@ namespace Outlook
         /// Second-source counterpart of Write. The same handler added to both gets two helpers on
         /// two connection points.
         /// </summary>
-        public override event ItemEvents_10_WriteEventHandler ItemEvents_10_Write
+        public virtual event ItemEvents_10_WriteEventHandler ItemEvents_10_Write
         {
             add
             {
@@ -1246,7 +1246,7 @@ namespace Outlook
         /// <summary>
         /// Second-source counterpart of Send; removing it leaves any Send subscription advised.
         /// </summary>
-        public override event ItemEvents_10_SendEventHandler ItemEvents_10_Send
+        public virtual event ItemEvents_10_SendEventHandler ItemEvents_10_Send
         {
             add
             {
@@ -1298,7 +1298,7 @@ namespace Outlook
         /// <summary>
         /// Second-source counterpart of ReplyAll, keyed on m_ReplyAllDelegate.
         /// </summary>
-        public override event ItemEvents_10_ReplyAllEventHandler ItemEvents_10_ReplyAll
+        public virtual event ItemEvents_10_ReplyAllEventHandler ItemEvents_10_ReplyAll
         {
             add
             {
@@ -1350,7 +1350,7 @@ namespace Outlook
         /// <summary>
         /// Second-source counterpart of Reply; independent of ItemEvents_10_ReplyAll.
         /// </summary>
-        public override event ItemEvents_10_ReplyEventHandler ItemEvents_10_Reply
+        public virtual event ItemEvents_10_ReplyEventHandler ItemEvents_10_Reply
         {
             add
             {
@@ -1402,7 +1402,7 @@ namespace Outlook
         /// <summary>
         /// Second-source counterpart of Read, advised on the ItemEvents_10 connection point.
         /// </summary>
-        public override event ItemEvents_10_ReadEventHandler ItemEvents_10_Read
+        public virtual event ItemEvents_10_ReadEventHandler ItemEvents_10_Read
         {
             add
             {
@@ -1455,7 +1455,7 @@ namespace Outlook
         /// Second-source counterpart of PropertyChange; independent of
         /// ItemEvents_10_CustomPropertyChange.
         /// </summary>
-        public override event ItemEvents_10_PropertyChangeEventHandler ItemEvents_10_PropertyChange
+        public virtual event ItemEvents_10_PropertyChangeEventHandler ItemEvents_10_PropertyChange
         {
             add
             {
@@ -1507,7 +1507,7 @@ namespace Outlook
         /// <summary>
         /// Second-source counterpart of Close, keyed on m_CloseDelegate.
         /// </summary>
-        public override event ItemEvents_10_CloseEventHandler ItemEvents_10_Close
+        public virtual event ItemEvents_10_CloseEventHandler ItemEvents_10_Close
         {
             add
             {
@@ -1559,7 +1559,7 @@ namespace Outlook
         /// <summary>
         /// Second-source counterpart of Forward; same add and remove scheme as BeforeDelete.
         /// </summary>
-        public override event ItemEvents_10_ForwardEventHandler ItemEvents_10_Forward
+        public virtual event ItemEvents_10_ForwardEventHandler ItemEvents_10_Forward
         {
             add
             {
@@ -1613,7 +1613,7 @@ namespace Outlook
         /// Second-source counterpart of CustomPropertyChange, keyed on
         /// m_CustomPropertyChangeDelegate.
         /// </summary>
-        public override event ItemEvents_10_CustomPropertyChangeEventHandler ItemEvents_10_CustomPropertyChange
+        public virtual event ItemEvents_10_CustomPropertyChangeEventHandler ItemEvents_10_CustomPropertyChange
         {
             add
             {
@@ -1666,7 +1666,7 @@ namespace Outlook
         /// Second-source counterpart of CustomAction, advised on the ItemEvents_10 connection
         /// point.
         /// </summary>
-        public override event ItemEvents_10_CustomActionEventHandler ItemEvents_10_CustomAction
+        public virtual event ItemEvents_10_CustomActionEventHandler ItemEvents_10_CustomAction
         {
             add
             {
@@ -1719,7 +1719,7 @@ namespace Outlook
         /// Second-source counterpart of Open; the last event wired through the ItemEvents_10
         /// source.
         /// </summary>
-        public override event ItemEvents_10_OpenEventHandler ItemEvents_10_Open
+        public virtual event ItemEvents_10_OpenEventHandler ItemEvents_10_Open
         {
             add
             {

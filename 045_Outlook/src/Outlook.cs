@@ -90,7 +90,7 @@ namespace Outlook
 		/// </summary>
 		private System.Runtime.InteropServices.UCOMIConnectionPoint m_SyncObjectEventsCP;
 
-		public override event SyncObjectEvents_SyncEndEventHandler SyncEnd
+		public virtual event SyncObjectEvents_SyncEndEventHandler SyncEnd
 		{
 			// Synchronized locks on this instance, so add and remove on any of the four events
 			// never interleave on the shared list.
@@ -160,7 +160,7 @@ namespace Outlook
 			}
 		}
 
-		public override event SyncObjectEvents_OnErrorEventHandler OnError
+		public virtual event SyncObjectEvents_OnErrorEventHandler OnError
 		{
 			[MethodImpl(MethodImplOptions.Synchronized)]
 			add
@@ -211,7 +211,7 @@ namespace Outlook
 			}
 		}
 
-		public override event SyncObjectEvents_ProgressEventHandler Progress
+		public virtual event SyncObjectEvents_ProgressEventHandler Progress
 		{
 			[MethodImpl(MethodImplOptions.Synchronized)]
 			add
@@ -262,7 +262,7 @@ namespace Outlook
 			}
 		}
 
-		public override event SyncObjectEvents_SyncStartEventHandler SyncStart
+		public virtual event SyncObjectEvents_SyncStartEventHandler SyncStart
 		{
 			[MethodImpl(MethodImplOptions.Synchronized)]
 			add

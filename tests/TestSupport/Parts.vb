@@ -41,8 +41,12 @@ Public Module Parts
         Using p As Process = Process.Start(info)
             Dim output = p.StandardOutput.ReadToEndAsync()
             Dim errors = p.StandardError.ReadToEndAsync()
-            p.StandardInput.Write(input)
-            p.StandardInput.Close()
+            Try
+                p.StandardInput.Write(input)
+                p.StandardInput.Close()
+            Catch ex As IOException
+                ' The program ended without reading all of its input.
+            End Try
             If Not p.WaitForExit(120000) Then
                 p.Kill()
                 Throw New TimeoutException(program & " did not end")
