@@ -11,7 +11,9 @@ RUN=${SITES_RUN:-/tmp/parts-sites}
 # One line a site: port, path, folder (with its project and page files), start page.
 SITES="
 80   /MathService  stubs/MathService     Service1.asmx
+80   /northwind    013_Northwind/src     Products.asmx
 8004 /             004_Registration/src  WebForm1.aspx
+8019 /             019_NWClient/src      WebForm1.aspx
 8037 /             037_Madlib/src        MadLib.aspx
 "
 
@@ -25,6 +27,10 @@ stop() {
 if [ "${1:-start}" = stop ]; then stop; exit; fi
 stop
 mkdir -p "$RUN"
+# The sites' database (013's Northwind), made fresh from its script at each start, in the run folder.
+export DATABASE_FOLDER=$RUN
+rm -f "$RUN/Northwind.sqlite"
+sqlite3 "$RUN/Northwind.sqlite" <data/Northwind.sql
 declare -A locations
 n=0
 while read -r port path folder page; do
