@@ -38,10 +38,11 @@ Public Class frmNote
         End Get
         Set(ByVal Value As Boolean)
             m_bDirty = Value
-            ' Only True touches the title; the title loses its "*" only when FileName is set
-            ' again.
+            ' The title shows the name, with a "*" while there are unsaved changes.
             If Value = True Then
                 Me.Text = "Note - " & m_sFileName & "*"
+            Else
+                Me.Text = "Note - " & m_sFileName
             End If
         End Set
     End Property
@@ -96,6 +97,7 @@ Public Class frmNote
                 ' Read from the file and stuff it into
                 ' the edit control
                 txtText.Text = sReader.ReadToEnd
+                Dirty = False
             Catch exFIO As Exception
                 MessageBox.Show(exFIO.Message, "Error Opening File", _
                   MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -167,7 +169,7 @@ Public Class frmNote
     ' setting text compatible with Windows Standard
     Private Sub mnuEdit_Click(ByVal sender As System.Object, _
                               ByVal e As System.EventArgs) _
-                              Handles mnuEdit.Click
+                              Handles mnuEdit.Popup
         ' enable copy and cut only if text is selected
         If txtText.SelectionLength > 0 Then
             ' This runs each time the Edit menu opens, so the enabled state follows the current
@@ -180,8 +182,7 @@ Public Class frmNote
         End If
 
         ' enable paste only if clipboard contains text
-        If System.Windows.Forms.Clipboard.GetDataObject(). _
-           GetDataPresent(System.Windows.Forms.DataFormats.Text) Then
+        If System.Windows.Forms.Clipboard.ContainsText() Then
             mnuEditPaste.Enabled = True
         Else
             mnuEditPaste.Enabled = False
