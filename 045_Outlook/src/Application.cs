@@ -1185,6 +1185,15 @@ namespace Outlook
 		/// Class Application constructor
 		///</summary>
 		public Application(){}
+
+		/// <summary>
+		/// New Application starts the server that OUTLOOK_SERVER names, when it names one.
+		///</summary>
+		static Application()
+		{
+			if (OutlookServer.Path != null)
+				ExtensibleClassFactory.RegisterObjectCreationCallback(OutlookServer.Start);
+		}
 		
 		/// <summary>
 		/// Releases resources allocated to this object.

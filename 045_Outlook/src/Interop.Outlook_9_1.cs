@@ -3118,6 +3118,10 @@ namespace Outlook {
 
 		internal Items() {}
 
+		static Items() {
+			ExtensibleClassFactory.RegisterObjectCreationCallback(OutlookServer.Wrapped);
+		}
+
 		public virtual void Dispose() {
 			typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(this, null);			GC.SuppressFinalize(this);		}
 	}
@@ -7036,7 +7040,13 @@ namespace Outlook {
     [ComSourceInterfacesAttribute("Outlook.ItemsEvents\0\0")]
     [ClassInterfaceAttribute(ClassInterfaceType.None)]
     [ComVisibleAttribute(false)]
-    public class __Items : _Items {
+    public class __Items : _Items, UCOMIConnectionPointContainer {
+
+        // The connection-point container, through COM, for Items' event code.
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern void EnumConnectionPoints(out UCOMIEnumConnectionPoints ppEnum);
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern void FindConnectionPoint(ref Guid riid, out UCOMIConnectionPoint ppCP);
         
         // Methods
         /// <summary>

@@ -47,6 +47,11 @@ namespace Outlook
         {
         }
 
+        static MailItem()
+        {
+            ExtensibleClassFactory.RegisterObjectCreationCallback(OutlookServer.Wrapped);
+        }
+
         /// <summary>
         /// Finds the ItemEvents connection point and starts an empty helper list. Callers hold the
         /// lock on this. If the cast or the lookup throws, neither field is assigned and the next
