@@ -56,7 +56,6 @@ Public Class NoteTests
         Assert.Equal({"Note - Untitled*", "Note - " & file, "Note - " & file & "*", "Note - " & file,
                       "Note - Untitled|", "Note - " & file & "|Dear Sir, hello"}, titles)
         Assert.Equal("Dear Sir, hello", IO.File.ReadAllText(file))
-        Directory.Delete(folder, True)
     End Sub
 
     ''' <summary>Answers the unsaved-changes question.</summary>
