@@ -5,4 +5,5 @@ cd "$(dirname "$0")"
 dotnet build Parts.slnx
 trap 'bash sites.sh stop' EXIT
 bash sites.sh
-xvfb-run -a dotnet test Parts.slnx --no-build
+# One test project at a time: the form programs share one X display.
+xvfb-run -a dotnet test Parts.slnx --no-build -m:1

@@ -5,6 +5,9 @@ Public Class PioneerForm
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
+        ' FullPath joins the node texts with this system's own path separator; after the drive "/"
+        ' that makes "//", which Mono reads as a network path, so the paths read drop it.
+        tvwFolders.PathSeparator = System.IO.Path.DirectorySeparatorChar
 
     End Sub
 
@@ -42,7 +45,7 @@ Public Class PioneerForm
         Try
             ' If this fails, for example on a denied folder or an empty drive, files stays Nothing
             ' and the list is left empty.
-            files = System.IO.Directory.GetFiles(tvwFolders.SelectedNode.FullPath)
+            files = System.IO.Directory.GetFiles(tvwFolders.SelectedNode.FullPath.Replace("//", "/"))
         Catch
 
         End Try
@@ -69,7 +72,7 @@ Public Class PioneerForm
         Try
             ' FullPath joins the node texts, which is why the nodes hold only the last path
             ' segment. If this fails, dirs stays Nothing and the node has no children.
-            dirs = System.IO.Directory.GetDirectories(node.FullPath)
+            dirs = System.IO.Directory.GetDirectories(node.FullPath.Replace("//", "/"))
         Catch
             ' Here, we catch any exceptions.
         End Try
@@ -117,8 +120,8 @@ Public Class PioneerForm
     Private Function StripPath(ByVal path As String) As String
         Dim index As Integer
 
-        index = path.LastIndexOf("\")
-        ' For "C:\Windows\notepad.exe" this gives "notepad.exe". With no backslash, index is -1
+        index = path.LastIndexOf(System.IO.Path.DirectorySeparatorChar)
+        ' For "C:\Windows\notepad.exe" this gives "notepad.exe". With no separator, index is -1
         ' and the whole string is returned.
         Return path.Substring(index + 1)
     End Function

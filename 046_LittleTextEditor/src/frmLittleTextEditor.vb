@@ -13,9 +13,24 @@ Partial Public Class frmLittleTextEditor
         AddHandler btnOpen.Click, AddressOf btnOpen_Click
     End Sub
 
+    ' The file last opened or saved; Save starts its dialog from it.
+    Private sCurrentFile As String
+
     Public Shared Sub Main()
         Application.Run(New frmLittleTextEditor)
 
+    End Sub
+
+    Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        With dlgOpen
+            .Filter = "Text files (*.txt)|*.txt"
+            If .ShowDialog() = DialogResult.OK Then
+                Dim objFileReader As StreamReader = New StreamReader(.FileName)
+                rtfContents.Text = objFileReader.ReadToEnd()
+                objFileReader.Close()
+                sCurrentFile = .FileName
+            End If
+        End With
     End Sub
 
     Private Sub btnFont_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFont.Click
