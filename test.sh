@@ -5,5 +5,9 @@ cd "$(dirname "$0")"
 dotnet build Parts.slnx
 trap 'bash sites.sh stop' EXIT
 bash sites.sh
-# One test project at a time: the form programs share one X display.
-xvfb-run -a dotnet test Parts.slnx --no-build -m:1
+# One test project at a time, each with an X display of its own for the form programs.
+failed=0
+for project in tests/*/*Tests.*proj; do
+    xvfb-run -a dotnet test "$project" --no-build || failed=1
+done
+exit $failed
