@@ -5,9 +5,12 @@ cd "$(dirname "$0")"
 dotnet build Parts.slnx
 trap 'bash sites.sh stop' EXIT
 bash sites.sh
-# One test project at a time, each with an X display of its own for the form programs.
+# One test project at a time, each with an X display of its own for the form programs; each
+# display has a number of its own, as the server of the one before may still be ending.
 failed=0
+display=100
 for project in tests/*/*Tests.*proj; do
-    xvfb-run -a dotnet test "$project" --no-build || failed=1
+    display=$((display + 1))
+    xvfb-run -a -n $display dotnet test "$project" --no-build || failed=1
 done
 exit $failed
