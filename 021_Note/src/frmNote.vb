@@ -209,7 +209,7 @@ Public Class frmNote
                                    ByVal e As System.EventArgs) _
                                    Handles mnuEditPaste.Click
         txtText.SelectedText = _
-            CStr(Clipboard.GetDataObject().GetData(DataFormats.Text))
+            Clipboard.GetText()
     End Sub
 
     Private Sub mnuHelpAbout_Click(ByVal sender As System.Object, _

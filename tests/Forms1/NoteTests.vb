@@ -100,6 +100,9 @@ Public Class NoteTests
                 box.Text = "one two"
                 Clipboard.Clear()
                 box.Select(0, 0)
+                ' Ctrl+V before the Edit menu first opens, while Paste is still enabled: nothing to paste.
+                edit.MenuItems(2).PerformClick()
+                Assert.Equal("one two", box.Text)
                 Click(f, "Edit")
                 Assert.Equal({False, False, False}, edit.MenuItems.Cast(Of MenuItem)().Select(Function(m) m.Enabled))
                 box.Select(0, 4)
