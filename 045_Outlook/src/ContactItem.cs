@@ -53,7 +53,7 @@ namespace Outlook
 		/// Attaching the same delegate twice gives two connections, so the handler runs twice per
 		/// event.
 		/// </summary>
-		public override void add_BeforeAttachmentSave(ItemEvents_BeforeAttachmentSaveEventHandler lpItemEvents_BeforeAttachmentSaveEventHandler)
+		public virtual void add_BeforeAttachmentSave(ItemEvents_BeforeAttachmentSaveEventHandler lpItemEvents_BeforeAttachmentSaveEventHandler)
 		{
 			// The lock is on this object, so every add and remove on both sources is serialised
 			// against the others. Lazy setup cannot run twice, and no list is changed while
@@ -89,7 +89,7 @@ namespace Outlook
 		/// different events, and only helpers whose BeforeAttachmentSave slot is set are compared.
 		/// A handler that is not found leaves everything unchanged.
 		/// </summary>
-		public override void remove_BeforeAttachmentSave(ItemEvents_BeforeAttachmentSaveEventHandler lpItemEvents_BeforeAttachmentSaveEventHandler)
+		public virtual void remove_BeforeAttachmentSave(ItemEvents_BeforeAttachmentSaveEventHandler lpItemEvents_BeforeAttachmentSaveEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -143,7 +143,7 @@ namespace Outlook
 		/// Same scheme as add_BeforeAttachmentSave, but the handler goes into the AttachmentRead
 		/// slot of a new helper on the ItemEvents connection point.
 		/// </summary>
-		public override void add_AttachmentRead(ItemEvents_AttachmentReadEventHandler lpItemEvents_AttachmentReadEventHandler)
+		public virtual void add_AttachmentRead(ItemEvents_AttachmentReadEventHandler lpItemEvents_AttachmentReadEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -169,7 +169,7 @@ namespace Outlook
 		/// Removes the first helper whose AttachmentRead slot equals the given handler. It resets
 		/// the ItemEvents state if that helper was the only one left.
 		/// </summary>
-		public override void remove_AttachmentRead(ItemEvents_AttachmentReadEventHandler lpItemEvents_AttachmentReadEventHandler)
+		public virtual void remove_AttachmentRead(ItemEvents_AttachmentReadEventHandler lpItemEvents_AttachmentReadEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -210,7 +210,7 @@ namespace Outlook
 		/// Each AttachmentAdd handler gets its own helper and cookie on the shared ItemEvents
 		/// connection point.
 		/// </summary>
-		public override void add_AttachmentAdd(ItemEvents_AttachmentAddEventHandler lpItemEvents_AttachmentAddEventHandler)
+		public virtual void add_AttachmentAdd(ItemEvents_AttachmentAddEventHandler lpItemEvents_AttachmentAddEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -236,7 +236,7 @@ namespace Outlook
 		/// Only helpers with an AttachmentAdd delegate are compared. Helpers attached for other
 		/// events are skipped by the null check.
 		/// </summary>
-		public override void remove_AttachmentAdd(ItemEvents_AttachmentAddEventHandler lpItemEvents_AttachmentAddEventHandler)
+		public virtual void remove_AttachmentAdd(ItemEvents_AttachmentAddEventHandler lpItemEvents_AttachmentAddEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -277,7 +277,7 @@ namespace Outlook
 		/// Each BeforeCheckNames handler gets its own helper and cookie on the ItemEvents
 		/// connection point.
 		/// </summary>
-		public override void add_BeforeCheckNames(ItemEvents_BeforeCheckNamesEventHandler lpItemEvents_BeforeCheckNamesEventHandler)
+		public virtual void add_BeforeCheckNames(ItemEvents_BeforeCheckNamesEventHandler lpItemEvents_BeforeCheckNamesEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -303,7 +303,7 @@ namespace Outlook
 		/// Removes one BeforeCheckNames registration. The other helpers in the shared list stay
 		/// advised.
 		/// </summary>
-		public override void remove_BeforeCheckNames(ItemEvents_BeforeCheckNamesEventHandler lpItemEvents_BeforeCheckNamesEventHandler)
+		public virtual void remove_BeforeCheckNames(ItemEvents_BeforeCheckNamesEventHandler lpItemEvents_BeforeCheckNamesEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -343,7 +343,7 @@ namespace Outlook
 		/// <summary>
 		/// Each Write handler gets its own helper and cookie on the ItemEvents connection point.
 		/// </summary>
-		public override void add_Write(ItemEvents_WriteEventHandler lpItemEvents_WriteEventHandler)
+		public virtual void add_Write(ItemEvents_WriteEventHandler lpItemEvents_WriteEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -369,7 +369,7 @@ namespace Outlook
 		/// Removes one Write registration, and resets the ItemEvents state when it was the last
 		/// helper of any event type.
 		/// </summary>
-		public override void remove_Write(ItemEvents_WriteEventHandler lpItemEvents_WriteEventHandler)
+		public virtual void remove_Write(ItemEvents_WriteEventHandler lpItemEvents_WriteEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -409,7 +409,7 @@ namespace Outlook
 		/// <summary>
 		/// Each Send handler gets its own helper and cookie on the ItemEvents connection point.
 		/// </summary>
-		public override void add_Send(ItemEvents_SendEventHandler lpItemEvents_SendEventHandler)
+		public virtual void add_Send(ItemEvents_SendEventHandler lpItemEvents_SendEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -434,7 +434,7 @@ namespace Outlook
 		/// <summary>
 		/// Removes one Send registration. A handler attached twice needs two calls.
 		/// </summary>
-		public override void remove_Send(ItemEvents_SendEventHandler lpItemEvents_SendEventHandler)
+		public virtual void remove_Send(ItemEvents_SendEventHandler lpItemEvents_SendEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -474,7 +474,7 @@ namespace Outlook
 		/// <summary>
 		/// Each ReplyAll handler gets its own helper and cookie on the ItemEvents connection point.
 		/// </summary>
-		public override void add_ReplyAll(ItemEvents_ReplyAllEventHandler lpItemEvents_ReplyAllEventHandler)
+		public virtual void add_ReplyAll(ItemEvents_ReplyAllEventHandler lpItemEvents_ReplyAllEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -499,7 +499,7 @@ namespace Outlook
 		/// <summary>
 		/// Removes one ReplyAll registration, matched by delegate equality.
 		/// </summary>
-		public override void remove_ReplyAll(ItemEvents_ReplyAllEventHandler lpItemEvents_ReplyAllEventHandler)
+		public virtual void remove_ReplyAll(ItemEvents_ReplyAllEventHandler lpItemEvents_ReplyAllEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -539,7 +539,7 @@ namespace Outlook
 		/// <summary>
 		/// Each Reply handler gets its own helper and cookie on the ItemEvents connection point.
 		/// </summary>
-		public override void add_Reply(ItemEvents_ReplyEventHandler lpItemEvents_ReplyEventHandler)
+		public virtual void add_Reply(ItemEvents_ReplyEventHandler lpItemEvents_ReplyEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -564,7 +564,7 @@ namespace Outlook
 		/// <summary>
 		/// Removes one Reply registration. Helpers whose Reply slot is empty are never matched.
 		/// </summary>
-		public override void remove_Reply(ItemEvents_ReplyEventHandler lpItemEvents_ReplyEventHandler)
+		public virtual void remove_Reply(ItemEvents_ReplyEventHandler lpItemEvents_ReplyEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -604,7 +604,7 @@ namespace Outlook
 		/// <summary>
 		/// Each Read handler gets its own helper and cookie on the ItemEvents connection point.
 		/// </summary>
-		public override void add_Read(ItemEvents_ReadEventHandler lpItemEvents_ReadEventHandler)
+		public virtual void add_Read(ItemEvents_ReadEventHandler lpItemEvents_ReadEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -630,7 +630,7 @@ namespace Outlook
 		/// Removes one Read registration, and resets the ItemEvents state when the list held only
 		/// that helper.
 		/// </summary>
-		public override void remove_Read(ItemEvents_ReadEventHandler lpItemEvents_ReadEventHandler)
+		public virtual void remove_Read(ItemEvents_ReadEventHandler lpItemEvents_ReadEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -671,7 +671,7 @@ namespace Outlook
 		/// Each PropertyChange handler gets its own helper and cookie on the ItemEvents connection
 		/// point.
 		/// </summary>
-		public override void add_PropertyChange(ItemEvents_PropertyChangeEventHandler lpItemEvents_PropertyChangeEventHandler)
+		public virtual void add_PropertyChange(ItemEvents_PropertyChangeEventHandler lpItemEvents_PropertyChangeEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -696,7 +696,7 @@ namespace Outlook
 		/// <summary>
 		/// Removes one PropertyChange registration, matched by delegate equality.
 		/// </summary>
-		public override void remove_PropertyChange(ItemEvents_PropertyChangeEventHandler lpItemEvents_PropertyChangeEventHandler)
+		public virtual void remove_PropertyChange(ItemEvents_PropertyChangeEventHandler lpItemEvents_PropertyChangeEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -736,7 +736,7 @@ namespace Outlook
 		/// <summary>
 		/// Each Close handler gets its own helper and cookie on the ItemEvents connection point.
 		/// </summary>
-		public override void add_Close(ItemEvents_CloseEventHandler lpItemEvents_CloseEventHandler)
+		public virtual void add_Close(ItemEvents_CloseEventHandler lpItemEvents_CloseEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -761,7 +761,7 @@ namespace Outlook
 		/// <summary>
 		/// Removes one Close registration. The other event types keep their connections.
 		/// </summary>
-		public override void remove_Close(ItemEvents_CloseEventHandler lpItemEvents_CloseEventHandler)
+		public virtual void remove_Close(ItemEvents_CloseEventHandler lpItemEvents_CloseEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -801,7 +801,7 @@ namespace Outlook
 		/// <summary>
 		/// Each Forward handler gets its own helper and cookie on the ItemEvents connection point.
 		/// </summary>
-		public override void add_Forward(ItemEvents_ForwardEventHandler lpItemEvents_ForwardEventHandler)
+		public virtual void add_Forward(ItemEvents_ForwardEventHandler lpItemEvents_ForwardEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -826,7 +826,7 @@ namespace Outlook
 		/// <summary>
 		/// Removes one Forward registration, matched by delegate equality.
 		/// </summary>
-		public override void remove_Forward(ItemEvents_ForwardEventHandler lpItemEvents_ForwardEventHandler)
+		public virtual void remove_Forward(ItemEvents_ForwardEventHandler lpItemEvents_ForwardEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -867,7 +867,7 @@ namespace Outlook
 		/// Each CustomPropertyChange handler gets its own helper and cookie on the ItemEvents
 		/// connection point.
 		/// </summary>
-		public override void add_CustomPropertyChange(ItemEvents_CustomPropertyChangeEventHandler lpItemEvents_CustomPropertyChangeEventHandler)
+		public virtual void add_CustomPropertyChange(ItemEvents_CustomPropertyChangeEventHandler lpItemEvents_CustomPropertyChangeEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -893,7 +893,7 @@ namespace Outlook
 		/// Removes one CustomPropertyChange registration, and resets the ItemEvents state if it was
 		/// the last helper.
 		/// </summary>
-		public override void remove_CustomPropertyChange(ItemEvents_CustomPropertyChangeEventHandler lpItemEvents_CustomPropertyChangeEventHandler)
+		public virtual void remove_CustomPropertyChange(ItemEvents_CustomPropertyChangeEventHandler lpItemEvents_CustomPropertyChangeEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -934,7 +934,7 @@ namespace Outlook
 		/// Each CustomAction handler gets its own helper and cookie on the ItemEvents connection
 		/// point.
 		/// </summary>
-		public override void add_CustomAction(ItemEvents_CustomActionEventHandler lpItemEvents_CustomActionEventHandler)
+		public virtual void add_CustomAction(ItemEvents_CustomActionEventHandler lpItemEvents_CustomActionEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -959,7 +959,7 @@ namespace Outlook
 		/// <summary>
 		/// Removes one CustomAction registration, matched by delegate equality.
 		/// </summary>
-		public override void remove_CustomAction(ItemEvents_CustomActionEventHandler lpItemEvents_CustomActionEventHandler)
+		public virtual void remove_CustomAction(ItemEvents_CustomActionEventHandler lpItemEvents_CustomActionEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -999,7 +999,7 @@ namespace Outlook
 		/// <summary>
 		/// Each Open handler gets its own helper and cookie on the ItemEvents connection point.
 		/// </summary>
-		public override void add_Open(ItemEvents_OpenEventHandler lpItemEvents_OpenEventHandler)
+		public virtual void add_Open(ItemEvents_OpenEventHandler lpItemEvents_OpenEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1024,7 +1024,7 @@ namespace Outlook
 		/// <summary>
 		/// Removes one Open registration. A handler attached twice needs two calls.
 		/// </summary>
-		public override void remove_Open(ItemEvents_OpenEventHandler lpItemEvents_OpenEventHandler)
+		public virtual void remove_Open(ItemEvents_OpenEventHandler lpItemEvents_OpenEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1086,7 +1086,7 @@ namespace Outlook
 		/// BeforeDelete exists only on the ItemEvents_10 source. The handler gets its own helper
 		/// and cookie there.
 		/// </summary>
-		public override void add_BeforeDelete(ItemEvents_10_BeforeDeleteEventHandler lpItemEvents_10_BeforeDeleteEventHandler)
+		public virtual void add_BeforeDelete(ItemEvents_10_BeforeDeleteEventHandler lpItemEvents_10_BeforeDeleteEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1112,7 +1112,7 @@ namespace Outlook
 		/// Removes one BeforeDelete registration, and resets the ItemEvents_10 state if it was the
 		/// last helper.
 		/// </summary>
-		public override void remove_BeforeDelete(ItemEvents_10_BeforeDeleteEventHandler lpItemEvents_10_BeforeDeleteEventHandler)
+		public virtual void remove_BeforeDelete(ItemEvents_10_BeforeDeleteEventHandler lpItemEvents_10_BeforeDeleteEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1153,7 +1153,7 @@ namespace Outlook
 		/// The ItemEvents_10_ prefix keeps this apart from the ItemEvents event of the same name.
 		/// Handlers attached here are advised on the second connection point only.
 		/// </summary>
-		public override void add_ItemEvents_10_BeforeAttachmentSave(ItemEvents_10_BeforeAttachmentSaveEventHandler lpItemEvents_10_BeforeAttachmentSaveEventHandler)
+		public virtual void add_ItemEvents_10_BeforeAttachmentSave(ItemEvents_10_BeforeAttachmentSaveEventHandler lpItemEvents_10_BeforeAttachmentSaveEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1179,7 +1179,7 @@ namespace Outlook
 		/// Removes a BeforeAttachmentSave handler from the ItemEvents_10 list only. Handlers
 		/// attached through add_BeforeAttachmentSave are not searched.
 		/// </summary>
-		public override void remove_ItemEvents_10_BeforeAttachmentSave(ItemEvents_10_BeforeAttachmentSaveEventHandler lpItemEvents_10_BeforeAttachmentSaveEventHandler)
+		public virtual void remove_ItemEvents_10_BeforeAttachmentSave(ItemEvents_10_BeforeAttachmentSaveEventHandler lpItemEvents_10_BeforeAttachmentSaveEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1220,7 +1220,7 @@ namespace Outlook
 		/// Attaches AttachmentRead through the ItemEvents_10 connection point, separate from
 		/// add_AttachmentRead.
 		/// </summary>
-		public override void add_ItemEvents_10_AttachmentRead(ItemEvents_10_AttachmentReadEventHandler lpItemEvents_10_AttachmentReadEventHandler)
+		public virtual void add_ItemEvents_10_AttachmentRead(ItemEvents_10_AttachmentReadEventHandler lpItemEvents_10_AttachmentReadEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1245,7 +1245,7 @@ namespace Outlook
 		/// <summary>
 		/// Removes one AttachmentRead registration from the ItemEvents_10 list.
 		/// </summary>
-		public override void remove_ItemEvents_10_AttachmentRead(ItemEvents_10_AttachmentReadEventHandler lpItemEvents_10_AttachmentReadEventHandler)
+		public virtual void remove_ItemEvents_10_AttachmentRead(ItemEvents_10_AttachmentReadEventHandler lpItemEvents_10_AttachmentReadEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1286,7 +1286,7 @@ namespace Outlook
 		/// Attaches AttachmentAdd through the ItemEvents_10 connection point, with its own helper
 		/// and cookie.
 		/// </summary>
-		public override void add_ItemEvents_10_AttachmentAdd(ItemEvents_10_AttachmentAddEventHandler lpItemEvents_10_AttachmentAddEventHandler)
+		public virtual void add_ItemEvents_10_AttachmentAdd(ItemEvents_10_AttachmentAddEventHandler lpItemEvents_10_AttachmentAddEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1311,7 +1311,7 @@ namespace Outlook
 		/// <summary>
 		/// Removes one AttachmentAdd registration from the ItemEvents_10 list.
 		/// </summary>
-		public override void remove_ItemEvents_10_AttachmentAdd(ItemEvents_10_AttachmentAddEventHandler lpItemEvents_10_AttachmentAddEventHandler)
+		public virtual void remove_ItemEvents_10_AttachmentAdd(ItemEvents_10_AttachmentAddEventHandler lpItemEvents_10_AttachmentAddEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1351,7 +1351,7 @@ namespace Outlook
 		/// <summary>
 		/// Attaches BeforeCheckNames through the ItemEvents_10 connection point.
 		/// </summary>
-		public override void add_ItemEvents_10_BeforeCheckNames(ItemEvents_10_BeforeCheckNamesEventHandler lpItemEvents_10_BeforeCheckNamesEventHandler)
+		public virtual void add_ItemEvents_10_BeforeCheckNames(ItemEvents_10_BeforeCheckNamesEventHandler lpItemEvents_10_BeforeCheckNamesEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1376,7 +1376,7 @@ namespace Outlook
 		/// <summary>
 		/// Removes one BeforeCheckNames registration from the ItemEvents_10 list.
 		/// </summary>
-		public override void remove_ItemEvents_10_BeforeCheckNames(ItemEvents_10_BeforeCheckNamesEventHandler lpItemEvents_10_BeforeCheckNamesEventHandler)
+		public virtual void remove_ItemEvents_10_BeforeCheckNames(ItemEvents_10_BeforeCheckNamesEventHandler lpItemEvents_10_BeforeCheckNamesEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1416,7 +1416,7 @@ namespace Outlook
 		/// <summary>
 		/// Attaches Write through the ItemEvents_10 connection point.
 		/// </summary>
-		public override void add_ItemEvents_10_Write(ItemEvents_10_WriteEventHandler lpItemEvents_10_WriteEventHandler)
+		public virtual void add_ItemEvents_10_Write(ItemEvents_10_WriteEventHandler lpItemEvents_10_WriteEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1441,7 +1441,7 @@ namespace Outlook
 		/// <summary>
 		/// Removes one Write registration from the ItemEvents_10 list.
 		/// </summary>
-		public override void remove_ItemEvents_10_Write(ItemEvents_10_WriteEventHandler lpItemEvents_10_WriteEventHandler)
+		public virtual void remove_ItemEvents_10_Write(ItemEvents_10_WriteEventHandler lpItemEvents_10_WriteEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1481,7 +1481,7 @@ namespace Outlook
 		/// <summary>
 		/// Attaches Send through the ItemEvents_10 connection point.
 		/// </summary>
-		public override void add_ItemEvents_10_Send(ItemEvents_10_SendEventHandler lpItemEvents_10_SendEventHandler)
+		public virtual void add_ItemEvents_10_Send(ItemEvents_10_SendEventHandler lpItemEvents_10_SendEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1506,7 +1506,7 @@ namespace Outlook
 		/// <summary>
 		/// Removes one Send registration from the ItemEvents_10 list.
 		/// </summary>
-		public override void remove_ItemEvents_10_Send(ItemEvents_10_SendEventHandler lpItemEvents_10_SendEventHandler)
+		public virtual void remove_ItemEvents_10_Send(ItemEvents_10_SendEventHandler lpItemEvents_10_SendEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1546,7 +1546,7 @@ namespace Outlook
 		/// <summary>
 		/// Attaches ReplyAll through the ItemEvents_10 connection point.
 		/// </summary>
-		public override void add_ItemEvents_10_ReplyAll(ItemEvents_10_ReplyAllEventHandler lpItemEvents_10_ReplyAllEventHandler)
+		public virtual void add_ItemEvents_10_ReplyAll(ItemEvents_10_ReplyAllEventHandler lpItemEvents_10_ReplyAllEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1571,7 +1571,7 @@ namespace Outlook
 		/// <summary>
 		/// Removes one ReplyAll registration from the ItemEvents_10 list.
 		/// </summary>
-		public override void remove_ItemEvents_10_ReplyAll(ItemEvents_10_ReplyAllEventHandler lpItemEvents_10_ReplyAllEventHandler)
+		public virtual void remove_ItemEvents_10_ReplyAll(ItemEvents_10_ReplyAllEventHandler lpItemEvents_10_ReplyAllEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1611,7 +1611,7 @@ namespace Outlook
 		/// <summary>
 		/// Attaches Reply through the ItemEvents_10 connection point.
 		/// </summary>
-		public override void add_ItemEvents_10_Reply(ItemEvents_10_ReplyEventHandler lpItemEvents_10_ReplyEventHandler)
+		public virtual void add_ItemEvents_10_Reply(ItemEvents_10_ReplyEventHandler lpItemEvents_10_ReplyEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1636,7 +1636,7 @@ namespace Outlook
 		/// <summary>
 		/// Removes one Reply registration from the ItemEvents_10 list.
 		/// </summary>
-		public override void remove_ItemEvents_10_Reply(ItemEvents_10_ReplyEventHandler lpItemEvents_10_ReplyEventHandler)
+		public virtual void remove_ItemEvents_10_Reply(ItemEvents_10_ReplyEventHandler lpItemEvents_10_ReplyEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1676,7 +1676,7 @@ namespace Outlook
 		/// <summary>
 		/// Attaches Read through the ItemEvents_10 connection point.
 		/// </summary>
-		public override void add_ItemEvents_10_Read(ItemEvents_10_ReadEventHandler lpItemEvents_10_ReadEventHandler)
+		public virtual void add_ItemEvents_10_Read(ItemEvents_10_ReadEventHandler lpItemEvents_10_ReadEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1701,7 +1701,7 @@ namespace Outlook
 		/// <summary>
 		/// Removes one Read registration from the ItemEvents_10 list.
 		/// </summary>
-		public override void remove_ItemEvents_10_Read(ItemEvents_10_ReadEventHandler lpItemEvents_10_ReadEventHandler)
+		public virtual void remove_ItemEvents_10_Read(ItemEvents_10_ReadEventHandler lpItemEvents_10_ReadEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1741,7 +1741,7 @@ namespace Outlook
 		/// <summary>
 		/// Attaches PropertyChange through the ItemEvents_10 connection point.
 		/// </summary>
-		public override void add_ItemEvents_10_PropertyChange(ItemEvents_10_PropertyChangeEventHandler lpItemEvents_10_PropertyChangeEventHandler)
+		public virtual void add_ItemEvents_10_PropertyChange(ItemEvents_10_PropertyChangeEventHandler lpItemEvents_10_PropertyChangeEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1766,7 +1766,7 @@ namespace Outlook
 		/// <summary>
 		/// Removes one PropertyChange registration from the ItemEvents_10 list.
 		/// </summary>
-		public override void remove_ItemEvents_10_PropertyChange(ItemEvents_10_PropertyChangeEventHandler lpItemEvents_10_PropertyChangeEventHandler)
+		public virtual void remove_ItemEvents_10_PropertyChange(ItemEvents_10_PropertyChangeEventHandler lpItemEvents_10_PropertyChangeEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1806,7 +1806,7 @@ namespace Outlook
 		/// <summary>
 		/// Attaches Close through the ItemEvents_10 connection point.
 		/// </summary>
-		public override void add_ItemEvents_10_Close(ItemEvents_10_CloseEventHandler lpItemEvents_10_CloseEventHandler)
+		public virtual void add_ItemEvents_10_Close(ItemEvents_10_CloseEventHandler lpItemEvents_10_CloseEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1831,7 +1831,7 @@ namespace Outlook
 		/// <summary>
 		/// Removes one Close registration from the ItemEvents_10 list.
 		/// </summary>
-		public override void remove_ItemEvents_10_Close(ItemEvents_10_CloseEventHandler lpItemEvents_10_CloseEventHandler)
+		public virtual void remove_ItemEvents_10_Close(ItemEvents_10_CloseEventHandler lpItemEvents_10_CloseEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1871,7 +1871,7 @@ namespace Outlook
 		/// <summary>
 		/// Attaches Forward through the ItemEvents_10 connection point.
 		/// </summary>
-		public override void add_ItemEvents_10_Forward(ItemEvents_10_ForwardEventHandler lpItemEvents_10_ForwardEventHandler)
+		public virtual void add_ItemEvents_10_Forward(ItemEvents_10_ForwardEventHandler lpItemEvents_10_ForwardEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1896,7 +1896,7 @@ namespace Outlook
 		/// <summary>
 		/// Removes one Forward registration from the ItemEvents_10 list.
 		/// </summary>
-		public override void remove_ItemEvents_10_Forward(ItemEvents_10_ForwardEventHandler lpItemEvents_10_ForwardEventHandler)
+		public virtual void remove_ItemEvents_10_Forward(ItemEvents_10_ForwardEventHandler lpItemEvents_10_ForwardEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1936,7 +1936,7 @@ namespace Outlook
 		/// <summary>
 		/// Attaches CustomPropertyChange through the ItemEvents_10 connection point.
 		/// </summary>
-		public override void add_ItemEvents_10_CustomPropertyChange(ItemEvents_10_CustomPropertyChangeEventHandler lpItemEvents_10_CustomPropertyChangeEventHandler)
+		public virtual void add_ItemEvents_10_CustomPropertyChange(ItemEvents_10_CustomPropertyChangeEventHandler lpItemEvents_10_CustomPropertyChangeEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1961,7 +1961,7 @@ namespace Outlook
 		/// <summary>
 		/// Removes one CustomPropertyChange registration from the ItemEvents_10 list.
 		/// </summary>
-		public override void remove_ItemEvents_10_CustomPropertyChange(ItemEvents_10_CustomPropertyChangeEventHandler lpItemEvents_10_CustomPropertyChangeEventHandler)
+		public virtual void remove_ItemEvents_10_CustomPropertyChange(ItemEvents_10_CustomPropertyChangeEventHandler lpItemEvents_10_CustomPropertyChangeEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -2001,7 +2001,7 @@ namespace Outlook
 		/// <summary>
 		/// Attaches CustomAction through the ItemEvents_10 connection point.
 		/// </summary>
-		public override void add_ItemEvents_10_CustomAction(ItemEvents_10_CustomActionEventHandler lpItemEvents_10_CustomActionEventHandler)
+		public virtual void add_ItemEvents_10_CustomAction(ItemEvents_10_CustomActionEventHandler lpItemEvents_10_CustomActionEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -2026,7 +2026,7 @@ namespace Outlook
 		/// <summary>
 		/// Removes one CustomAction registration from the ItemEvents_10 list.
 		/// </summary>
-		public override void remove_ItemEvents_10_CustomAction(ItemEvents_10_CustomActionEventHandler lpItemEvents_10_CustomActionEventHandler)
+		public virtual void remove_ItemEvents_10_CustomAction(ItemEvents_10_CustomActionEventHandler lpItemEvents_10_CustomActionEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -2066,7 +2066,7 @@ namespace Outlook
 		/// <summary>
 		/// Attaches Open through the ItemEvents_10 connection point.
 		/// </summary>
-		public override void add_ItemEvents_10_Open(ItemEvents_10_OpenEventHandler lpItemEvents_10_OpenEventHandler)
+		public virtual void add_ItemEvents_10_Open(ItemEvents_10_OpenEventHandler lpItemEvents_10_OpenEventHandler)
 		{
 			Monitor.Enter(this);
 			try
@@ -2091,7 +2091,7 @@ namespace Outlook
 		/// <summary>
 		/// Removes one Open registration from the ItemEvents_10 list.
 		/// </summary>
-		public override void remove_ItemEvents_10_Open(ItemEvents_10_OpenEventHandler lpItemEvents_10_OpenEventHandler)
+		public virtual void remove_ItemEvents_10_Open(ItemEvents_10_OpenEventHandler lpItemEvents_10_OpenEventHandler)
 		{
 			Monitor.Enter(this);
 			try

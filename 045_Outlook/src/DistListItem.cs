@@ -61,7 +61,7 @@ namespace Outlook {
         /// Subscribes a handler by advising a new sink on the first event set. Every add method
         /// below follows the same steps and differs only in the delegate field it fills in.
         /// </summary>
-        public override void add_BeforeAttachmentSave(ItemEvents_BeforeAttachmentSaveEventHandler eventHandler) {
+        public virtual void add_BeforeAttachmentSave(ItemEvents_BeforeAttachmentSaveEventHandler eventHandler) {
             // Locking on this instance serializes every add and remove for both event sets. The
             // lazy init, the Advise and the list update therefore happen as one step, and a
             // concurrent remove cannot null the fields halfway through an add.
@@ -88,7 +88,7 @@ namespace Outlook {
         /// Finds the helper that holds this handler, detaches it from the connection point and
         /// forgets it. A handler that was never added leaves everything unchanged.
         /// </summary>
-        public override void remove_BeforeAttachmentSave(ItemEvents_BeforeAttachmentSaveEventHandler eventHandler) {
+        public virtual void remove_BeforeAttachmentSave(ItemEvents_BeforeAttachmentSaveEventHandler eventHandler) {
             lock(this) {
                 // Counted once before the loop. The loop exits right after its single RemoveAt, so
                 // the stale count is never used to index the shorter list.
@@ -126,7 +126,7 @@ namespace Outlook {
         /// <summary>
         /// Same pattern as add_BeforeAttachmentSave. It only fills m_AttachmentReadDelegate.
         /// </summary>
-        public override void add_AttachmentRead(ItemEvents_AttachmentReadEventHandler eventHandler) {
+        public virtual void add_AttachmentRead(ItemEvents_AttachmentReadEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEventsCP == null)
                     InitItemEvents();
@@ -146,7 +146,7 @@ namespace Outlook {
         /// Matches only helpers whose AttachmentRead field is set. Helpers for other events in this
         /// set are skipped.
         /// </summary>
-        public override void remove_AttachmentRead(ItemEvents_AttachmentReadEventHandler eventHandler) {
+        public virtual void remove_AttachmentRead(ItemEvents_AttachmentReadEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -166,7 +166,7 @@ namespace Outlook {
         /// <summary>
         /// Same add pattern. The new helper carries only the AttachmentAdd delegate.
         /// </summary>
-        public override void add_AttachmentAdd(ItemEvents_AttachmentAddEventHandler eventHandler) {
+        public virtual void add_AttachmentAdd(ItemEvents_AttachmentAddEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEventsCP == null)
                     InitItemEvents();
@@ -182,7 +182,7 @@ namespace Outlook {
                 m_aItemEventsHelpers.Add(tmp);
             }
         }
-        public override void remove_AttachmentAdd(ItemEvents_AttachmentAddEventHandler eventHandler) {
+        public virtual void remove_AttachmentAdd(ItemEvents_AttachmentAddEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -202,7 +202,7 @@ namespace Outlook {
         /// <summary>
         /// Same add pattern. The new helper carries only the BeforeCheckNames delegate.
         /// </summary>
-        public override void add_BeforeCheckNames(ItemEvents_BeforeCheckNamesEventHandler eventHandler) {
+        public virtual void add_BeforeCheckNames(ItemEvents_BeforeCheckNamesEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEventsCP == null)
                     InitItemEvents();
@@ -218,7 +218,7 @@ namespace Outlook {
                 m_aItemEventsHelpers.Add(tmp);
             }
         }
-        public override void remove_BeforeCheckNames(ItemEvents_BeforeCheckNamesEventHandler eventHandler) {
+        public virtual void remove_BeforeCheckNames(ItemEvents_BeforeCheckNamesEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -238,7 +238,7 @@ namespace Outlook {
         /// <summary>
         /// Same add pattern. The new helper carries only the Write delegate.
         /// </summary>
-        public override void add_Write(ItemEvents_WriteEventHandler eventHandler) {
+        public virtual void add_Write(ItemEvents_WriteEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEventsCP == null)
                     InitItemEvents();
@@ -254,7 +254,7 @@ namespace Outlook {
                 m_aItemEventsHelpers.Add(tmp);
             }
         }
-        public override void remove_Write(ItemEvents_WriteEventHandler eventHandler) {
+        public virtual void remove_Write(ItemEvents_WriteEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -274,7 +274,7 @@ namespace Outlook {
         /// <summary>
         /// Same add pattern. The new helper carries only the Send delegate.
         /// </summary>
-        public override void add_Send(ItemEvents_SendEventHandler eventHandler) {
+        public virtual void add_Send(ItemEvents_SendEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEventsCP == null)
                     InitItemEvents();
@@ -290,7 +290,7 @@ namespace Outlook {
                 m_aItemEventsHelpers.Add(tmp);
             }
         }
-        public override void remove_Send(ItemEvents_SendEventHandler eventHandler) {
+        public virtual void remove_Send(ItemEvents_SendEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -310,7 +310,7 @@ namespace Outlook {
         /// <summary>
         /// Same add pattern. The new helper carries only the ReplyAll delegate.
         /// </summary>
-        public override void add_ReplyAll(ItemEvents_ReplyAllEventHandler eventHandler) {
+        public virtual void add_ReplyAll(ItemEvents_ReplyAllEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEventsCP == null)
                     InitItemEvents();
@@ -326,7 +326,7 @@ namespace Outlook {
                 m_aItemEventsHelpers.Add(tmp);
             }
         }
-        public override void remove_ReplyAll(ItemEvents_ReplyAllEventHandler eventHandler) {
+        public virtual void remove_ReplyAll(ItemEvents_ReplyAllEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -346,7 +346,7 @@ namespace Outlook {
         /// <summary>
         /// Same add pattern. The new helper carries only the Reply delegate.
         /// </summary>
-        public override void add_Reply(ItemEvents_ReplyEventHandler eventHandler) {
+        public virtual void add_Reply(ItemEvents_ReplyEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEventsCP == null)
                     InitItemEvents();
@@ -362,7 +362,7 @@ namespace Outlook {
                 m_aItemEventsHelpers.Add(tmp);
             }
         }
-        public override void remove_Reply(ItemEvents_ReplyEventHandler eventHandler) {
+        public virtual void remove_Reply(ItemEvents_ReplyEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -382,7 +382,7 @@ namespace Outlook {
         /// <summary>
         /// Same add pattern. The new helper carries only the Read delegate.
         /// </summary>
-        public override void add_Read(ItemEvents_ReadEventHandler eventHandler) {
+        public virtual void add_Read(ItemEvents_ReadEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEventsCP == null)
                     InitItemEvents();
@@ -398,7 +398,7 @@ namespace Outlook {
                 m_aItemEventsHelpers.Add(tmp);
             }
         }
-        public override void remove_Read(ItemEvents_ReadEventHandler eventHandler) {
+        public virtual void remove_Read(ItemEvents_ReadEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -418,7 +418,7 @@ namespace Outlook {
         /// <summary>
         /// Same add pattern. The new helper carries only the PropertyChange delegate.
         /// </summary>
-        public override void add_PropertyChange(ItemEvents_PropertyChangeEventHandler eventHandler) {
+        public virtual void add_PropertyChange(ItemEvents_PropertyChangeEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEventsCP == null)
                     InitItemEvents();
@@ -434,7 +434,7 @@ namespace Outlook {
                 m_aItemEventsHelpers.Add(tmp);
             }
         }
-        public override void remove_PropertyChange(ItemEvents_PropertyChangeEventHandler eventHandler) {
+        public virtual void remove_PropertyChange(ItemEvents_PropertyChangeEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -454,7 +454,7 @@ namespace Outlook {
         /// <summary>
         /// Same add pattern. The new helper carries only the Close delegate.
         /// </summary>
-        public override void add_Close(ItemEvents_CloseEventHandler eventHandler) {
+        public virtual void add_Close(ItemEvents_CloseEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEventsCP == null)
                     InitItemEvents();
@@ -470,7 +470,7 @@ namespace Outlook {
                 m_aItemEventsHelpers.Add(tmp);
             }
         }
-        public override void remove_Close(ItemEvents_CloseEventHandler eventHandler) {
+        public virtual void remove_Close(ItemEvents_CloseEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -490,7 +490,7 @@ namespace Outlook {
         /// <summary>
         /// Same add pattern. The new helper carries only the Forward delegate.
         /// </summary>
-        public override void add_Forward(ItemEvents_ForwardEventHandler eventHandler) {
+        public virtual void add_Forward(ItemEvents_ForwardEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEventsCP == null)
                     InitItemEvents();
@@ -506,7 +506,7 @@ namespace Outlook {
                 m_aItemEventsHelpers.Add(tmp);
             }
         }
-        public override void remove_Forward(ItemEvents_ForwardEventHandler eventHandler) {
+        public virtual void remove_Forward(ItemEvents_ForwardEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -526,7 +526,7 @@ namespace Outlook {
         /// <summary>
         /// Same add pattern. The new helper carries only the CustomPropertyChange delegate.
         /// </summary>
-        public override void add_CustomPropertyChange(ItemEvents_CustomPropertyChangeEventHandler eventHandler) {
+        public virtual void add_CustomPropertyChange(ItemEvents_CustomPropertyChangeEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEventsCP == null)
                     InitItemEvents();
@@ -542,7 +542,7 @@ namespace Outlook {
                 m_aItemEventsHelpers.Add(tmp);
             }
         }
-        public override void remove_CustomPropertyChange(ItemEvents_CustomPropertyChangeEventHandler eventHandler) {
+        public virtual void remove_CustomPropertyChange(ItemEvents_CustomPropertyChangeEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -562,7 +562,7 @@ namespace Outlook {
         /// <summary>
         /// Same add pattern. The new helper carries only the CustomAction delegate.
         /// </summary>
-        public override void add_CustomAction(ItemEvents_CustomActionEventHandler eventHandler) {
+        public virtual void add_CustomAction(ItemEvents_CustomActionEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEventsCP == null)
                     InitItemEvents();
@@ -578,7 +578,7 @@ namespace Outlook {
                 m_aItemEventsHelpers.Add(tmp);
             }
         }
-        public override void remove_CustomAction(ItemEvents_CustomActionEventHandler eventHandler) {
+        public virtual void remove_CustomAction(ItemEvents_CustomActionEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -598,7 +598,7 @@ namespace Outlook {
         /// <summary>
         /// Same add pattern. The new helper carries only the Open delegate.
         /// </summary>
-        public override void add_Open(ItemEvents_OpenEventHandler eventHandler) {
+        public virtual void add_Open(ItemEvents_OpenEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEventsCP == null)
                     InitItemEvents();
@@ -614,7 +614,7 @@ namespace Outlook {
                 m_aItemEventsHelpers.Add(tmp);
             }
         }
-        public override void remove_Open(ItemEvents_OpenEventHandler eventHandler) {
+        public virtual void remove_Open(ItemEvents_OpenEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -650,7 +650,7 @@ namespace Outlook {
         /// Adds go to the _10 connection point. A handler on this set is independent of one with
         /// the same event name on the first set.
         /// </summary>
-        public override void add_BeforeDelete(ItemEvents_10_BeforeDeleteEventHandler eventHandler) {
+        public virtual void add_BeforeDelete(ItemEvents_10_BeforeDeleteEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEvents_10CP == null)
                     InitItemEvents_10();
@@ -666,7 +666,7 @@ namespace Outlook {
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
-        public override void remove_BeforeDelete(ItemEvents_10_BeforeDeleteEventHandler eventHandler) {
+        public virtual void remove_BeforeDelete(ItemEvents_10_BeforeDeleteEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -689,7 +689,7 @@ namespace Outlook {
         /// The name carries the interface prefix because the first set already uses the plain
         /// BeforeAttachmentSave name. The two are separate subscriptions.
         /// </summary>
-        public override void add_ItemEvents_10_BeforeAttachmentSave(ItemEvents_10_BeforeAttachmentSaveEventHandler eventHandler) {
+        public virtual void add_ItemEvents_10_BeforeAttachmentSave(ItemEvents_10_BeforeAttachmentSaveEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEvents_10CP == null)
                     InitItemEvents_10();
@@ -709,7 +709,7 @@ namespace Outlook {
         /// Searches only the _10 helpers. A handler added through the first set's
         /// BeforeAttachmentSave is not found here.
         /// </summary>
-        public override void remove_ItemEvents_10_BeforeAttachmentSave(ItemEvents_10_BeforeAttachmentSaveEventHandler eventHandler) {
+        public virtual void remove_ItemEvents_10_BeforeAttachmentSave(ItemEvents_10_BeforeAttachmentSaveEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -726,7 +726,7 @@ namespace Outlook {
                 }
             }
         }
-        public override void add_ItemEvents_10_AttachmentRead(ItemEvents_10_AttachmentReadEventHandler eventHandler) {
+        public virtual void add_ItemEvents_10_AttachmentRead(ItemEvents_10_AttachmentReadEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEvents_10CP == null)
                     InitItemEvents_10();
@@ -742,7 +742,7 @@ namespace Outlook {
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
-        public override void remove_ItemEvents_10_AttachmentRead(ItemEvents_10_AttachmentReadEventHandler eventHandler) {
+        public virtual void remove_ItemEvents_10_AttachmentRead(ItemEvents_10_AttachmentReadEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -759,7 +759,7 @@ namespace Outlook {
                 }
             }
         }
-        public override void add_ItemEvents_10_AttachmentAdd(ItemEvents_10_AttachmentAddEventHandler eventHandler) {
+        public virtual void add_ItemEvents_10_AttachmentAdd(ItemEvents_10_AttachmentAddEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEvents_10CP == null)
                     InitItemEvents_10();
@@ -775,7 +775,7 @@ namespace Outlook {
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
-        public override void remove_ItemEvents_10_AttachmentAdd(ItemEvents_10_AttachmentAddEventHandler eventHandler) {
+        public virtual void remove_ItemEvents_10_AttachmentAdd(ItemEvents_10_AttachmentAddEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -792,7 +792,7 @@ namespace Outlook {
                 }
             }
         }
-        public override void add_ItemEvents_10_BeforeCheckNames(ItemEvents_10_BeforeCheckNamesEventHandler eventHandler) {
+        public virtual void add_ItemEvents_10_BeforeCheckNames(ItemEvents_10_BeforeCheckNamesEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEvents_10CP == null)
                     InitItemEvents_10();
@@ -808,7 +808,7 @@ namespace Outlook {
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
-        public override void remove_ItemEvents_10_BeforeCheckNames(ItemEvents_10_BeforeCheckNamesEventHandler eventHandler) {
+        public virtual void remove_ItemEvents_10_BeforeCheckNames(ItemEvents_10_BeforeCheckNamesEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -825,7 +825,7 @@ namespace Outlook {
                 }
             }
         }
-        public override void add_ItemEvents_10_Write(ItemEvents_10_WriteEventHandler eventHandler) {
+        public virtual void add_ItemEvents_10_Write(ItemEvents_10_WriteEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEvents_10CP == null)
                     InitItemEvents_10();
@@ -841,7 +841,7 @@ namespace Outlook {
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
-        public override void remove_ItemEvents_10_Write(ItemEvents_10_WriteEventHandler eventHandler) {
+        public virtual void remove_ItemEvents_10_Write(ItemEvents_10_WriteEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -858,7 +858,7 @@ namespace Outlook {
                 }
             }
         }
-        public override void add_ItemEvents_10_Send(ItemEvents_10_SendEventHandler eventHandler) {
+        public virtual void add_ItemEvents_10_Send(ItemEvents_10_SendEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEvents_10CP == null)
                     InitItemEvents_10();
@@ -874,7 +874,7 @@ namespace Outlook {
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
-        public override void remove_ItemEvents_10_Send(ItemEvents_10_SendEventHandler eventHandler) {
+        public virtual void remove_ItemEvents_10_Send(ItemEvents_10_SendEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -891,7 +891,7 @@ namespace Outlook {
                 }
             }
         }
-        public override void add_ItemEvents_10_ReplyAll(ItemEvents_10_ReplyAllEventHandler eventHandler) {
+        public virtual void add_ItemEvents_10_ReplyAll(ItemEvents_10_ReplyAllEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEvents_10CP == null)
                     InitItemEvents_10();
@@ -907,7 +907,7 @@ namespace Outlook {
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
-        public override void remove_ItemEvents_10_ReplyAll(ItemEvents_10_ReplyAllEventHandler eventHandler) {
+        public virtual void remove_ItemEvents_10_ReplyAll(ItemEvents_10_ReplyAllEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -924,7 +924,7 @@ namespace Outlook {
                 }
             }
         }
-        public override void add_ItemEvents_10_Reply(ItemEvents_10_ReplyEventHandler eventHandler) {
+        public virtual void add_ItemEvents_10_Reply(ItemEvents_10_ReplyEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEvents_10CP == null)
                     InitItemEvents_10();
@@ -940,7 +940,7 @@ namespace Outlook {
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
-        public override void remove_ItemEvents_10_Reply(ItemEvents_10_ReplyEventHandler eventHandler) {
+        public virtual void remove_ItemEvents_10_Reply(ItemEvents_10_ReplyEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -957,7 +957,7 @@ namespace Outlook {
                 }
             }
         }
-        public override void add_ItemEvents_10_Read(ItemEvents_10_ReadEventHandler eventHandler) {
+        public virtual void add_ItemEvents_10_Read(ItemEvents_10_ReadEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEvents_10CP == null)
                     InitItemEvents_10();
@@ -973,7 +973,7 @@ namespace Outlook {
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
-        public override void remove_ItemEvents_10_Read(ItemEvents_10_ReadEventHandler eventHandler) {
+        public virtual void remove_ItemEvents_10_Read(ItemEvents_10_ReadEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -990,7 +990,7 @@ namespace Outlook {
                 }
             }
         }
-        public override void add_ItemEvents_10_PropertyChange(ItemEvents_10_PropertyChangeEventHandler eventHandler) {
+        public virtual void add_ItemEvents_10_PropertyChange(ItemEvents_10_PropertyChangeEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEvents_10CP == null)
                     InitItemEvents_10();
@@ -1006,7 +1006,7 @@ namespace Outlook {
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
-        public override void remove_ItemEvents_10_PropertyChange(ItemEvents_10_PropertyChangeEventHandler eventHandler) {
+        public virtual void remove_ItemEvents_10_PropertyChange(ItemEvents_10_PropertyChangeEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -1023,7 +1023,7 @@ namespace Outlook {
                 }
             }
         }
-        public override void add_ItemEvents_10_Close(ItemEvents_10_CloseEventHandler eventHandler) {
+        public virtual void add_ItemEvents_10_Close(ItemEvents_10_CloseEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEvents_10CP == null)
                     InitItemEvents_10();
@@ -1039,7 +1039,7 @@ namespace Outlook {
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
-        public override void remove_ItemEvents_10_Close(ItemEvents_10_CloseEventHandler eventHandler) {
+        public virtual void remove_ItemEvents_10_Close(ItemEvents_10_CloseEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -1056,7 +1056,7 @@ namespace Outlook {
                 }
             }
         }
-        public override void add_ItemEvents_10_Forward(ItemEvents_10_ForwardEventHandler eventHandler) {
+        public virtual void add_ItemEvents_10_Forward(ItemEvents_10_ForwardEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEvents_10CP == null)
                     InitItemEvents_10();
@@ -1072,7 +1072,7 @@ namespace Outlook {
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
-        public override void remove_ItemEvents_10_Forward(ItemEvents_10_ForwardEventHandler eventHandler) {
+        public virtual void remove_ItemEvents_10_Forward(ItemEvents_10_ForwardEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -1089,7 +1089,7 @@ namespace Outlook {
                 }
             }
         }
-        public override void add_ItemEvents_10_CustomPropertyChange(ItemEvents_10_CustomPropertyChangeEventHandler eventHandler) {
+        public virtual void add_ItemEvents_10_CustomPropertyChange(ItemEvents_10_CustomPropertyChangeEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEvents_10CP == null)
                     InitItemEvents_10();
@@ -1105,7 +1105,7 @@ namespace Outlook {
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
-        public override void remove_ItemEvents_10_CustomPropertyChange(ItemEvents_10_CustomPropertyChangeEventHandler eventHandler) {
+        public virtual void remove_ItemEvents_10_CustomPropertyChange(ItemEvents_10_CustomPropertyChangeEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -1122,7 +1122,7 @@ namespace Outlook {
                 }
             }
         }
-        public override void add_ItemEvents_10_CustomAction(ItemEvents_10_CustomActionEventHandler eventHandler) {
+        public virtual void add_ItemEvents_10_CustomAction(ItemEvents_10_CustomActionEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEvents_10CP == null)
                     InitItemEvents_10();
@@ -1138,7 +1138,7 @@ namespace Outlook {
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
-        public override void remove_ItemEvents_10_CustomAction(ItemEvents_10_CustomActionEventHandler eventHandler) {
+        public virtual void remove_ItemEvents_10_CustomAction(ItemEvents_10_CustomActionEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
@@ -1155,7 +1155,7 @@ namespace Outlook {
                 }
             }
         }
-        public override void add_ItemEvents_10_Open(ItemEvents_10_OpenEventHandler eventHandler) {
+        public virtual void add_ItemEvents_10_Open(ItemEvents_10_OpenEventHandler eventHandler) {
             lock(this) {
                 if (m_ItemEvents_10CP == null)
                     InitItemEvents_10();
@@ -1171,7 +1171,7 @@ namespace Outlook {
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
-        public override void remove_ItemEvents_10_Open(ItemEvents_10_OpenEventHandler eventHandler) {
+        public virtual void remove_ItemEvents_10_Open(ItemEvents_10_OpenEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {

@@ -57,7 +57,7 @@ namespace Outlook {
 		/// same handler twice makes two helpers and two connections, and each one needs its own
 		/// remove.
 		/// </summary>
-		public override void add_Close(ExplorerEvents_CloseEventHandler handler)
+		public virtual void add_Close(ExplorerEvents_CloseEventHandler handler)
 		{
 			int cookie;
 			ExplorerEvents_SinkHelper helper;
@@ -90,7 +90,7 @@ namespace Outlook {
 		/// connection. Only one match is removed per call. A handler that was added through
 		/// add_ExplorerEvents_10_Close is kept in the other list and is not found here.
 		/// </summary>
-		public override void remove_Close(ExplorerEvents_CloseEventHandler handler)
+		public virtual void remove_Close(ExplorerEvents_CloseEventHandler handler)
 		{
 			Monitor.Enter(this);
 			try
@@ -134,7 +134,7 @@ namespace Outlook {
 		/// <summary>
 		/// Same subscribe pattern as add_Close; only m_SelectionChangeDelegate is filled.
 		/// </summary>
-		public override void add_SelectionChange(ExplorerEvents_SelectionChangeEventHandler handler)
+		public virtual void add_SelectionChange(ExplorerEvents_SelectionChangeEventHandler handler)
 		{
 			int cookie;
 			ExplorerEvents_SinkHelper helper;
@@ -158,7 +158,7 @@ namespace Outlook {
 		/// Same matching and tear-down rules as remove_Close, applied to the selection-change
 		/// delegate.
 		/// </summary>
-		public override void remove_SelectionChange(ExplorerEvents_SelectionChangeEventHandler handler)
+		public virtual void remove_SelectionChange(ExplorerEvents_SelectionChangeEventHandler handler)
 		{
 			Monitor.Enter(this);
 			try
@@ -189,7 +189,7 @@ namespace Outlook {
 		/// <summary>
 		/// Same subscribe pattern as add_Close, filling m_DeactivateDelegate.
 		/// </summary>
-		public override void add_Deactivate(ExplorerEvents_DeactivateEventHandler handler)
+		public virtual void add_Deactivate(ExplorerEvents_DeactivateEventHandler handler)
 		{
 			int cookie;
 			ExplorerEvents_SinkHelper helper;
@@ -209,7 +209,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void remove_Deactivate(ExplorerEvents_DeactivateEventHandler handler)
+		public virtual void remove_Deactivate(ExplorerEvents_DeactivateEventHandler handler)
 		{
 			Monitor.Enter(this);
 			try
@@ -240,7 +240,7 @@ namespace Outlook {
 		/// <summary>
 		/// Same subscribe pattern as add_Close, filling m_BeforeViewSwitchDelegate.
 		/// </summary>
-		public override void add_BeforeViewSwitch(ExplorerEvents_BeforeViewSwitchEventHandler handler)
+		public virtual void add_BeforeViewSwitch(ExplorerEvents_BeforeViewSwitchEventHandler handler)
 		{
 			int cookie;
 			ExplorerEvents_SinkHelper helper;
@@ -260,7 +260,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void remove_BeforeViewSwitch(ExplorerEvents_BeforeViewSwitchEventHandler handler)
+		public virtual void remove_BeforeViewSwitch(ExplorerEvents_BeforeViewSwitchEventHandler handler)
 		{
 			Monitor.Enter(this);
 			try
@@ -291,7 +291,7 @@ namespace Outlook {
 		/// <summary>
 		/// Same subscribe pattern as add_Close, filling m_ViewSwitchDelegate.
 		/// </summary>
-		public override void add_ViewSwitch(ExplorerEvents_ViewSwitchEventHandler handler)
+		public virtual void add_ViewSwitch(ExplorerEvents_ViewSwitchEventHandler handler)
 		{
 			int cookie;
 			ExplorerEvents_SinkHelper helper;
@@ -311,7 +311,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void remove_ViewSwitch(ExplorerEvents_ViewSwitchEventHandler handler)
+		public virtual void remove_ViewSwitch(ExplorerEvents_ViewSwitchEventHandler handler)
 		{
 			Monitor.Enter(this);
 			try
@@ -342,7 +342,7 @@ namespace Outlook {
 		/// <summary>
 		/// Same subscribe pattern as add_Close, filling m_BeforeFolderSwitchDelegate.
 		/// </summary>
-		public override void add_BeforeFolderSwitch(ExplorerEvents_BeforeFolderSwitchEventHandler handler)
+		public virtual void add_BeforeFolderSwitch(ExplorerEvents_BeforeFolderSwitchEventHandler handler)
 		{
 			int cookie;
 			ExplorerEvents_SinkHelper helper;
@@ -362,7 +362,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void remove_BeforeFolderSwitch(ExplorerEvents_BeforeFolderSwitchEventHandler handler)
+		public virtual void remove_BeforeFolderSwitch(ExplorerEvents_BeforeFolderSwitchEventHandler handler)
 		{
 			Monitor.Enter(this);
 			try
@@ -393,7 +393,7 @@ namespace Outlook {
 		/// <summary>
 		/// Same subscribe pattern as add_Close, filling m_FolderSwitchDelegate.
 		/// </summary>
-		public override void add_FolderSwitch(ExplorerEvents_FolderSwitchEventHandler handler)
+		public virtual void add_FolderSwitch(ExplorerEvents_FolderSwitchEventHandler handler)
 		{
 			int cookie;
 			ExplorerEvents_SinkHelper helper;
@@ -413,7 +413,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void remove_FolderSwitch(ExplorerEvents_FolderSwitchEventHandler handler)
+		public virtual void remove_FolderSwitch(ExplorerEvents_FolderSwitchEventHandler handler)
 		{
 			Monitor.Enter(this);
 			try
@@ -444,7 +444,7 @@ namespace Outlook {
 		/// <summary>
 		/// Same subscribe pattern as add_Close, filling m_ActivateDelegate.
 		/// </summary>
-		public override void add_Activate(ExplorerEvents_ActivateEventHandler handler)
+		public virtual void add_Activate(ExplorerEvents_ActivateEventHandler handler)
 		{
 			int cookie;
 			ExplorerEvents_SinkHelper helper;
@@ -464,7 +464,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void remove_Activate(ExplorerEvents_ActivateEventHandler handler)
+		public virtual void remove_Activate(ExplorerEvents_ActivateEventHandler handler)
 		{
 			Monitor.Enter(this);
 			try
@@ -509,7 +509,7 @@ namespace Outlook {
 		/// From here on, subscriptions go through the ExplorerEvents_10 connection point and its
 		/// own lock-protected list. The add and remove rules are the same as for the first source.
 		/// </summary>
-		public override void add_BeforeItemPaste(ExplorerEvents_10_BeforeItemPasteEventHandler handler)
+		public virtual void add_BeforeItemPaste(ExplorerEvents_10_BeforeItemPasteEventHandler handler)
 		{
 			int cookie;
 			ExplorerEvents_10_SinkHelper helper;
@@ -533,7 +533,7 @@ namespace Outlook {
 		/// The last remove on this source clears only the _10 fields. Subscriptions to the first
 		/// source stay connected.
 		/// </summary>
-		public override void remove_BeforeItemPaste(ExplorerEvents_10_BeforeItemPasteEventHandler handler)
+		public virtual void remove_BeforeItemPaste(ExplorerEvents_10_BeforeItemPasteEventHandler handler)
 		{
 			Monitor.Enter(this);
 			try
@@ -561,7 +561,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void add_BeforeItemCut(ExplorerEvents_10_BeforeItemCutEventHandler handler)
+		public virtual void add_BeforeItemCut(ExplorerEvents_10_BeforeItemCutEventHandler handler)
 		{
 			int cookie;
 			ExplorerEvents_10_SinkHelper helper;
@@ -581,7 +581,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void remove_BeforeItemCut(ExplorerEvents_10_BeforeItemCutEventHandler handler)
+		public virtual void remove_BeforeItemCut(ExplorerEvents_10_BeforeItemCutEventHandler handler)
 		{
 			Monitor.Enter(this);
 			try
@@ -609,7 +609,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void add_BeforeItemCopy(ExplorerEvents_10_BeforeItemCopyEventHandler handler)
+		public virtual void add_BeforeItemCopy(ExplorerEvents_10_BeforeItemCopyEventHandler handler)
 		{
 			int cookie;
 			ExplorerEvents_10_SinkHelper helper;
@@ -629,7 +629,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void remove_BeforeItemCopy(ExplorerEvents_10_BeforeItemCopyEventHandler handler)
+		public virtual void remove_BeforeItemCopy(ExplorerEvents_10_BeforeItemCopyEventHandler handler)
 		{
 			Monitor.Enter(this);
 			try
@@ -661,7 +661,7 @@ namespace Outlook {
 		/// The size, move, minimise and maximise events exist only on the _10 source. There are no
 		/// counterparts for them in the first group.
 		/// </summary>
-		public override void add_BeforeSize(ExplorerEvents_10_BeforeSizeEventHandler handler)
+		public virtual void add_BeforeSize(ExplorerEvents_10_BeforeSizeEventHandler handler)
 		{
 			int cookie;
 			ExplorerEvents_10_SinkHelper helper;
@@ -681,7 +681,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void remove_BeforeSize(ExplorerEvents_10_BeforeSizeEventHandler handler)
+		public virtual void remove_BeforeSize(ExplorerEvents_10_BeforeSizeEventHandler handler)
 		{
 			Monitor.Enter(this);
 			try
@@ -709,7 +709,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void add_BeforeMove(ExplorerEvents_10_BeforeMoveEventHandler handler)
+		public virtual void add_BeforeMove(ExplorerEvents_10_BeforeMoveEventHandler handler)
 		{
 			int cookie;
 			ExplorerEvents_10_SinkHelper helper;
@@ -729,7 +729,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void remove_BeforeMove(ExplorerEvents_10_BeforeMoveEventHandler handler)
+		public virtual void remove_BeforeMove(ExplorerEvents_10_BeforeMoveEventHandler handler)
 		{
 			Monitor.Enter(this);
 			try
@@ -757,7 +757,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void add_BeforeMinimize(ExplorerEvents_10_BeforeMinimizeEventHandler handler)
+		public virtual void add_BeforeMinimize(ExplorerEvents_10_BeforeMinimizeEventHandler handler)
 		{
 			int cookie;
 			ExplorerEvents_10_SinkHelper helper;
@@ -777,7 +777,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void remove_BeforeMinimize(ExplorerEvents_10_BeforeMinimizeEventHandler handler)
+		public virtual void remove_BeforeMinimize(ExplorerEvents_10_BeforeMinimizeEventHandler handler)
 		{
 			Monitor.Enter(this);
 			try
@@ -805,7 +805,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void add_BeforeMaximize(ExplorerEvents_10_BeforeMaximizeEventHandler handler)
+		public virtual void add_BeforeMaximize(ExplorerEvents_10_BeforeMaximizeEventHandler handler)
 		{
 			int cookie;
 			ExplorerEvents_10_SinkHelper helper;
@@ -825,7 +825,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void remove_BeforeMaximize(ExplorerEvents_10_BeforeMaximizeEventHandler handler)
+		public virtual void remove_BeforeMaximize(ExplorerEvents_10_BeforeMaximizeEventHandler handler)
 		{
 			Monitor.Enter(this);
 			try
@@ -859,7 +859,7 @@ namespace Outlook {
 		/// removed through the method with the same prefix that added it, because the two sources
 		/// keep separate helper lists.
 		/// </summary>
-		public override void add_ExplorerEvents_10_Close(ExplorerEvents_10_CloseEventHandler handler)
+		public virtual void add_ExplorerEvents_10_Close(ExplorerEvents_10_CloseEventHandler handler)
 		{
 			int cookie;
 			ExplorerEvents_10_SinkHelper helper;
@@ -882,7 +882,7 @@ namespace Outlook {
 		/// <summary>
 		/// Finds only helpers that add_ExplorerEvents_10_Close put in the _10 list.
 		/// </summary>
-		public override void remove_ExplorerEvents_10_Close(ExplorerEvents_10_CloseEventHandler handler)
+		public virtual void remove_ExplorerEvents_10_Close(ExplorerEvents_10_CloseEventHandler handler)
 		{
 			Monitor.Enter(this);
 			try
@@ -910,7 +910,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void add_ExplorerEvents_10_SelectionChange(ExplorerEvents_10_SelectionChangeEventHandler handler)
+		public virtual void add_ExplorerEvents_10_SelectionChange(ExplorerEvents_10_SelectionChangeEventHandler handler)
 		{
 			int cookie;
 			ExplorerEvents_10_SinkHelper helper;
@@ -930,7 +930,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void remove_ExplorerEvents_10_SelectionChange(ExplorerEvents_10_SelectionChangeEventHandler handler)
+		public virtual void remove_ExplorerEvents_10_SelectionChange(ExplorerEvents_10_SelectionChangeEventHandler handler)
 		{
 			Monitor.Enter(this);
 			try
@@ -958,7 +958,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void add_ExplorerEvents_10_Deactivate(ExplorerEvents_10_DeactivateEventHandler handler)
+		public virtual void add_ExplorerEvents_10_Deactivate(ExplorerEvents_10_DeactivateEventHandler handler)
 		{
 			int cookie;
 			ExplorerEvents_10_SinkHelper helper;
@@ -978,7 +978,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void remove_ExplorerEvents_10_Deactivate(ExplorerEvents_10_DeactivateEventHandler handler)
+		public virtual void remove_ExplorerEvents_10_Deactivate(ExplorerEvents_10_DeactivateEventHandler handler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1006,7 +1006,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void add_ExplorerEvents_10_BeforeViewSwitch(ExplorerEvents_10_BeforeViewSwitchEventHandler handler)
+		public virtual void add_ExplorerEvents_10_BeforeViewSwitch(ExplorerEvents_10_BeforeViewSwitchEventHandler handler)
 		{
 			int cookie;
 			ExplorerEvents_10_SinkHelper helper;
@@ -1026,7 +1026,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void remove_ExplorerEvents_10_BeforeViewSwitch(ExplorerEvents_10_BeforeViewSwitchEventHandler handler)
+		public virtual void remove_ExplorerEvents_10_BeforeViewSwitch(ExplorerEvents_10_BeforeViewSwitchEventHandler handler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1054,7 +1054,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void add_ExplorerEvents_10_ViewSwitch(ExplorerEvents_10_ViewSwitchEventHandler handler)
+		public virtual void add_ExplorerEvents_10_ViewSwitch(ExplorerEvents_10_ViewSwitchEventHandler handler)
 		{
 			int cookie;
 			ExplorerEvents_10_SinkHelper helper;
@@ -1074,7 +1074,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void remove_ExplorerEvents_10_ViewSwitch(ExplorerEvents_10_ViewSwitchEventHandler handler)
+		public virtual void remove_ExplorerEvents_10_ViewSwitch(ExplorerEvents_10_ViewSwitchEventHandler handler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1102,7 +1102,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void add_ExplorerEvents_10_BeforeFolderSwitch(ExplorerEvents_10_BeforeFolderSwitchEventHandler handler)
+		public virtual void add_ExplorerEvents_10_BeforeFolderSwitch(ExplorerEvents_10_BeforeFolderSwitchEventHandler handler)
 		{
 			int cookie;
 			ExplorerEvents_10_SinkHelper helper;
@@ -1122,7 +1122,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void remove_ExplorerEvents_10_BeforeFolderSwitch(ExplorerEvents_10_BeforeFolderSwitchEventHandler handler)
+		public virtual void remove_ExplorerEvents_10_BeforeFolderSwitch(ExplorerEvents_10_BeforeFolderSwitchEventHandler handler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1150,7 +1150,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void add_ExplorerEvents_10_FolderSwitch(ExplorerEvents_10_FolderSwitchEventHandler handler)
+		public virtual void add_ExplorerEvents_10_FolderSwitch(ExplorerEvents_10_FolderSwitchEventHandler handler)
 		{
 			int cookie;
 			ExplorerEvents_10_SinkHelper helper;
@@ -1170,7 +1170,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void remove_ExplorerEvents_10_FolderSwitch(ExplorerEvents_10_FolderSwitchEventHandler handler)
+		public virtual void remove_ExplorerEvents_10_FolderSwitch(ExplorerEvents_10_FolderSwitchEventHandler handler)
 		{
 			Monitor.Enter(this);
 			try
@@ -1198,7 +1198,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void add_ExplorerEvents_10_Activate(ExplorerEvents_10_ActivateEventHandler handler)
+		public virtual void add_ExplorerEvents_10_Activate(ExplorerEvents_10_ActivateEventHandler handler)
 		{
 			int cookie;
 			ExplorerEvents_10_SinkHelper helper;
@@ -1218,7 +1218,7 @@ namespace Outlook {
 				Monitor.Exit(this);
 			}
 		}
-		public override void remove_ExplorerEvents_10_Activate(ExplorerEvents_10_ActivateEventHandler handler)
+		public virtual void remove_ExplorerEvents_10_Activate(ExplorerEvents_10_ActivateEventHandler handler)
 		{
 			Monitor.Enter(this);
 			try

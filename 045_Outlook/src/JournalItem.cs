@@ -71,7 +71,7 @@ namespace Outlook
         /// handler. Remove finds the first sink whose field for this event equals the handler,
         /// unadvises it, and drops the connection point once no sinks remain.
         /// </summary>
-        public override event ItemEvents_BeforeAttachmentSaveEventHandler BeforeAttachmentSave
+        public virtual event ItemEvents_BeforeAttachmentSaveEventHandler BeforeAttachmentSave
         {
             add
             {
@@ -169,7 +169,7 @@ namespace Outlook
         /// Same add and remove pattern as BeforeAttachmentSave, keyed on the sink's
         /// m_AttachmentReadDelegate field. A handler added to another event is never matched here.
         /// </summary>
-        public override event ItemEvents_AttachmentReadEventHandler AttachmentRead
+        public virtual event ItemEvents_AttachmentReadEventHandler AttachmentRead
         {
             add
             {
@@ -234,7 +234,7 @@ namespace Outlook
         /// Same pattern as BeforeAttachmentSave. The handler lives in m_AttachmentAddDelegate and
         /// shares the ItemEvents connection point with every other event in this group.
         /// </summary>
-        public override event ItemEvents_AttachmentAddEventHandler AttachmentAdd
+        public virtual event ItemEvents_AttachmentAddEventHandler AttachmentAdd
         {
             add
             {
@@ -297,7 +297,7 @@ namespace Outlook
         /// <summary>
         /// Same pattern as BeforeAttachmentSave, keyed on m_BeforeCheckNamesDelegate.
         /// </summary>
-        public override event ItemEvents_BeforeCheckNamesEventHandler BeforeCheckNames
+        public virtual event ItemEvents_BeforeCheckNamesEventHandler BeforeCheckNames
         {
             add
             {
@@ -359,7 +359,7 @@ namespace Outlook
         /// Same pattern as BeforeAttachmentSave, keyed on m_WriteDelegate. Each add makes its own
         /// Advise call, so n handlers mean n separate connections on the item.
         /// </summary>
-        public override event ItemEvents_WriteEventHandler Write
+        public virtual event ItemEvents_WriteEventHandler Write
         {
             add
             {
@@ -422,7 +422,7 @@ namespace Outlook
         /// <summary>
         /// Same pattern as BeforeAttachmentSave, keyed on m_SendDelegate.
         /// </summary>
-        public override event ItemEvents_SendEventHandler Send
+        public virtual event ItemEvents_SendEventHandler Send
         {
             add
             {
@@ -483,7 +483,7 @@ namespace Outlook
         /// <summary>
         /// Same pattern as BeforeAttachmentSave, keyed on m_ReplyAllDelegate.
         /// </summary>
-        public override event ItemEvents_ReplyAllEventHandler ReplyAll
+        public virtual new event ItemEvents_ReplyAllEventHandler ReplyAll
         {
             add
             {
@@ -545,7 +545,7 @@ namespace Outlook
         /// Same pattern as BeforeAttachmentSave, keyed on m_ReplyDelegate. ReplyAll uses a separate
         /// field, so a handler added to one is not removed through the other.
         /// </summary>
-        public override event ItemEvents_ReplyEventHandler Reply
+        public virtual new event ItemEvents_ReplyEventHandler Reply
         {
             add
             {
@@ -606,7 +606,7 @@ namespace Outlook
         /// <summary>
         /// Same pattern as BeforeAttachmentSave, keyed on m_ReadDelegate.
         /// </summary>
-        public override event ItemEvents_ReadEventHandler Read
+        public virtual event ItemEvents_ReadEventHandler Read
         {
             add
             {
@@ -667,7 +667,7 @@ namespace Outlook
         /// <summary>
         /// Same pattern as BeforeAttachmentSave, keyed on m_PropertyChangeDelegate.
         /// </summary>
-        public override event ItemEvents_PropertyChangeEventHandler PropertyChange
+        public virtual event ItemEvents_PropertyChangeEventHandler PropertyChange
         {
             add
             {
@@ -728,7 +728,7 @@ namespace Outlook
         /// <summary>
         /// Same pattern as BeforeAttachmentSave, keyed on m_CloseDelegate.
         /// </summary>
-        public override event ItemEvents_CloseEventHandler Close
+        public virtual new event ItemEvents_CloseEventHandler Close
         {
             add
             {
@@ -789,7 +789,7 @@ namespace Outlook
         /// <summary>
         /// Same pattern as BeforeAttachmentSave, keyed on m_ForwardDelegate.
         /// </summary>
-        public override event ItemEvents_ForwardEventHandler Forward
+        public virtual new event ItemEvents_ForwardEventHandler Forward
         {
             add
             {
@@ -851,7 +851,7 @@ namespace Outlook
         /// Same pattern as BeforeAttachmentSave, keyed on m_CustomPropertyChangeDelegate. It is
         /// separate from PropertyChange, so each needs its own handler.
         /// </summary>
-        public override event ItemEvents_CustomPropertyChangeEventHandler CustomPropertyChange
+        public virtual event ItemEvents_CustomPropertyChangeEventHandler CustomPropertyChange
         {
             add
             {
@@ -912,7 +912,7 @@ namespace Outlook
         /// <summary>
         /// Same pattern as BeforeAttachmentSave, keyed on m_CustomActionDelegate.
         /// </summary>
-        public override event ItemEvents_CustomActionEventHandler CustomAction
+        public virtual event ItemEvents_CustomActionEventHandler CustomAction
         {
             add
             {
@@ -974,7 +974,7 @@ namespace Outlook
         /// Same pattern as BeforeAttachmentSave, keyed on m_OpenDelegate. It is the last event
         /// backed by the ItemEvents connection point.
         /// </summary>
-        public override event ItemEvents_OpenEventHandler Open
+        public virtual event ItemEvents_OpenEventHandler Open
         {
             add
             {
@@ -1060,7 +1060,7 @@ namespace Outlook
         /// and the m_aItemEvents_10Helpers list. Apart from that they follow the ItemEvents pattern
         /// exactly. BeforeDelete is declared only on this interface, so it keeps its plain name.
         /// </summary>
-        public override event ItemEvents_10_BeforeDeleteEventHandler BeforeDelete
+        public virtual event ItemEvents_10_BeforeDeleteEventHandler BeforeDelete
         {
             add
             {
@@ -1136,7 +1136,7 @@ namespace Outlook
         /// the interface prefix. The unprefixed BeforeAttachmentSave belongs to ItemEvents, and a
         /// handler added through one name cannot be removed through the other.
         /// </summary>
-        public override event ItemEvents_10_BeforeAttachmentSaveEventHandler ItemEvents_10_BeforeAttachmentSave
+        public virtual event ItemEvents_10_BeforeAttachmentSaveEventHandler ItemEvents_10_BeforeAttachmentSave
         {
             add
             {
@@ -1198,7 +1198,7 @@ namespace Outlook
         /// ItemEvents_10 counterpart of AttachmentRead, keyed on the ItemEvents_10 sink's
         /// m_AttachmentReadDelegate field.
         /// </summary>
-        public override event ItemEvents_10_AttachmentReadEventHandler ItemEvents_10_AttachmentRead
+        public virtual event ItemEvents_10_AttachmentReadEventHandler ItemEvents_10_AttachmentRead
         {
             add
             {
@@ -1259,7 +1259,7 @@ namespace Outlook
         /// <summary>
         /// ItemEvents_10 counterpart of AttachmentAdd, keyed on m_AttachmentAddDelegate.
         /// </summary>
-        public override event ItemEvents_10_AttachmentAddEventHandler ItemEvents_10_AttachmentAdd
+        public virtual event ItemEvents_10_AttachmentAddEventHandler ItemEvents_10_AttachmentAdd
         {
             add
             {
@@ -1320,7 +1320,7 @@ namespace Outlook
         /// <summary>
         /// ItemEvents_10 counterpart of BeforeCheckNames, keyed on m_BeforeCheckNamesDelegate.
         /// </summary>
-        public override event ItemEvents_10_BeforeCheckNamesEventHandler ItemEvents_10_BeforeCheckNames
+        public virtual event ItemEvents_10_BeforeCheckNamesEventHandler ItemEvents_10_BeforeCheckNames
         {
             add
             {
@@ -1382,7 +1382,7 @@ namespace Outlook
         /// ItemEvents_10 counterpart of Write, keyed on m_WriteDelegate. It is advised on its own
         /// connection point.
         /// </summary>
-        public override event ItemEvents_10_WriteEventHandler ItemEvents_10_Write
+        public virtual event ItemEvents_10_WriteEventHandler ItemEvents_10_Write
         {
             add
             {
@@ -1443,7 +1443,7 @@ namespace Outlook
         /// <summary>
         /// ItemEvents_10 counterpart of Send, keyed on m_SendDelegate.
         /// </summary>
-        public override event ItemEvents_10_SendEventHandler ItemEvents_10_Send
+        public virtual event ItemEvents_10_SendEventHandler ItemEvents_10_Send
         {
             add
             {
@@ -1504,7 +1504,7 @@ namespace Outlook
         /// <summary>
         /// ItemEvents_10 counterpart of ReplyAll, keyed on m_ReplyAllDelegate.
         /// </summary>
-        public override event ItemEvents_10_ReplyAllEventHandler ItemEvents_10_ReplyAll
+        public virtual event ItemEvents_10_ReplyAllEventHandler ItemEvents_10_ReplyAll
         {
             add
             {
@@ -1565,7 +1565,7 @@ namespace Outlook
         /// <summary>
         /// ItemEvents_10 counterpart of Reply, keyed on m_ReplyDelegate.
         /// </summary>
-        public override event ItemEvents_10_ReplyEventHandler ItemEvents_10_Reply
+        public virtual event ItemEvents_10_ReplyEventHandler ItemEvents_10_Reply
         {
             add
             {
@@ -1626,7 +1626,7 @@ namespace Outlook
         /// <summary>
         /// ItemEvents_10 counterpart of Read, keyed on m_ReadDelegate.
         /// </summary>
-        public override event ItemEvents_10_ReadEventHandler ItemEvents_10_Read
+        public virtual event ItemEvents_10_ReadEventHandler ItemEvents_10_Read
         {
             add
             {
@@ -1687,7 +1687,7 @@ namespace Outlook
         /// <summary>
         /// ItemEvents_10 counterpart of PropertyChange, keyed on m_PropertyChangeDelegate.
         /// </summary>
-        public override event ItemEvents_10_PropertyChangeEventHandler ItemEvents_10_PropertyChange
+        public virtual event ItemEvents_10_PropertyChangeEventHandler ItemEvents_10_PropertyChange
         {
             add
             {
@@ -1748,7 +1748,7 @@ namespace Outlook
         /// <summary>
         /// ItemEvents_10 counterpart of Close, keyed on m_CloseDelegate.
         /// </summary>
-        public override event ItemEvents_10_CloseEventHandler ItemEvents_10_Close
+        public virtual event ItemEvents_10_CloseEventHandler ItemEvents_10_Close
         {
             add
             {
@@ -1809,7 +1809,7 @@ namespace Outlook
         /// <summary>
         /// ItemEvents_10 counterpart of Forward, keyed on m_ForwardDelegate.
         /// </summary>
-        public override event ItemEvents_10_ForwardEventHandler ItemEvents_10_Forward
+        public virtual event ItemEvents_10_ForwardEventHandler ItemEvents_10_Forward
         {
             add
             {
@@ -1871,7 +1871,7 @@ namespace Outlook
         /// ItemEvents_10 counterpart of CustomPropertyChange, keyed on
         /// m_CustomPropertyChangeDelegate.
         /// </summary>
-        public override event ItemEvents_10_CustomPropertyChangeEventHandler ItemEvents_10_CustomPropertyChange
+        public virtual event ItemEvents_10_CustomPropertyChangeEventHandler ItemEvents_10_CustomPropertyChange
         {
             add
             {
@@ -1932,7 +1932,7 @@ namespace Outlook
         /// <summary>
         /// ItemEvents_10 counterpart of CustomAction, keyed on m_CustomActionDelegate.
         /// </summary>
-        public override event ItemEvents_10_CustomActionEventHandler ItemEvents_10_CustomAction
+        public virtual event ItemEvents_10_CustomActionEventHandler ItemEvents_10_CustomAction
         {
             add
             {
@@ -1993,7 +1993,7 @@ namespace Outlook
         /// <summary>
         /// ItemEvents_10 counterpart of Open, keyed on m_OpenDelegate.
         /// </summary>
-        public override event ItemEvents_10_OpenEventHandler ItemEvents_10_Open
+        public virtual event ItemEvents_10_OpenEventHandler ItemEvents_10_Open
         {
             add
             {
@@ -2066,7 +2066,7 @@ namespace Outlook
         {
             // The explicit call has to come before SuppressFinalize so that the work runs exactly
             // once.
-            this.Finalize();
+            typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(this, null);
             // Stops the runtime from running the finalizer a second time after the explicit call
             // above.
             System.GC.SuppressFinalize(this);

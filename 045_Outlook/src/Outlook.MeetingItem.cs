@@ -21,7 +21,7 @@ namespace Outlook
 		/// its own cookie. Adding the same delegate twice makes two connections, and each needs its
 		/// own remove.
 		/// </summary>
-		public override void add_BeforeAttachmentSave(ItemEvents_BeforeAttachmentSaveEventHandler theHandler)
+		public virtual void add_BeforeAttachmentSave(ItemEvents_BeforeAttachmentSaveEventHandler theHandler)
 		{
 			// Locking on this serializes all add and remove calls across both interfaces. This
 			// keeps the lazy init, the list and the reset-to-null step consistent when several
@@ -52,7 +52,7 @@ namespace Outlook
 		/// it. If no sink matches, nothing changes. Only one registration is dropped per call, even
 		/// if the same handler was added more than once.
 		/// </summary>
-		public override void remove_BeforeAttachmentSave(ItemEvents_BeforeAttachmentSaveEventHandler theHandler)
+		public virtual void remove_BeforeAttachmentSave(ItemEvents_BeforeAttachmentSaveEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -91,7 +91,7 @@ namespace Outlook
 		/// Same add pattern as add_BeforeAttachmentSave, storing the handler in
 		/// m_AttachmentReadDelegate.
 		/// </summary>
-		public override void add_AttachmentRead(ItemEvents_AttachmentReadEventHandler theHandler)
+		public virtual void add_AttachmentRead(ItemEvents_AttachmentReadEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -109,7 +109,7 @@ namespace Outlook
 		/// Same remove pattern as remove_BeforeAttachmentSave, matching on
 		/// m_AttachmentReadDelegate.
 		/// </summary>
-		public override void remove_AttachmentRead(ItemEvents_AttachmentReadEventHandler theHandler)
+		public virtual void remove_AttachmentRead(ItemEvents_AttachmentReadEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -136,7 +136,7 @@ namespace Outlook
 		/// <summary>
 		/// Same add pattern, storing the handler in m_AttachmentAddDelegate.
 		/// </summary>
-		public override void add_AttachmentAdd(ItemEvents_AttachmentAddEventHandler theHandler)
+		public virtual void add_AttachmentAdd(ItemEvents_AttachmentAddEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -153,7 +153,7 @@ namespace Outlook
 		/// <summary>
 		/// Same remove pattern, matching on m_AttachmentAddDelegate.
 		/// </summary>
-		public override void remove_AttachmentAdd(ItemEvents_AttachmentAddEventHandler theHandler)
+		public virtual void remove_AttachmentAdd(ItemEvents_AttachmentAddEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -180,7 +180,7 @@ namespace Outlook
 		/// <summary>
 		/// Same add pattern, storing the handler in m_BeforeCheckNamesDelegate.
 		/// </summary>
-		public override void add_BeforeCheckNames(ItemEvents_BeforeCheckNamesEventHandler theHandler)
+		public virtual void add_BeforeCheckNames(ItemEvents_BeforeCheckNamesEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -197,7 +197,7 @@ namespace Outlook
 		/// <summary>
 		/// Same remove pattern, matching on m_BeforeCheckNamesDelegate.
 		/// </summary>
-		public override void remove_BeforeCheckNames(ItemEvents_BeforeCheckNamesEventHandler theHandler)
+		public virtual void remove_BeforeCheckNames(ItemEvents_BeforeCheckNamesEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -224,7 +224,7 @@ namespace Outlook
 		/// <summary>
 		/// Same add pattern, storing the handler in m_WriteDelegate.
 		/// </summary>
-		public override void add_Write(ItemEvents_WriteEventHandler theHandler)
+		public virtual void add_Write(ItemEvents_WriteEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -241,7 +241,7 @@ namespace Outlook
 		/// <summary>
 		/// Same remove pattern, matching on m_WriteDelegate.
 		/// </summary>
-		public override void remove_Write(ItemEvents_WriteEventHandler theHandler)
+		public virtual void remove_Write(ItemEvents_WriteEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -268,7 +268,7 @@ namespace Outlook
 		/// <summary>
 		/// Same add pattern, storing the handler in m_SendDelegate.
 		/// </summary>
-		public override void add_Send(ItemEvents_SendEventHandler theHandler)
+		public virtual void add_Send(ItemEvents_SendEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -285,7 +285,7 @@ namespace Outlook
 		/// <summary>
 		/// Same remove pattern, matching on m_SendDelegate.
 		/// </summary>
-		public override void remove_Send(ItemEvents_SendEventHandler theHandler)
+		public virtual void remove_Send(ItemEvents_SendEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -312,7 +312,7 @@ namespace Outlook
 		/// <summary>
 		/// Same add pattern, storing the handler in m_ReplyAllDelegate.
 		/// </summary>
-		public override void add_ReplyAll(ItemEvents_ReplyAllEventHandler theHandler)
+		public virtual void add_ReplyAll(ItemEvents_ReplyAllEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -329,7 +329,7 @@ namespace Outlook
 		/// <summary>
 		/// Same remove pattern, matching on m_ReplyAllDelegate.
 		/// </summary>
-		public override void remove_ReplyAll(ItemEvents_ReplyAllEventHandler theHandler)
+		public virtual void remove_ReplyAll(ItemEvents_ReplyAllEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -356,7 +356,7 @@ namespace Outlook
 		/// <summary>
 		/// Same add pattern, storing the handler in m_ReplyDelegate.
 		/// </summary>
-		public override void add_Reply(ItemEvents_ReplyEventHandler theHandler)
+		public virtual void add_Reply(ItemEvents_ReplyEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -373,7 +373,7 @@ namespace Outlook
 		/// <summary>
 		/// Same remove pattern, matching on m_ReplyDelegate.
 		/// </summary>
-		public override void remove_Reply(ItemEvents_ReplyEventHandler theHandler)
+		public virtual void remove_Reply(ItemEvents_ReplyEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -400,7 +400,7 @@ namespace Outlook
 		/// <summary>
 		/// Same add pattern, storing the handler in m_ReadDelegate.
 		/// </summary>
-		public override void add_Read(ItemEvents_ReadEventHandler theHandler)
+		public virtual void add_Read(ItemEvents_ReadEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -417,7 +417,7 @@ namespace Outlook
 		/// <summary>
 		/// Same remove pattern, matching on m_ReadDelegate.
 		/// </summary>
-		public override void remove_Read(ItemEvents_ReadEventHandler theHandler)
+		public virtual void remove_Read(ItemEvents_ReadEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -444,7 +444,7 @@ namespace Outlook
 		/// <summary>
 		/// Same add pattern, storing the handler in m_PropertyChangeDelegate.
 		/// </summary>
-		public override void add_PropertyChange(ItemEvents_PropertyChangeEventHandler theHandler)
+		public virtual void add_PropertyChange(ItemEvents_PropertyChangeEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -461,7 +461,7 @@ namespace Outlook
 		/// <summary>
 		/// Same remove pattern, matching on m_PropertyChangeDelegate.
 		/// </summary>
-		public override void remove_PropertyChange(ItemEvents_PropertyChangeEventHandler theHandler)
+		public virtual void remove_PropertyChange(ItemEvents_PropertyChangeEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -488,7 +488,7 @@ namespace Outlook
 		/// <summary>
 		/// Same add pattern, storing the handler in m_CloseDelegate.
 		/// </summary>
-		public override void add_Close(ItemEvents_CloseEventHandler theHandler)
+		public virtual void add_Close(ItemEvents_CloseEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -505,7 +505,7 @@ namespace Outlook
 		/// <summary>
 		/// Same remove pattern, matching on m_CloseDelegate.
 		/// </summary>
-		public override void remove_Close(ItemEvents_CloseEventHandler theHandler)
+		public virtual void remove_Close(ItemEvents_CloseEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -532,7 +532,7 @@ namespace Outlook
 		/// <summary>
 		/// Same add pattern, storing the handler in m_ForwardDelegate.
 		/// </summary>
-		public override void add_Forward(ItemEvents_ForwardEventHandler theHandler)
+		public virtual void add_Forward(ItemEvents_ForwardEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -549,7 +549,7 @@ namespace Outlook
 		/// <summary>
 		/// Same remove pattern, matching on m_ForwardDelegate.
 		/// </summary>
-		public override void remove_Forward(ItemEvents_ForwardEventHandler theHandler)
+		public virtual void remove_Forward(ItemEvents_ForwardEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -576,7 +576,7 @@ namespace Outlook
 		/// <summary>
 		/// Same add pattern, storing the handler in m_CustomPropertyChangeDelegate.
 		/// </summary>
-		public override void add_CustomPropertyChange(ItemEvents_CustomPropertyChangeEventHandler theHandler)
+		public virtual void add_CustomPropertyChange(ItemEvents_CustomPropertyChangeEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -593,7 +593,7 @@ namespace Outlook
 		/// <summary>
 		/// Same remove pattern, matching on m_CustomPropertyChangeDelegate.
 		/// </summary>
-		public override void remove_CustomPropertyChange(ItemEvents_CustomPropertyChangeEventHandler theHandler)
+		public virtual void remove_CustomPropertyChange(ItemEvents_CustomPropertyChangeEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -620,7 +620,7 @@ namespace Outlook
 		/// <summary>
 		/// Same add pattern, storing the handler in m_CustomActionDelegate.
 		/// </summary>
-		public override void add_CustomAction(ItemEvents_CustomActionEventHandler theHandler)
+		public virtual void add_CustomAction(ItemEvents_CustomActionEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -637,7 +637,7 @@ namespace Outlook
 		/// <summary>
 		/// Same remove pattern, matching on m_CustomActionDelegate.
 		/// </summary>
-		public override void remove_CustomAction(ItemEvents_CustomActionEventHandler theHandler)
+		public virtual void remove_CustomAction(ItemEvents_CustomActionEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -664,7 +664,7 @@ namespace Outlook
 		/// <summary>
 		/// Same add pattern, storing the handler in m_OpenDelegate.
 		/// </summary>
-		public override void add_Open(ItemEvents_OpenEventHandler theHandler)
+		public virtual void add_Open(ItemEvents_OpenEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -681,7 +681,7 @@ namespace Outlook
 		/// <summary>
 		/// Same remove pattern, matching on m_OpenDelegate.
 		/// </summary>
-		public override void remove_Open(ItemEvents_OpenEventHandler theHandler)
+		public virtual void remove_Open(ItemEvents_OpenEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -741,7 +741,7 @@ namespace Outlook
 		/// Adds through the ItemEvents_10 connection point with its own sink type and list. One
 		/// handler per sink, one cookie per handler, as on the ItemEvents side.
 		/// </summary>
-		public override void add_BeforeDelete(ItemEvents_10_BeforeDeleteEventHandler theHandler)
+		public virtual void add_BeforeDelete(ItemEvents_10_BeforeDeleteEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -762,7 +762,7 @@ namespace Outlook
 		/// Only the ItemEvents_10 fields are cleared when it empties, and ItemEvents handlers stay
 		/// connected.
 		/// </summary>
-		public override void remove_BeforeDelete(ItemEvents_10_BeforeDeleteEventHandler theHandler)
+		public virtual void remove_BeforeDelete(ItemEvents_10_BeforeDeleteEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -793,7 +793,7 @@ namespace Outlook
 		/// An event with the same name on ItemEvents lives in a different sink list. Adding here
 		/// never affects remove_BeforeAttachmentSave, and the reverse holds too.
 		/// </summary>
-		public override void add_ItemEvents_10_BeforeAttachmentSave(ItemEvents_10_BeforeAttachmentSaveEventHandler theHandler)
+		public virtual void add_ItemEvents_10_BeforeAttachmentSave(ItemEvents_10_BeforeAttachmentSaveEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -811,7 +811,7 @@ namespace Outlook
 		/// Matches only sinks in the ItemEvents_10 list, so a handler added via
 		/// add_BeforeAttachmentSave is not found here.
 		/// </summary>
-		public override void remove_ItemEvents_10_BeforeAttachmentSave(ItemEvents_10_BeforeAttachmentSaveEventHandler theHandler)
+		public virtual void remove_ItemEvents_10_BeforeAttachmentSave(ItemEvents_10_BeforeAttachmentSaveEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -838,7 +838,7 @@ namespace Outlook
 		/// <summary>
 		/// Same ItemEvents_10 add pattern, storing the handler in m_AttachmentReadDelegate.
 		/// </summary>
-		public override void add_ItemEvents_10_AttachmentRead(ItemEvents_10_AttachmentReadEventHandler theHandler)
+		public virtual void add_ItemEvents_10_AttachmentRead(ItemEvents_10_AttachmentReadEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -855,7 +855,7 @@ namespace Outlook
 		/// <summary>
 		/// Same ItemEvents_10 remove pattern, matching on m_AttachmentReadDelegate.
 		/// </summary>
-		public override void remove_ItemEvents_10_AttachmentRead(ItemEvents_10_AttachmentReadEventHandler theHandler)
+		public virtual void remove_ItemEvents_10_AttachmentRead(ItemEvents_10_AttachmentReadEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -882,7 +882,7 @@ namespace Outlook
 		/// <summary>
 		/// Same ItemEvents_10 add pattern, storing the handler in m_AttachmentAddDelegate.
 		/// </summary>
-		public override void add_ItemEvents_10_AttachmentAdd(ItemEvents_10_AttachmentAddEventHandler theHandler)
+		public virtual void add_ItemEvents_10_AttachmentAdd(ItemEvents_10_AttachmentAddEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -899,7 +899,7 @@ namespace Outlook
 		/// <summary>
 		/// Same ItemEvents_10 remove pattern, matching on m_AttachmentAddDelegate.
 		/// </summary>
-		public override void remove_ItemEvents_10_AttachmentAdd(ItemEvents_10_AttachmentAddEventHandler theHandler)
+		public virtual void remove_ItemEvents_10_AttachmentAdd(ItemEvents_10_AttachmentAddEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -926,7 +926,7 @@ namespace Outlook
 		/// <summary>
 		/// Same ItemEvents_10 add pattern, storing the handler in m_BeforeCheckNamesDelegate.
 		/// </summary>
-		public override void add_ItemEvents_10_BeforeCheckNames(ItemEvents_10_BeforeCheckNamesEventHandler theHandler)
+		public virtual void add_ItemEvents_10_BeforeCheckNames(ItemEvents_10_BeforeCheckNamesEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -943,7 +943,7 @@ namespace Outlook
 		/// <summary>
 		/// Same ItemEvents_10 remove pattern, matching on m_BeforeCheckNamesDelegate.
 		/// </summary>
-		public override void remove_ItemEvents_10_BeforeCheckNames(ItemEvents_10_BeforeCheckNamesEventHandler theHandler)
+		public virtual void remove_ItemEvents_10_BeforeCheckNames(ItemEvents_10_BeforeCheckNamesEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -970,7 +970,7 @@ namespace Outlook
 		/// <summary>
 		/// Same ItemEvents_10 add pattern, storing the handler in m_WriteDelegate.
 		/// </summary>
-		public override void add_ItemEvents_10_Write(ItemEvents_10_WriteEventHandler theHandler)
+		public virtual void add_ItemEvents_10_Write(ItemEvents_10_WriteEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -987,7 +987,7 @@ namespace Outlook
 		/// <summary>
 		/// Same ItemEvents_10 remove pattern, matching on m_WriteDelegate.
 		/// </summary>
-		public override void remove_ItemEvents_10_Write(ItemEvents_10_WriteEventHandler theHandler)
+		public virtual void remove_ItemEvents_10_Write(ItemEvents_10_WriteEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -1014,7 +1014,7 @@ namespace Outlook
 		/// <summary>
 		/// Same ItemEvents_10 add pattern, storing the handler in m_SendDelegate.
 		/// </summary>
-		public override void add_ItemEvents_10_Send(ItemEvents_10_SendEventHandler theHandler)
+		public virtual void add_ItemEvents_10_Send(ItemEvents_10_SendEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -1031,7 +1031,7 @@ namespace Outlook
 		/// <summary>
 		/// Same ItemEvents_10 remove pattern, matching on m_SendDelegate.
 		/// </summary>
-		public override void remove_ItemEvents_10_Send(ItemEvents_10_SendEventHandler theHandler)
+		public virtual void remove_ItemEvents_10_Send(ItemEvents_10_SendEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -1058,7 +1058,7 @@ namespace Outlook
 		/// <summary>
 		/// Same ItemEvents_10 add pattern, storing the handler in m_ReplyAllDelegate.
 		/// </summary>
-		public override void add_ItemEvents_10_ReplyAll(ItemEvents_10_ReplyAllEventHandler theHandler)
+		public virtual void add_ItemEvents_10_ReplyAll(ItemEvents_10_ReplyAllEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -1075,7 +1075,7 @@ namespace Outlook
 		/// <summary>
 		/// Same ItemEvents_10 remove pattern, matching on m_ReplyAllDelegate.
 		/// </summary>
-		public override void remove_ItemEvents_10_ReplyAll(ItemEvents_10_ReplyAllEventHandler theHandler)
+		public virtual void remove_ItemEvents_10_ReplyAll(ItemEvents_10_ReplyAllEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -1102,7 +1102,7 @@ namespace Outlook
 		/// <summary>
 		/// Same ItemEvents_10 add pattern, storing the handler in m_ReplyDelegate.
 		/// </summary>
-		public override void add_ItemEvents_10_Reply(ItemEvents_10_ReplyEventHandler theHandler)
+		public virtual void add_ItemEvents_10_Reply(ItemEvents_10_ReplyEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -1119,7 +1119,7 @@ namespace Outlook
 		/// <summary>
 		/// Same ItemEvents_10 remove pattern, matching on m_ReplyDelegate.
 		/// </summary>
-		public override void remove_ItemEvents_10_Reply(ItemEvents_10_ReplyEventHandler theHandler)
+		public virtual void remove_ItemEvents_10_Reply(ItemEvents_10_ReplyEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -1146,7 +1146,7 @@ namespace Outlook
 		/// <summary>
 		/// Same ItemEvents_10 add pattern, storing the handler in m_ReadDelegate.
 		/// </summary>
-		public override void add_ItemEvents_10_Read(ItemEvents_10_ReadEventHandler theHandler)
+		public virtual void add_ItemEvents_10_Read(ItemEvents_10_ReadEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -1163,7 +1163,7 @@ namespace Outlook
 		/// <summary>
 		/// Same ItemEvents_10 remove pattern, matching on m_ReadDelegate.
 		/// </summary>
-		public override void remove_ItemEvents_10_Read(ItemEvents_10_ReadEventHandler theHandler)
+		public virtual void remove_ItemEvents_10_Read(ItemEvents_10_ReadEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -1190,7 +1190,7 @@ namespace Outlook
 		/// <summary>
 		/// Same ItemEvents_10 add pattern, storing the handler in m_PropertyChangeDelegate.
 		/// </summary>
-		public override void add_ItemEvents_10_PropertyChange(ItemEvents_10_PropertyChangeEventHandler theHandler)
+		public virtual void add_ItemEvents_10_PropertyChange(ItemEvents_10_PropertyChangeEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -1207,7 +1207,7 @@ namespace Outlook
 		/// <summary>
 		/// Same ItemEvents_10 remove pattern, matching on m_PropertyChangeDelegate.
 		/// </summary>
-		public override void remove_ItemEvents_10_PropertyChange(ItemEvents_10_PropertyChangeEventHandler theHandler)
+		public virtual void remove_ItemEvents_10_PropertyChange(ItemEvents_10_PropertyChangeEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -1234,7 +1234,7 @@ namespace Outlook
 		/// <summary>
 		/// Same ItemEvents_10 add pattern, storing the handler in m_CloseDelegate.
 		/// </summary>
-		public override void add_ItemEvents_10_Close(ItemEvents_10_CloseEventHandler theHandler)
+		public virtual void add_ItemEvents_10_Close(ItemEvents_10_CloseEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -1251,7 +1251,7 @@ namespace Outlook
 		/// <summary>
 		/// Same ItemEvents_10 remove pattern, matching on m_CloseDelegate.
 		/// </summary>
-		public override void remove_ItemEvents_10_Close(ItemEvents_10_CloseEventHandler theHandler)
+		public virtual void remove_ItemEvents_10_Close(ItemEvents_10_CloseEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -1278,7 +1278,7 @@ namespace Outlook
 		/// <summary>
 		/// Same ItemEvents_10 add pattern, storing the handler in m_ForwardDelegate.
 		/// </summary>
-		public override void add_ItemEvents_10_Forward(ItemEvents_10_ForwardEventHandler theHandler)
+		public virtual void add_ItemEvents_10_Forward(ItemEvents_10_ForwardEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -1295,7 +1295,7 @@ namespace Outlook
 		/// <summary>
 		/// Same ItemEvents_10 remove pattern, matching on m_ForwardDelegate.
 		/// </summary>
-		public override void remove_ItemEvents_10_Forward(ItemEvents_10_ForwardEventHandler theHandler)
+		public virtual void remove_ItemEvents_10_Forward(ItemEvents_10_ForwardEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -1322,7 +1322,7 @@ namespace Outlook
 		/// <summary>
 		/// Same ItemEvents_10 add pattern, storing the handler in m_CustomPropertyChangeDelegate.
 		/// </summary>
-		public override void add_ItemEvents_10_CustomPropertyChange(ItemEvents_10_CustomPropertyChangeEventHandler theHandler)
+		public virtual void add_ItemEvents_10_CustomPropertyChange(ItemEvents_10_CustomPropertyChangeEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -1339,7 +1339,7 @@ namespace Outlook
 		/// <summary>
 		/// Same ItemEvents_10 remove pattern, matching on m_CustomPropertyChangeDelegate.
 		/// </summary>
-		public override void remove_ItemEvents_10_CustomPropertyChange(ItemEvents_10_CustomPropertyChangeEventHandler theHandler)
+		public virtual void remove_ItemEvents_10_CustomPropertyChange(ItemEvents_10_CustomPropertyChangeEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -1366,7 +1366,7 @@ namespace Outlook
 		/// <summary>
 		/// Same ItemEvents_10 add pattern, storing the handler in m_CustomActionDelegate.
 		/// </summary>
-		public override void add_ItemEvents_10_CustomAction(ItemEvents_10_CustomActionEventHandler theHandler)
+		public virtual void add_ItemEvents_10_CustomAction(ItemEvents_10_CustomActionEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -1383,7 +1383,7 @@ namespace Outlook
 		/// <summary>
 		/// Same ItemEvents_10 remove pattern, matching on m_CustomActionDelegate.
 		/// </summary>
-		public override void remove_ItemEvents_10_CustomAction(ItemEvents_10_CustomActionEventHandler theHandler)
+		public virtual void remove_ItemEvents_10_CustomAction(ItemEvents_10_CustomActionEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -1410,7 +1410,7 @@ namespace Outlook
 		/// <summary>
 		/// Same ItemEvents_10 add pattern, storing the handler in m_OpenDelegate.
 		/// </summary>
-		public override void add_ItemEvents_10_Open(ItemEvents_10_OpenEventHandler theHandler)
+		public virtual void add_ItemEvents_10_Open(ItemEvents_10_OpenEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -1427,7 +1427,7 @@ namespace Outlook
 		/// <summary>
 		/// Same ItemEvents_10 remove pattern, matching on m_OpenDelegate.
 		/// </summary>
-		public override void remove_ItemEvents_10_Open(ItemEvents_10_OpenEventHandler theHandler)
+		public virtual void remove_ItemEvents_10_Open(ItemEvents_10_OpenEventHandler theHandler)
 		{
 			lock(this)
 			{
@@ -1483,7 +1483,7 @@ namespace Outlook
 		/// </summary>
 		public virtual void Dispose()
 		{
-			Finalize();
+			typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(this, null);
 			// This must come after Finalize, so the object is only taken off the finalization
 			// queue once that logic has run.
 			GC.SuppressFinalize(this);

@@ -183,6 +183,8 @@ namespace Outlook
     }
     [ComVisible(false)] public interface ApplicationEvents_Event { }
     [ComVisible(false)] public interface ApplicationEvents_10_Event { }
+    [ComVisible(false)] public interface ExplorerEvents_Event { }
+    [ComVisible(false)] public interface ExplorerEvents_10_Event { }
     [ComVisible(false)] public interface ExplorersEvents_Event { }
     [ComVisible(false)] public interface FoldersEvents_Event { }
     [ComVisible(false)] public interface InspectorEvents_Event { }
@@ -254,7 +256,7 @@ namespace Outlook
 
     public enum OlDefaultFolders
     {
-        olFolderInbox
+        olFolderInbox = 6
     }
     public enum OlAttachmentType { }
     public enum OlFolderDisplayMode { }

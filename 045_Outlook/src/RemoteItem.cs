@@ -56,7 +56,7 @@ namespace Outlook
 			m_aItemEventsHelpers = new System.Collections.ArrayList();
 		}
 
-		public override void add_BeforeAttachmentSave(ItemEvents_BeforeAttachmentSaveEventHandler eventHandler)
+		public virtual void add_BeforeAttachmentSave(ItemEvents_BeforeAttachmentSaveEventHandler eventHandler)
 		{
 			// Every add and remove locks on this, across both event interfaces. The lazy binding,
 			// the Advise call and the list update therefore happen as one step with respect to
@@ -92,7 +92,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_BeforeAttachmentSave(ItemEvents_BeforeAttachmentSaveEventHandler eventHandler)
+		public virtual void remove_BeforeAttachmentSave(ItemEvents_BeforeAttachmentSaveEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -132,7 +132,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_AttachmentRead(ItemEvents_AttachmentReadEventHandler eventHandler)
+		public virtual void add_AttachmentRead(ItemEvents_AttachmentReadEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -158,7 +158,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_AttachmentRead(ItemEvents_AttachmentReadEventHandler eventHandler)
+		public virtual void remove_AttachmentRead(ItemEvents_AttachmentReadEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -188,7 +188,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_AttachmentAdd(ItemEvents_AttachmentAddEventHandler eventHandler)
+		public virtual void add_AttachmentAdd(ItemEvents_AttachmentAddEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -212,7 +212,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_AttachmentAdd(ItemEvents_AttachmentAddEventHandler eventHandler)
+		public virtual void remove_AttachmentAdd(ItemEvents_AttachmentAddEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -240,7 +240,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_BeforeCheckNames(ItemEvents_BeforeCheckNamesEventHandler eventHandler)
+		public virtual void add_BeforeCheckNames(ItemEvents_BeforeCheckNamesEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -264,7 +264,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_BeforeCheckNames(ItemEvents_BeforeCheckNamesEventHandler eventHandler)
+		public virtual void remove_BeforeCheckNames(ItemEvents_BeforeCheckNamesEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -292,7 +292,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_Write(ItemEvents_WriteEventHandler eventHandler)
+		public virtual void add_Write(ItemEvents_WriteEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -318,7 +318,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_Write(ItemEvents_WriteEventHandler eventHandler)
+		public virtual void remove_Write(ItemEvents_WriteEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -346,7 +346,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_Send(ItemEvents_SendEventHandler eventHandler)
+		public virtual void add_Send(ItemEvents_SendEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -372,7 +372,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_Send(ItemEvents_SendEventHandler eventHandler)
+		public virtual void remove_Send(ItemEvents_SendEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -400,7 +400,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_ReplyAll(ItemEvents_ReplyAllEventHandler eventHandler)
+		public virtual void add_ReplyAll(ItemEvents_ReplyAllEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -424,7 +424,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ReplyAll(ItemEvents_ReplyAllEventHandler eventHandler)
+		public virtual void remove_ReplyAll(ItemEvents_ReplyAllEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -452,7 +452,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_Reply(ItemEvents_ReplyEventHandler eventHandler)
+		public virtual void add_Reply(ItemEvents_ReplyEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -476,7 +476,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_Reply(ItemEvents_ReplyEventHandler eventHandler)
+		public virtual void remove_Reply(ItemEvents_ReplyEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -504,7 +504,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_Read(ItemEvents_ReadEventHandler eventHandler)
+		public virtual void add_Read(ItemEvents_ReadEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -530,7 +530,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_Read(ItemEvents_ReadEventHandler eventHandler)
+		public virtual void remove_Read(ItemEvents_ReadEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -558,7 +558,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_PropertyChange(ItemEvents_PropertyChangeEventHandler eventHandler)
+		public virtual void add_PropertyChange(ItemEvents_PropertyChangeEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -584,7 +584,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_PropertyChange(ItemEvents_PropertyChangeEventHandler eventHandler)
+		public virtual void remove_PropertyChange(ItemEvents_PropertyChangeEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -612,7 +612,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_Close(ItemEvents_CloseEventHandler eventHandler)
+		public virtual void add_Close(ItemEvents_CloseEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -637,7 +637,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_Close(ItemEvents_CloseEventHandler eventHandler)
+		public virtual void remove_Close(ItemEvents_CloseEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -665,7 +665,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_Forward(ItemEvents_ForwardEventHandler eventHandler)
+		public virtual void add_Forward(ItemEvents_ForwardEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -689,7 +689,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_Forward(ItemEvents_ForwardEventHandler eventHandler)
+		public virtual void remove_Forward(ItemEvents_ForwardEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -717,7 +717,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_CustomPropertyChange(ItemEvents_CustomPropertyChangeEventHandler eventHandler)
+		public virtual void add_CustomPropertyChange(ItemEvents_CustomPropertyChangeEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -741,7 +741,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_CustomPropertyChange(ItemEvents_CustomPropertyChangeEventHandler eventHandler)
+		public virtual void remove_CustomPropertyChange(ItemEvents_CustomPropertyChangeEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -769,7 +769,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_CustomAction(ItemEvents_CustomActionEventHandler eventHandler)
+		public virtual void add_CustomAction(ItemEvents_CustomActionEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -793,7 +793,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_CustomAction(ItemEvents_CustomActionEventHandler eventHandler)
+		public virtual void remove_CustomAction(ItemEvents_CustomActionEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -821,7 +821,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_Open(ItemEvents_OpenEventHandler eventHandler)
+		public virtual void add_Open(ItemEvents_OpenEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -846,7 +846,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_Open(ItemEvents_OpenEventHandler eventHandler)
+		public virtual void remove_Open(ItemEvents_OpenEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -892,7 +892,7 @@ namespace Outlook
 			m_aItemEvents_10Helpers = new System.Collections.ArrayList();
 		}
 
-		public override void add_BeforeDelete(ItemEvents_10_BeforeDeleteEventHandler eventHandler)
+		public virtual void add_BeforeDelete(ItemEvents_10_BeforeDeleteEventHandler eventHandler)
 		{
 			// This uses the same lock as the ItemEvents members, so subscriptions on both
 			// interfaces are serialized against each other.
@@ -924,7 +924,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_BeforeDelete(ItemEvents_10_BeforeDeleteEventHandler eventHandler)
+		public virtual void remove_BeforeDelete(ItemEvents_10_BeforeDeleteEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -965,7 +965,7 @@ namespace Outlook
 		/// This registers BeforeAttachmentSave on the ItemEvents_10 interface. It is a separate
 		/// subscription from add_BeforeAttachmentSave, with its own connection and cookie.
 		/// </summary>
-		public override void add_ItemEvents_10_BeforeAttachmentSave(ItemEvents_10_BeforeAttachmentSaveEventHandler eventHandler)
+		public virtual void add_ItemEvents_10_BeforeAttachmentSave(ItemEvents_10_BeforeAttachmentSaveEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -989,7 +989,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ItemEvents_10_BeforeAttachmentSave(ItemEvents_10_BeforeAttachmentSaveEventHandler eventHandler)
+		public virtual void remove_ItemEvents_10_BeforeAttachmentSave(ItemEvents_10_BeforeAttachmentSaveEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1019,7 +1019,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_ItemEvents_10_AttachmentRead(ItemEvents_10_AttachmentReadEventHandler eventHandler)
+		public virtual void add_ItemEvents_10_AttachmentRead(ItemEvents_10_AttachmentReadEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1043,7 +1043,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ItemEvents_10_AttachmentRead(ItemEvents_10_AttachmentReadEventHandler eventHandler)
+		public virtual void remove_ItemEvents_10_AttachmentRead(ItemEvents_10_AttachmentReadEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1071,7 +1071,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_ItemEvents_10_AttachmentAdd(ItemEvents_10_AttachmentAddEventHandler eventHandler)
+		public virtual void add_ItemEvents_10_AttachmentAdd(ItemEvents_10_AttachmentAddEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1095,7 +1095,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ItemEvents_10_AttachmentAdd(ItemEvents_10_AttachmentAddEventHandler eventHandler)
+		public virtual void remove_ItemEvents_10_AttachmentAdd(ItemEvents_10_AttachmentAddEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1123,7 +1123,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_ItemEvents_10_BeforeCheckNames(ItemEvents_10_BeforeCheckNamesEventHandler eventHandler)
+		public virtual void add_ItemEvents_10_BeforeCheckNames(ItemEvents_10_BeforeCheckNamesEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1147,7 +1147,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ItemEvents_10_BeforeCheckNames(ItemEvents_10_BeforeCheckNamesEventHandler eventHandler)
+		public virtual void remove_ItemEvents_10_BeforeCheckNames(ItemEvents_10_BeforeCheckNamesEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1179,7 +1179,7 @@ namespace Outlook
 		/// Write on ItemEvents_10 is separate from add_Write. Subscribing through both delivers the
 		/// event to two handlers.
 		/// </summary>
-		public override void add_ItemEvents_10_Write(ItemEvents_10_WriteEventHandler eventHandler)
+		public virtual void add_ItemEvents_10_Write(ItemEvents_10_WriteEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1203,7 +1203,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ItemEvents_10_Write(ItemEvents_10_WriteEventHandler eventHandler)
+		public virtual void remove_ItemEvents_10_Write(ItemEvents_10_WriteEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1234,7 +1234,7 @@ namespace Outlook
 		/// <summary>
 		/// Send on ItemEvents_10 follows the same rule: a separate connection from add_Send.
 		/// </summary>
-		public override void add_ItemEvents_10_Send(ItemEvents_10_SendEventHandler eventHandler)
+		public virtual void add_ItemEvents_10_Send(ItemEvents_10_SendEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1258,7 +1258,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ItemEvents_10_Send(ItemEvents_10_SendEventHandler eventHandler)
+		public virtual void remove_ItemEvents_10_Send(ItemEvents_10_SendEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1286,7 +1286,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_ItemEvents_10_ReplyAll(ItemEvents_10_ReplyAllEventHandler eventHandler)
+		public virtual void add_ItemEvents_10_ReplyAll(ItemEvents_10_ReplyAllEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1310,7 +1310,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ItemEvents_10_ReplyAll(ItemEvents_10_ReplyAllEventHandler eventHandler)
+		public virtual void remove_ItemEvents_10_ReplyAll(ItemEvents_10_ReplyAllEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1338,7 +1338,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_ItemEvents_10_Reply(ItemEvents_10_ReplyEventHandler eventHandler)
+		public virtual void add_ItemEvents_10_Reply(ItemEvents_10_ReplyEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1362,7 +1362,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ItemEvents_10_Reply(ItemEvents_10_ReplyEventHandler eventHandler)
+		public virtual void remove_ItemEvents_10_Reply(ItemEvents_10_ReplyEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1393,7 +1393,7 @@ namespace Outlook
 		/// <summary>
 		/// Read on ItemEvents_10 follows the same rule: a separate connection from add_Read.
 		/// </summary>
-		public override void add_ItemEvents_10_Read(ItemEvents_10_ReadEventHandler eventHandler)
+		public virtual void add_ItemEvents_10_Read(ItemEvents_10_ReadEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1417,7 +1417,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ItemEvents_10_Read(ItemEvents_10_ReadEventHandler eventHandler)
+		public virtual void remove_ItemEvents_10_Read(ItemEvents_10_ReadEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1445,7 +1445,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_ItemEvents_10_PropertyChange(ItemEvents_10_PropertyChangeEventHandler eventHandler)
+		public virtual void add_ItemEvents_10_PropertyChange(ItemEvents_10_PropertyChangeEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1469,7 +1469,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ItemEvents_10_PropertyChange(ItemEvents_10_PropertyChangeEventHandler eventHandler)
+		public virtual void remove_ItemEvents_10_PropertyChange(ItemEvents_10_PropertyChangeEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1500,7 +1500,7 @@ namespace Outlook
 		/// <summary>
 		/// Close on ItemEvents_10 follows the same rule: a separate connection from add_Close.
 		/// </summary>
-		public override void add_ItemEvents_10_Close(ItemEvents_10_CloseEventHandler eventHandler)
+		public virtual void add_ItemEvents_10_Close(ItemEvents_10_CloseEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1524,7 +1524,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ItemEvents_10_Close(ItemEvents_10_CloseEventHandler eventHandler)
+		public virtual void remove_ItemEvents_10_Close(ItemEvents_10_CloseEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1552,7 +1552,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_ItemEvents_10_Forward(ItemEvents_10_ForwardEventHandler eventHandler)
+		public virtual void add_ItemEvents_10_Forward(ItemEvents_10_ForwardEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1576,7 +1576,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ItemEvents_10_Forward(ItemEvents_10_ForwardEventHandler eventHandler)
+		public virtual void remove_ItemEvents_10_Forward(ItemEvents_10_ForwardEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1604,7 +1604,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_ItemEvents_10_CustomPropertyChange(ItemEvents_10_CustomPropertyChangeEventHandler eventHandler)
+		public virtual void add_ItemEvents_10_CustomPropertyChange(ItemEvents_10_CustomPropertyChangeEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1628,7 +1628,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ItemEvents_10_CustomPropertyChange(ItemEvents_10_CustomPropertyChangeEventHandler eventHandler)
+		public virtual void remove_ItemEvents_10_CustomPropertyChange(ItemEvents_10_CustomPropertyChangeEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1656,7 +1656,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_ItemEvents_10_CustomAction(ItemEvents_10_CustomActionEventHandler eventHandler)
+		public virtual void add_ItemEvents_10_CustomAction(ItemEvents_10_CustomActionEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1680,7 +1680,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ItemEvents_10_CustomAction(ItemEvents_10_CustomActionEventHandler eventHandler)
+		public virtual void remove_ItemEvents_10_CustomAction(ItemEvents_10_CustomActionEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1711,7 +1711,7 @@ namespace Outlook
 		/// <summary>
 		/// Open on ItemEvents_10 follows the same rule: a separate connection from add_Open.
 		/// </summary>
-		public override void add_ItemEvents_10_Open(ItemEvents_10_OpenEventHandler eventHandler)
+		public virtual void add_ItemEvents_10_Open(ItemEvents_10_OpenEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1739,7 +1739,7 @@ namespace Outlook
 		/// This is removed the same way as the other ItemEvents_10 members: the first matching Open
 		/// helper is unadvised, and the point is dropped when it was the last one.
 		/// </summary>
-		public override void remove_ItemEvents_10_Open(ItemEvents_10_OpenEventHandler eventHandler)
+		public virtual void remove_ItemEvents_10_Open(ItemEvents_10_OpenEventHandler eventHandler)
 		{
 			System.Threading.Monitor.Enter(this);
 			try
@@ -1781,7 +1781,7 @@ namespace Outlook
 		/// </summary>
 		public virtual void Dispose()
 		{
-			Finalize();
+			typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(this, null);
 			System.GC.SuppressFinalize(this);
 		}
 	}

@@ -47,7 +47,7 @@ namespace Outlook
         /// All ItemEvents events share one connection point and one helper list. Each add advises a
         /// new sink, and each remove unadvises only the sink that holds the matching delegate.
         /// </summary>
-        public override event Outlook.ItemEvents_BeforeAttachmentSaveEventHandler BeforeAttachmentSave
+        public virtual event Outlook.ItemEvents_BeforeAttachmentSaveEventHandler BeforeAttachmentSave
         {
             add
             {
@@ -151,7 +151,7 @@ namespace Outlook
         /// Shares the ItemEvents connection point and helper list with BeforeAttachmentSave and the
         /// other ItemEvents events, under the same lock.
         /// </summary>
-        public override event Outlook.ItemEvents_AttachmentReadEventHandler AttachmentRead
+        public virtual event Outlook.ItemEvents_AttachmentReadEventHandler AttachmentRead
         {
             add
             {
@@ -218,7 +218,7 @@ namespace Outlook
         /// Same per-handler sink scheme as the other ItemEvents events. An AttachmentAdd handler is
         /// advised separately from every other handler.
         /// </summary>
-        public override event Outlook.ItemEvents_AttachmentAddEventHandler AttachmentAdd
+        public virtual event Outlook.ItemEvents_AttachmentAddEventHandler AttachmentAdd
         {
             add
             {
@@ -283,7 +283,7 @@ namespace Outlook
         /// <summary>
         /// BeforeCheckNames handlers live in the same shared ItemEvents list as the rest.
         /// </summary>
-        public override event Outlook.ItemEvents_BeforeCheckNamesEventHandler BeforeCheckNames
+        public virtual event Outlook.ItemEvents_BeforeCheckNamesEventHandler BeforeCheckNames
         {
             add
             {
@@ -348,7 +348,7 @@ namespace Outlook
         /// Write handlers use the shared ItemEvents connection point. The first add of any
         /// ItemEvents event is the one that finds it.
         /// </summary>
-        public override event Outlook.ItemEvents_WriteEventHandler Write
+        public virtual event Outlook.ItemEvents_WriteEventHandler Write
         {
             add
             {
@@ -414,7 +414,7 @@ namespace Outlook
         /// Send handlers each get their own connection under the shared ItemEvents connection
         /// point.
         /// </summary>
-        public override event Outlook.ItemEvents_SendEventHandler Send
+        public virtual event Outlook.ItemEvents_SendEventHandler Send
         {
             add
             {
@@ -480,7 +480,7 @@ namespace Outlook
         /// ReplyAll uses its own delegate field, so a handler on Reply is never matched when
         /// removing from ReplyAll.
         /// </summary>
-        public override event Outlook.ItemEvents_ReplyAllEventHandler ReplyAll
+        public virtual event Outlook.ItemEvents_ReplyAllEventHandler ReplyAll
         {
             add
             {
@@ -546,7 +546,7 @@ namespace Outlook
         /// Reply handlers are kept apart from ReplyAll handlers by the delegate field each helper
         /// fills.
         /// </summary>
-        public override event Outlook.ItemEvents_ReplyEventHandler Reply
+        public virtual event Outlook.ItemEvents_ReplyEventHandler Reply
         {
             add
             {
@@ -611,7 +611,7 @@ namespace Outlook
         /// <summary>
         /// Read handlers share the ItemEvents list and lock with the other events.
         /// </summary>
-        public override event Outlook.ItemEvents_ReadEventHandler Read
+        public virtual event Outlook.ItemEvents_ReadEventHandler Read
         {
             add
             {
@@ -677,7 +677,7 @@ namespace Outlook
         /// PropertyChange is separate from CustomPropertyChange. Each fills its own field on its
         /// own helper.
         /// </summary>
-        public override event Outlook.ItemEvents_PropertyChangeEventHandler PropertyChange
+        public virtual event Outlook.ItemEvents_PropertyChangeEventHandler PropertyChange
         {
             add
             {
@@ -743,7 +743,7 @@ namespace Outlook
         /// Close handlers follow the same scheme. Removing the last ItemEvents handler of any kind
         /// releases the connection point.
         /// </summary>
-        public override event Outlook.ItemEvents_CloseEventHandler Close
+        public virtual new event Outlook.ItemEvents_CloseEventHandler Close
         {
             add
             {
@@ -808,7 +808,7 @@ namespace Outlook
         /// <summary>
         /// Forward handlers share the ItemEvents connection point with the events above.
         /// </summary>
-        public override event Outlook.ItemEvents_ForwardEventHandler Forward
+        public virtual event Outlook.ItemEvents_ForwardEventHandler Forward
         {
             add
             {
@@ -873,7 +873,7 @@ namespace Outlook
         /// <summary>
         /// CustomPropertyChange has its own delegate field, separate from PropertyChange.
         /// </summary>
-        public override event Outlook.ItemEvents_CustomPropertyChangeEventHandler CustomPropertyChange
+        public virtual event Outlook.ItemEvents_CustomPropertyChangeEventHandler CustomPropertyChange
         {
             add
             {
@@ -938,7 +938,7 @@ namespace Outlook
         /// <summary>
         /// CustomAction handlers are advised one sink at a time, like every other ItemEvents event.
         /// </summary>
-        public override event Outlook.ItemEvents_CustomActionEventHandler CustomAction
+        public virtual event Outlook.ItemEvents_CustomActionEventHandler CustomAction
         {
             add
             {
@@ -1004,7 +1004,7 @@ namespace Outlook
         /// Open is the last ItemEvents event here. It follows the same add and remove rules as the
         /// events above it.
         /// </summary>
-        public override event Outlook.ItemEvents_OpenEventHandler Open
+        public virtual event Outlook.ItemEvents_OpenEventHandler Open
         {
             add
             {
@@ -1101,7 +1101,7 @@ namespace Outlook
         /// ItemEvents_10 events use the same per-handler sink scheme with their own list and
         /// connection point, and they take the same lock on this as the ItemEvents events.
         /// </summary>
-        public override event Outlook.ItemEvents_10_BeforeDeleteEventHandler BeforeDelete
+        public virtual event Outlook.ItemEvents_10_BeforeDeleteEventHandler BeforeDelete
         {
             add
             {
@@ -1174,7 +1174,7 @@ namespace Outlook
         /// is advised twice, once on each interface, and each must be removed through the event it
         /// was added to.
         /// </summary>
-        public override event Outlook.ItemEvents_10_BeforeAttachmentSaveEventHandler ItemEvents_10_BeforeAttachmentSave
+        public virtual event Outlook.ItemEvents_10_BeforeAttachmentSaveEventHandler ItemEvents_10_BeforeAttachmentSave
         {
             add
             {
@@ -1239,7 +1239,7 @@ namespace Outlook
         /// Separate from AttachmentRead on the ItemEvents interface. Each keeps its own connection
         /// for the same handler.
         /// </summary>
-        public override event Outlook.ItemEvents_10_AttachmentReadEventHandler ItemEvents_10_AttachmentRead
+        public virtual event Outlook.ItemEvents_10_AttachmentReadEventHandler ItemEvents_10_AttachmentRead
         {
             add
             {
@@ -1303,7 +1303,7 @@ namespace Outlook
         /// Separate from AttachmentAdd on the ItemEvents interface, with its own list entry and
         /// cookie.
         /// </summary>
-        public override event Outlook.ItemEvents_10_AttachmentAddEventHandler ItemEvents_10_AttachmentAdd
+        public virtual event Outlook.ItemEvents_10_AttachmentAddEventHandler ItemEvents_10_AttachmentAdd
         {
             add
             {
@@ -1367,7 +1367,7 @@ namespace Outlook
         /// Separate from BeforeCheckNames above. Removing through one event never touches helpers
         /// added through the other.
         /// </summary>
-        public override event Outlook.ItemEvents_10_BeforeCheckNamesEventHandler ItemEvents_10_BeforeCheckNames
+        public virtual event Outlook.ItemEvents_10_BeforeCheckNamesEventHandler ItemEvents_10_BeforeCheckNames
         {
             add
             {
@@ -1430,7 +1430,7 @@ namespace Outlook
         /// <summary>
         /// Separate from Write on the ItemEvents interface, with its own connection point.
         /// </summary>
-        public override event Outlook.ItemEvents_10_WriteEventHandler ItemEvents_10_Write
+        public virtual event Outlook.ItemEvents_10_WriteEventHandler ItemEvents_10_Write
         {
             add
             {
@@ -1493,7 +1493,7 @@ namespace Outlook
         /// <summary>
         /// Separate from Send above. Each registration here adds one ItemEvents_10 connection.
         /// </summary>
-        public override event Outlook.ItemEvents_10_SendEventHandler ItemEvents_10_Send
+        public virtual event Outlook.ItemEvents_10_SendEventHandler ItemEvents_10_Send
         {
             add
             {
@@ -1556,7 +1556,7 @@ namespace Outlook
         /// <summary>
         /// Separate from ReplyAll on the ItemEvents interface.
         /// </summary>
-        public override event Outlook.ItemEvents_10_ReplyAllEventHandler ItemEvents_10_ReplyAll
+        public virtual event Outlook.ItemEvents_10_ReplyAllEventHandler ItemEvents_10_ReplyAll
         {
             add
             {
@@ -1619,7 +1619,7 @@ namespace Outlook
         /// <summary>
         /// Separate from Reply on the ItemEvents interface.
         /// </summary>
-        public override event Outlook.ItemEvents_10_ReplyEventHandler ItemEvents_10_Reply
+        public virtual event Outlook.ItemEvents_10_ReplyEventHandler ItemEvents_10_Reply
         {
             add
             {
@@ -1682,7 +1682,7 @@ namespace Outlook
         /// <summary>
         /// Separate from Read above, with its own list entry and cookie.
         /// </summary>
-        public override event Outlook.ItemEvents_10_ReadEventHandler ItemEvents_10_Read
+        public virtual event Outlook.ItemEvents_10_ReadEventHandler ItemEvents_10_Read
         {
             add
             {
@@ -1745,7 +1745,7 @@ namespace Outlook
         /// <summary>
         /// Separate from PropertyChange on the ItemEvents interface.
         /// </summary>
-        public override event Outlook.ItemEvents_10_PropertyChangeEventHandler ItemEvents_10_PropertyChange
+        public virtual event Outlook.ItemEvents_10_PropertyChangeEventHandler ItemEvents_10_PropertyChange
         {
             add
             {
@@ -1808,7 +1808,7 @@ namespace Outlook
         /// <summary>
         /// Separate from Close on the ItemEvents interface.
         /// </summary>
-        public override event Outlook.ItemEvents_10_CloseEventHandler ItemEvents_10_Close
+        public virtual event Outlook.ItemEvents_10_CloseEventHandler ItemEvents_10_Close
         {
             add
             {
@@ -1871,7 +1871,7 @@ namespace Outlook
         /// <summary>
         /// Separate from Forward on the ItemEvents interface.
         /// </summary>
-        public override event Outlook.ItemEvents_10_ForwardEventHandler ItemEvents_10_Forward
+        public virtual event Outlook.ItemEvents_10_ForwardEventHandler ItemEvents_10_Forward
         {
             add
             {
@@ -1934,7 +1934,7 @@ namespace Outlook
         /// <summary>
         /// Separate from CustomPropertyChange on the ItemEvents interface.
         /// </summary>
-        public override event Outlook.ItemEvents_10_CustomPropertyChangeEventHandler ItemEvents_10_CustomPropertyChange
+        public virtual event Outlook.ItemEvents_10_CustomPropertyChangeEventHandler ItemEvents_10_CustomPropertyChange
         {
             add
             {
@@ -1997,7 +1997,7 @@ namespace Outlook
         /// <summary>
         /// Separate from CustomAction on the ItemEvents interface.
         /// </summary>
-        public override event Outlook.ItemEvents_10_CustomActionEventHandler ItemEvents_10_CustomAction
+        public virtual event Outlook.ItemEvents_10_CustomActionEventHandler ItemEvents_10_CustomAction
         {
             add
             {
@@ -2061,7 +2061,7 @@ namespace Outlook
         /// Separate from Open on the ItemEvents interface. This is the last ItemEvents_10 event,
         /// and it follows the same rules as the others.
         /// </summary>
-        public override event Outlook.ItemEvents_10_OpenEventHandler ItemEvents_10_Open
+        public virtual event Outlook.ItemEvents_10_OpenEventHandler ItemEvents_10_Open
         {
             add
             {

@@ -67,7 +67,7 @@ namespace Outlook
 		/// Each add opens its own advisory, even for a delegate that is already subscribed. Two
 		/// adds of one handler mean the handler is called twice per event and needs two removes.
 		/// </summary>
-		public override event ItemEvents_BeforeAttachmentSaveEventHandler BeforeAttachmentSave
+		public virtual event ItemEvents_BeforeAttachmentSaveEventHandler BeforeAttachmentSave
 		{
 			add
 			{
@@ -133,7 +133,7 @@ namespace Outlook
 		/// <summary>
 		/// Same pattern as BeforeAttachmentSave, matched on m_AttachmentReadDelegate.
 		/// </summary>
-		public override event ItemEvents_AttachmentReadEventHandler AttachmentRead
+		public virtual event ItemEvents_AttachmentReadEventHandler AttachmentRead
 		{
 			add
 			{
@@ -178,7 +178,7 @@ namespace Outlook
 		/// <summary>
 		/// Same pattern, matched on m_AttachmentAddDelegate.
 		/// </summary>
-		public override event ItemEvents_AttachmentAddEventHandler AttachmentAdd
+		public virtual event ItemEvents_AttachmentAddEventHandler AttachmentAdd
 		{
 			add
 			{
@@ -223,7 +223,7 @@ namespace Outlook
 		/// <summary>
 		/// Same pattern, matched on m_BeforeCheckNamesDelegate.
 		/// </summary>
-		public override event ItemEvents_BeforeCheckNamesEventHandler BeforeCheckNames
+		public virtual event ItemEvents_BeforeCheckNamesEventHandler BeforeCheckNames
 		{
 			add
 			{
@@ -268,7 +268,7 @@ namespace Outlook
 		/// <summary>
 		/// Same pattern, matched on m_WriteDelegate.
 		/// </summary>
-		public override event ItemEvents_WriteEventHandler Write
+		public virtual event ItemEvents_WriteEventHandler Write
 		{
 			add
 			{
@@ -313,7 +313,7 @@ namespace Outlook
 		/// <summary>
 		/// Same pattern, matched on m_SendDelegate.
 		/// </summary>
-		public override event ItemEvents_SendEventHandler Send
+		public virtual new event ItemEvents_SendEventHandler Send
 		{
 			add
 			{
@@ -358,7 +358,7 @@ namespace Outlook
 		/// <summary>
 		/// Same pattern, matched on m_ReplyAllDelegate.
 		/// </summary>
-		public override event ItemEvents_ReplyAllEventHandler ReplyAll
+		public virtual event ItemEvents_ReplyAllEventHandler ReplyAll
 		{
 			add
 			{
@@ -403,7 +403,7 @@ namespace Outlook
 		/// <summary>
 		/// Same pattern, matched on m_ReplyDelegate.
 		/// </summary>
-		public override event ItemEvents_ReplyEventHandler Reply
+		public virtual event ItemEvents_ReplyEventHandler Reply
 		{
 			add
 			{
@@ -448,7 +448,7 @@ namespace Outlook
 		/// <summary>
 		/// Same pattern, matched on m_ReadDelegate.
 		/// </summary>
-		public override event ItemEvents_ReadEventHandler Read
+		public virtual event ItemEvents_ReadEventHandler Read
 		{
 			add
 			{
@@ -493,7 +493,7 @@ namespace Outlook
 		/// <summary>
 		/// Same pattern, matched on m_PropertyChangeDelegate.
 		/// </summary>
-		public override event ItemEvents_PropertyChangeEventHandler PropertyChange
+		public virtual event ItemEvents_PropertyChangeEventHandler PropertyChange
 		{
 			add
 			{
@@ -538,7 +538,7 @@ namespace Outlook
 		/// <summary>
 		/// Same pattern, matched on m_CloseDelegate.
 		/// </summary>
-		public override event ItemEvents_CloseEventHandler Close
+		public virtual new event ItemEvents_CloseEventHandler Close
 		{
 			add
 			{
@@ -583,7 +583,7 @@ namespace Outlook
 		/// <summary>
 		/// Same pattern, matched on m_ForwardDelegate.
 		/// </summary>
-		public override event ItemEvents_ForwardEventHandler Forward
+		public virtual event ItemEvents_ForwardEventHandler Forward
 		{
 			add
 			{
@@ -628,7 +628,7 @@ namespace Outlook
 		/// <summary>
 		/// Same pattern, matched on m_CustomPropertyChangeDelegate.
 		/// </summary>
-		public override event ItemEvents_CustomPropertyChangeEventHandler CustomPropertyChange
+		public virtual event ItemEvents_CustomPropertyChangeEventHandler CustomPropertyChange
 		{
 			add
 			{
@@ -673,7 +673,7 @@ namespace Outlook
 		/// <summary>
 		/// Same pattern, matched on m_CustomActionDelegate.
 		/// </summary>
-		public override event ItemEvents_CustomActionEventHandler CustomAction
+		public virtual event ItemEvents_CustomActionEventHandler CustomAction
 		{
 			add
 			{
@@ -718,7 +718,7 @@ namespace Outlook
 		/// <summary>
 		/// Same pattern, matched on m_OpenDelegate.
 		/// </summary>
-		public override event ItemEvents_OpenEventHandler Open
+		public virtual event ItemEvents_OpenEventHandler Open
 		{
 			add
 			{
@@ -788,7 +788,7 @@ namespace Outlook
 		/// In this class BeforeDelete exists only on the second source. Its subscriptions always go
 		/// through m_ItemEvents_10CP and m_aItemEvents_10Helpers.
 		/// </summary>
-		public override event ItemEvents_10_BeforeDeleteEventHandler BeforeDelete
+		public virtual event ItemEvents_10_BeforeDeleteEventHandler BeforeDelete
 		{
 			add
 			{
@@ -842,7 +842,7 @@ namespace Outlook
 		/// first source. A handler on BeforeAttachmentSave and one on this event use two different
 		/// connection points and are removed separately.
 		/// </summary>
-		public override event ItemEvents_10_BeforeAttachmentSaveEventHandler ItemEvents_10_BeforeAttachmentSave
+		public virtual event ItemEvents_10_BeforeAttachmentSaveEventHandler ItemEvents_10_BeforeAttachmentSave
 		{
 			add
 			{
@@ -888,7 +888,7 @@ namespace Outlook
 		/// Second-source counterpart of AttachmentRead, matched on m_AttachmentReadDelegate of the
 		/// _10 helper.
 		/// </summary>
-		public override event ItemEvents_10_AttachmentReadEventHandler ItemEvents_10_AttachmentRead
+		public virtual event ItemEvents_10_AttachmentReadEventHandler ItemEvents_10_AttachmentRead
 		{
 			add
 			{
@@ -933,7 +933,7 @@ namespace Outlook
 		/// <summary>
 		/// Second-source counterpart of AttachmentAdd.
 		/// </summary>
-		public override event ItemEvents_10_AttachmentAddEventHandler ItemEvents_10_AttachmentAdd
+		public virtual event ItemEvents_10_AttachmentAddEventHandler ItemEvents_10_AttachmentAdd
 		{
 			add
 			{
@@ -978,7 +978,7 @@ namespace Outlook
 		/// <summary>
 		/// Second-source counterpart of BeforeCheckNames.
 		/// </summary>
-		public override event ItemEvents_10_BeforeCheckNamesEventHandler ItemEvents_10_BeforeCheckNames
+		public virtual event ItemEvents_10_BeforeCheckNamesEventHandler ItemEvents_10_BeforeCheckNames
 		{
 			add
 			{
@@ -1024,7 +1024,7 @@ namespace Outlook
 		/// Second-source counterpart of Write. Removing a handler from Write does not affect this
 		/// event.
 		/// </summary>
-		public override event ItemEvents_10_WriteEventHandler ItemEvents_10_Write
+		public virtual event ItemEvents_10_WriteEventHandler ItemEvents_10_Write
 		{
 			add
 			{
@@ -1069,7 +1069,7 @@ namespace Outlook
 		/// <summary>
 		/// Second-source counterpart of Send.
 		/// </summary>
-		public override event ItemEvents_10_SendEventHandler ItemEvents_10_Send
+		public virtual event ItemEvents_10_SendEventHandler ItemEvents_10_Send
 		{
 			add
 			{
@@ -1114,7 +1114,7 @@ namespace Outlook
 		/// <summary>
 		/// Second-source counterpart of ReplyAll.
 		/// </summary>
-		public override event ItemEvents_10_ReplyAllEventHandler ItemEvents_10_ReplyAll
+		public virtual event ItemEvents_10_ReplyAllEventHandler ItemEvents_10_ReplyAll
 		{
 			add
 			{
@@ -1159,7 +1159,7 @@ namespace Outlook
 		/// <summary>
 		/// Second-source counterpart of Reply.
 		/// </summary>
-		public override event ItemEvents_10_ReplyEventHandler ItemEvents_10_Reply
+		public virtual event ItemEvents_10_ReplyEventHandler ItemEvents_10_Reply
 		{
 			add
 			{
@@ -1204,7 +1204,7 @@ namespace Outlook
 		/// <summary>
 		/// Second-source counterpart of Read.
 		/// </summary>
-		public override event ItemEvents_10_ReadEventHandler ItemEvents_10_Read
+		public virtual event ItemEvents_10_ReadEventHandler ItemEvents_10_Read
 		{
 			add
 			{
@@ -1249,7 +1249,7 @@ namespace Outlook
 		/// <summary>
 		/// Second-source counterpart of PropertyChange.
 		/// </summary>
-		public override event ItemEvents_10_PropertyChangeEventHandler ItemEvents_10_PropertyChange
+		public virtual event ItemEvents_10_PropertyChangeEventHandler ItemEvents_10_PropertyChange
 		{
 			add
 			{
@@ -1294,7 +1294,7 @@ namespace Outlook
 		/// <summary>
 		/// Second-source counterpart of Close.
 		/// </summary>
-		public override event ItemEvents_10_CloseEventHandler ItemEvents_10_Close
+		public virtual event ItemEvents_10_CloseEventHandler ItemEvents_10_Close
 		{
 			add
 			{
@@ -1339,7 +1339,7 @@ namespace Outlook
 		/// <summary>
 		/// Second-source counterpart of Forward.
 		/// </summary>
-		public override event ItemEvents_10_ForwardEventHandler ItemEvents_10_Forward
+		public virtual event ItemEvents_10_ForwardEventHandler ItemEvents_10_Forward
 		{
 			add
 			{
@@ -1384,7 +1384,7 @@ namespace Outlook
 		/// <summary>
 		/// Second-source counterpart of CustomPropertyChange.
 		/// </summary>
-		public override event ItemEvents_10_CustomPropertyChangeEventHandler ItemEvents_10_CustomPropertyChange
+		public virtual event ItemEvents_10_CustomPropertyChangeEventHandler ItemEvents_10_CustomPropertyChange
 		{
 			add
 			{
@@ -1429,7 +1429,7 @@ namespace Outlook
 		/// <summary>
 		/// Second-source counterpart of CustomAction.
 		/// </summary>
-		public override event ItemEvents_10_CustomActionEventHandler ItemEvents_10_CustomAction
+		public virtual event ItemEvents_10_CustomActionEventHandler ItemEvents_10_CustomAction
 		{
 			add
 			{
@@ -1474,7 +1474,7 @@ namespace Outlook
 		/// <summary>
 		/// Second-source counterpart of Open.
 		/// </summary>
-		public override event ItemEvents_10_OpenEventHandler ItemEvents_10_Open
+		public virtual event ItemEvents_10_OpenEventHandler ItemEvents_10_Open
 		{
 			add
 			{

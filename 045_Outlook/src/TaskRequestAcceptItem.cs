@@ -52,7 +52,7 @@ namespace Outlook
         /// two removes to detach both. A null value is still advised and stored, but a remove can
         /// never match it afterwards.
         /// </summary>
-        public override void add_BeforeAttachmentSave(Outlook.ItemEvents_BeforeAttachmentSaveEventHandler value)
+        public virtual void add_BeforeAttachmentSave(Outlook.ItemEvents_BeforeAttachmentSaveEventHandler value)
         {
             // Every accessor of both event families locks on this same object. Adds, removes and
             // the lazy init therefore never interleave. The finally block releases the lock even
@@ -87,7 +87,7 @@ namespace Outlook
         /// Removes at most one sink, the earliest one added with an equal handler. If nothing
         /// matches, including when value is null, the method returns without any change.
         /// </summary>
-        public override void remove_BeforeAttachmentSave(Outlook.ItemEvents_BeforeAttachmentSaveEventHandler value)
+        public virtual void remove_BeforeAttachmentSave(Outlook.ItemEvents_BeforeAttachmentSaveEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -138,7 +138,7 @@ namespace Outlook
         /// m_AttachmentReadDelegate. The sink shares the ItemEvents list and connection point with
         /// every other ItemEvents handler.
         /// </summary>
-        public override void add_AttachmentRead(Outlook.ItemEvents_AttachmentReadEventHandler value)
+        public virtual void add_AttachmentRead(Outlook.ItemEvents_AttachmentReadEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -162,7 +162,7 @@ namespace Outlook
         /// Detaches only a sink whose m_AttachmentReadDelegate equals value. Sinks holding other
         /// ItemEvents handlers are skipped.
         /// </summary>
-        public override void remove_AttachmentRead(Outlook.ItemEvents_AttachmentReadEventHandler value)
+        public virtual void remove_AttachmentRead(Outlook.ItemEvents_AttachmentReadEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -194,7 +194,7 @@ namespace Outlook
         /// Same steps as add_BeforeAttachmentSave, with the handler kept in
         /// m_AttachmentAddDelegate. A repeated add makes a separate sink.
         /// </summary>
-        public override void add_AttachmentAdd(Outlook.ItemEvents_AttachmentAddEventHandler value)
+        public virtual void add_AttachmentAdd(Outlook.ItemEvents_AttachmentAddEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -218,7 +218,7 @@ namespace Outlook
         /// Detaches the first sink whose m_AttachmentAddDelegate equals value and disconnects the
         /// connection point if that sink was the last one.
         /// </summary>
-        public override void remove_AttachmentAdd(Outlook.ItemEvents_AttachmentAddEventHandler value)
+        public virtual void remove_AttachmentAdd(Outlook.ItemEvents_AttachmentAddEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -250,7 +250,7 @@ namespace Outlook
         /// Same steps as add_BeforeAttachmentSave, with the handler kept in
         /// m_BeforeCheckNamesDelegate.
         /// </summary>
-        public override void add_BeforeCheckNames(Outlook.ItemEvents_BeforeCheckNamesEventHandler value)
+        public virtual void add_BeforeCheckNames(Outlook.ItemEvents_BeforeCheckNamesEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -274,7 +274,7 @@ namespace Outlook
         /// Detaches the first matching m_BeforeCheckNamesDelegate sink. With no match, nothing
         /// changes.
         /// </summary>
-        public override void remove_BeforeCheckNames(Outlook.ItemEvents_BeforeCheckNamesEventHandler value)
+        public virtual void remove_BeforeCheckNames(Outlook.ItemEvents_BeforeCheckNamesEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -305,7 +305,7 @@ namespace Outlook
         /// <summary>
         /// Same steps as add_BeforeAttachmentSave, with the handler kept in m_WriteDelegate.
         /// </summary>
-        public override void add_Write(Outlook.ItemEvents_WriteEventHandler value)
+        public virtual void add_Write(Outlook.ItemEvents_WriteEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -329,7 +329,7 @@ namespace Outlook
         /// Detaches the first matching m_WriteDelegate sink. Removing the only remaining ItemEvents
         /// sink also clears the connection point.
         /// </summary>
-        public override void remove_Write(Outlook.ItemEvents_WriteEventHandler value)
+        public virtual void remove_Write(Outlook.ItemEvents_WriteEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -360,7 +360,7 @@ namespace Outlook
         /// <summary>
         /// Same steps as add_BeforeAttachmentSave, with the handler kept in m_SendDelegate.
         /// </summary>
-        public override void add_Send(Outlook.ItemEvents_SendEventHandler value)
+        public virtual void add_Send(Outlook.ItemEvents_SendEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -384,7 +384,7 @@ namespace Outlook
         /// Detaches the first matching m_SendDelegate sink. Later sinks with the same handler stay
         /// advised.
         /// </summary>
-        public override void remove_Send(Outlook.ItemEvents_SendEventHandler value)
+        public virtual void remove_Send(Outlook.ItemEvents_SendEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -415,7 +415,7 @@ namespace Outlook
         /// <summary>
         /// Same steps as add_BeforeAttachmentSave, with the handler kept in m_ReplyAllDelegate.
         /// </summary>
-        public override void add_ReplyAll(Outlook.ItemEvents_ReplyAllEventHandler value)
+        public virtual void add_ReplyAll(Outlook.ItemEvents_ReplyAllEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -439,7 +439,7 @@ namespace Outlook
         /// Detaches the first matching m_ReplyAllDelegate sink. A Reply handler is never matched
         /// here, since the field checked is m_ReplyAllDelegate only.
         /// </summary>
-        public override void remove_ReplyAll(Outlook.ItemEvents_ReplyAllEventHandler value)
+        public virtual void remove_ReplyAll(Outlook.ItemEvents_ReplyAllEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -470,7 +470,7 @@ namespace Outlook
         /// <summary>
         /// Same steps as add_BeforeAttachmentSave, with the handler kept in m_ReplyDelegate.
         /// </summary>
-        public override void add_Reply(Outlook.ItemEvents_ReplyEventHandler value)
+        public virtual void add_Reply(Outlook.ItemEvents_ReplyEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -493,7 +493,7 @@ namespace Outlook
         /// <summary>
         /// Detaches the first matching m_ReplyDelegate sink.
         /// </summary>
-        public override void remove_Reply(Outlook.ItemEvents_ReplyEventHandler value)
+        public virtual void remove_Reply(Outlook.ItemEvents_ReplyEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -524,7 +524,7 @@ namespace Outlook
         /// <summary>
         /// Same steps as add_BeforeAttachmentSave, with the handler kept in m_ReadDelegate.
         /// </summary>
-        public override void add_Read(Outlook.ItemEvents_ReadEventHandler value)
+        public virtual void add_Read(Outlook.ItemEvents_ReadEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -548,7 +548,7 @@ namespace Outlook
         /// Detaches the first matching m_ReadDelegate sink. An AttachmentRead handler is kept in a
         /// different field and is never matched here.
         /// </summary>
-        public override void remove_Read(Outlook.ItemEvents_ReadEventHandler value)
+        public virtual void remove_Read(Outlook.ItemEvents_ReadEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -580,7 +580,7 @@ namespace Outlook
         /// Same steps as add_BeforeAttachmentSave, with the handler kept in
         /// m_PropertyChangeDelegate.
         /// </summary>
-        public override void add_PropertyChange(Outlook.ItemEvents_PropertyChangeEventHandler value)
+        public virtual void add_PropertyChange(Outlook.ItemEvents_PropertyChangeEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -604,7 +604,7 @@ namespace Outlook
         /// Detaches the first matching m_PropertyChangeDelegate sink. CustomPropertyChange sinks
         /// are checked by their own field and are not touched.
         /// </summary>
-        public override void remove_PropertyChange(Outlook.ItemEvents_PropertyChangeEventHandler value)
+        public virtual void remove_PropertyChange(Outlook.ItemEvents_PropertyChangeEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -635,7 +635,7 @@ namespace Outlook
         /// <summary>
         /// Same steps as add_BeforeAttachmentSave, with the handler kept in m_CloseDelegate.
         /// </summary>
-        public override void add_Close(Outlook.ItemEvents_CloseEventHandler value)
+        public virtual void add_Close(Outlook.ItemEvents_CloseEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -658,7 +658,7 @@ namespace Outlook
         /// <summary>
         /// Detaches the first matching m_CloseDelegate sink.
         /// </summary>
-        public override void remove_Close(Outlook.ItemEvents_CloseEventHandler value)
+        public virtual void remove_Close(Outlook.ItemEvents_CloseEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -689,7 +689,7 @@ namespace Outlook
         /// <summary>
         /// Same steps as add_BeforeAttachmentSave, with the handler kept in m_ForwardDelegate.
         /// </summary>
-        public override void add_Forward(Outlook.ItemEvents_ForwardEventHandler value)
+        public virtual void add_Forward(Outlook.ItemEvents_ForwardEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -712,7 +712,7 @@ namespace Outlook
         /// <summary>
         /// Detaches the first matching m_ForwardDelegate sink.
         /// </summary>
-        public override void remove_Forward(Outlook.ItemEvents_ForwardEventHandler value)
+        public virtual void remove_Forward(Outlook.ItemEvents_ForwardEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -744,7 +744,7 @@ namespace Outlook
         /// Same steps as add_BeforeAttachmentSave, with the handler kept in
         /// m_CustomPropertyChangeDelegate.
         /// </summary>
-        public override void add_CustomPropertyChange(Outlook.ItemEvents_CustomPropertyChangeEventHandler value)
+        public virtual void add_CustomPropertyChange(Outlook.ItemEvents_CustomPropertyChangeEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -767,7 +767,7 @@ namespace Outlook
         /// <summary>
         /// Detaches the first matching m_CustomPropertyChangeDelegate sink.
         /// </summary>
-        public override void remove_CustomPropertyChange(Outlook.ItemEvents_CustomPropertyChangeEventHandler value)
+        public virtual void remove_CustomPropertyChange(Outlook.ItemEvents_CustomPropertyChangeEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -798,7 +798,7 @@ namespace Outlook
         /// <summary>
         /// Same steps as add_BeforeAttachmentSave, with the handler kept in m_CustomActionDelegate.
         /// </summary>
-        public override void add_CustomAction(Outlook.ItemEvents_CustomActionEventHandler value)
+        public virtual void add_CustomAction(Outlook.ItemEvents_CustomActionEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -821,7 +821,7 @@ namespace Outlook
         /// <summary>
         /// Detaches the first matching m_CustomActionDelegate sink.
         /// </summary>
-        public override void remove_CustomAction(Outlook.ItemEvents_CustomActionEventHandler value)
+        public virtual void remove_CustomAction(Outlook.ItemEvents_CustomActionEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -852,7 +852,7 @@ namespace Outlook
         /// <summary>
         /// Same steps as add_BeforeAttachmentSave, with the handler kept in m_OpenDelegate.
         /// </summary>
-        public override void add_Open(Outlook.ItemEvents_OpenEventHandler value)
+        public virtual void add_Open(Outlook.ItemEvents_OpenEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -875,7 +875,7 @@ namespace Outlook
         /// <summary>
         /// Detaches the first matching m_OpenDelegate sink.
         /// </summary>
-        public override void remove_Open(Outlook.ItemEvents_OpenEventHandler value)
+        public virtual void remove_Open(Outlook.ItemEvents_OpenEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -943,7 +943,7 @@ namespace Outlook
         /// point and list, with the handler kept in m_BeforeDeleteDelegate. Each call makes a new
         /// sink, so duplicates need one remove each.
         /// </summary>
-        public override void add_BeforeDelete(Outlook.ItemEvents_10_BeforeDeleteEventHandler value)
+        public virtual void add_BeforeDelete(Outlook.ItemEvents_10_BeforeDeleteEventHandler value)
         {
             // Shares the lock on this with the ItemEvents accessors, so the two families never
             // change state at the same time.
@@ -969,7 +969,7 @@ namespace Outlook
         /// Detaches the first _10 sink whose m_BeforeDeleteDelegate equals value. A null value or
         /// an unknown handler leaves everything unchanged.
         /// </summary>
-        public override void remove_BeforeDelete(Outlook.ItemEvents_10_BeforeDeleteEventHandler value)
+        public virtual void remove_BeforeDelete(Outlook.ItemEvents_10_BeforeDeleteEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1011,7 +1011,7 @@ namespace Outlook
         /// point and list. A handler subscribed through both accessors gets two sinks, one per
         /// family, and each must be removed through its own accessor.
         /// </summary>
-        public override void add_ItemEvents_10_BeforeAttachmentSave(Outlook.ItemEvents_10_BeforeAttachmentSaveEventHandler value)
+        public virtual void add_ItemEvents_10_BeforeAttachmentSave(Outlook.ItemEvents_10_BeforeAttachmentSaveEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1035,7 +1035,7 @@ namespace Outlook
         /// Searches only the _10 list. A sink added through add_BeforeAttachmentSave is never found
         /// here.
         /// </summary>
-        public override void remove_ItemEvents_10_BeforeAttachmentSave(Outlook.ItemEvents_10_BeforeAttachmentSaveEventHandler value)
+        public virtual void remove_ItemEvents_10_BeforeAttachmentSave(Outlook.ItemEvents_10_BeforeAttachmentSaveEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1067,7 +1067,7 @@ namespace Outlook
         /// Same as add_ItemEvents_10_BeforeAttachmentSave, with the handler kept in
         /// m_AttachmentReadDelegate on a _10 sink.
         /// </summary>
-        public override void add_ItemEvents_10_AttachmentRead(Outlook.ItemEvents_10_AttachmentReadEventHandler value)
+        public virtual void add_ItemEvents_10_AttachmentRead(Outlook.ItemEvents_10_AttachmentReadEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1090,7 +1090,7 @@ namespace Outlook
         /// <summary>
         /// Searches only the _10 list, for the first m_AttachmentReadDelegate equal to value.
         /// </summary>
-        public override void remove_ItemEvents_10_AttachmentRead(Outlook.ItemEvents_10_AttachmentReadEventHandler value)
+        public virtual void remove_ItemEvents_10_AttachmentRead(Outlook.ItemEvents_10_AttachmentReadEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1121,7 +1121,7 @@ namespace Outlook
         /// <summary>
         /// Same _10 steps, with the handler kept in m_AttachmentAddDelegate.
         /// </summary>
-        public override void add_ItemEvents_10_AttachmentAdd(Outlook.ItemEvents_10_AttachmentAddEventHandler value)
+        public virtual void add_ItemEvents_10_AttachmentAdd(Outlook.ItemEvents_10_AttachmentAddEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1144,7 +1144,7 @@ namespace Outlook
         /// <summary>
         /// Searches only the _10 list, for the first m_AttachmentAddDelegate equal to value.
         /// </summary>
-        public override void remove_ItemEvents_10_AttachmentAdd(Outlook.ItemEvents_10_AttachmentAddEventHandler value)
+        public virtual void remove_ItemEvents_10_AttachmentAdd(Outlook.ItemEvents_10_AttachmentAddEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1175,7 +1175,7 @@ namespace Outlook
         /// <summary>
         /// Same _10 steps, with the handler kept in m_BeforeCheckNamesDelegate.
         /// </summary>
-        public override void add_ItemEvents_10_BeforeCheckNames(Outlook.ItemEvents_10_BeforeCheckNamesEventHandler value)
+        public virtual void add_ItemEvents_10_BeforeCheckNames(Outlook.ItemEvents_10_BeforeCheckNamesEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1198,7 +1198,7 @@ namespace Outlook
         /// <summary>
         /// Searches only the _10 list, for the first m_BeforeCheckNamesDelegate equal to value.
         /// </summary>
-        public override void remove_ItemEvents_10_BeforeCheckNames(Outlook.ItemEvents_10_BeforeCheckNamesEventHandler value)
+        public virtual void remove_ItemEvents_10_BeforeCheckNames(Outlook.ItemEvents_10_BeforeCheckNamesEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1230,7 +1230,7 @@ namespace Outlook
         /// Same _10 steps, with the handler kept in m_WriteDelegate. It is independent of
         /// add_Write.
         /// </summary>
-        public override void add_ItemEvents_10_Write(Outlook.ItemEvents_10_WriteEventHandler value)
+        public virtual void add_ItemEvents_10_Write(Outlook.ItemEvents_10_WriteEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1253,7 +1253,7 @@ namespace Outlook
         /// <summary>
         /// Searches only the _10 list. Handlers added through add_Write are not matched.
         /// </summary>
-        public override void remove_ItemEvents_10_Write(Outlook.ItemEvents_10_WriteEventHandler value)
+        public virtual void remove_ItemEvents_10_Write(Outlook.ItemEvents_10_WriteEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1284,7 +1284,7 @@ namespace Outlook
         /// <summary>
         /// Same _10 steps, with the handler kept in m_SendDelegate. It is independent of add_Send.
         /// </summary>
-        public override void add_ItemEvents_10_Send(Outlook.ItemEvents_10_SendEventHandler value)
+        public virtual void add_ItemEvents_10_Send(Outlook.ItemEvents_10_SendEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1307,7 +1307,7 @@ namespace Outlook
         /// <summary>
         /// Searches only the _10 list. Handlers added through add_Send are not matched.
         /// </summary>
-        public override void remove_ItemEvents_10_Send(Outlook.ItemEvents_10_SendEventHandler value)
+        public virtual void remove_ItemEvents_10_Send(Outlook.ItemEvents_10_SendEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1338,7 +1338,7 @@ namespace Outlook
         /// <summary>
         /// Same _10 steps, with the handler kept in m_ReplyAllDelegate.
         /// </summary>
-        public override void add_ItemEvents_10_ReplyAll(Outlook.ItemEvents_10_ReplyAllEventHandler value)
+        public virtual void add_ItemEvents_10_ReplyAll(Outlook.ItemEvents_10_ReplyAllEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1361,7 +1361,7 @@ namespace Outlook
         /// <summary>
         /// Searches only the _10 list, for the first m_ReplyAllDelegate equal to value.
         /// </summary>
-        public override void remove_ItemEvents_10_ReplyAll(Outlook.ItemEvents_10_ReplyAllEventHandler value)
+        public virtual void remove_ItemEvents_10_ReplyAll(Outlook.ItemEvents_10_ReplyAllEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1392,7 +1392,7 @@ namespace Outlook
         /// <summary>
         /// Same _10 steps, with the handler kept in m_ReplyDelegate.
         /// </summary>
-        public override void add_ItemEvents_10_Reply(Outlook.ItemEvents_10_ReplyEventHandler value)
+        public virtual void add_ItemEvents_10_Reply(Outlook.ItemEvents_10_ReplyEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1415,7 +1415,7 @@ namespace Outlook
         /// <summary>
         /// Searches only the _10 list, for the first m_ReplyDelegate equal to value.
         /// </summary>
-        public override void remove_ItemEvents_10_Reply(Outlook.ItemEvents_10_ReplyEventHandler value)
+        public virtual void remove_ItemEvents_10_Reply(Outlook.ItemEvents_10_ReplyEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1446,7 +1446,7 @@ namespace Outlook
         /// <summary>
         /// Same _10 steps, with the handler kept in m_ReadDelegate.
         /// </summary>
-        public override void add_ItemEvents_10_Read(Outlook.ItemEvents_10_ReadEventHandler value)
+        public virtual void add_ItemEvents_10_Read(Outlook.ItemEvents_10_ReadEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1469,7 +1469,7 @@ namespace Outlook
         /// <summary>
         /// Searches only the _10 list, for the first m_ReadDelegate equal to value.
         /// </summary>
-        public override void remove_ItemEvents_10_Read(Outlook.ItemEvents_10_ReadEventHandler value)
+        public virtual void remove_ItemEvents_10_Read(Outlook.ItemEvents_10_ReadEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1500,7 +1500,7 @@ namespace Outlook
         /// <summary>
         /// Same _10 steps, with the handler kept in m_PropertyChangeDelegate.
         /// </summary>
-        public override void add_ItemEvents_10_PropertyChange(Outlook.ItemEvents_10_PropertyChangeEventHandler value)
+        public virtual void add_ItemEvents_10_PropertyChange(Outlook.ItemEvents_10_PropertyChangeEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1523,7 +1523,7 @@ namespace Outlook
         /// <summary>
         /// Searches only the _10 list, for the first m_PropertyChangeDelegate equal to value.
         /// </summary>
-        public override void remove_ItemEvents_10_PropertyChange(Outlook.ItemEvents_10_PropertyChangeEventHandler value)
+        public virtual void remove_ItemEvents_10_PropertyChange(Outlook.ItemEvents_10_PropertyChangeEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1555,7 +1555,7 @@ namespace Outlook
         /// Same _10 steps, with the handler kept in m_CloseDelegate. It is independent of
         /// add_Close.
         /// </summary>
-        public override void add_ItemEvents_10_Close(Outlook.ItemEvents_10_CloseEventHandler value)
+        public virtual void add_ItemEvents_10_Close(Outlook.ItemEvents_10_CloseEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1578,7 +1578,7 @@ namespace Outlook
         /// <summary>
         /// Searches only the _10 list. Handlers added through add_Close are not matched.
         /// </summary>
-        public override void remove_ItemEvents_10_Close(Outlook.ItemEvents_10_CloseEventHandler value)
+        public virtual void remove_ItemEvents_10_Close(Outlook.ItemEvents_10_CloseEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1609,7 +1609,7 @@ namespace Outlook
         /// <summary>
         /// Same _10 steps, with the handler kept in m_ForwardDelegate.
         /// </summary>
-        public override void add_ItemEvents_10_Forward(Outlook.ItemEvents_10_ForwardEventHandler value)
+        public virtual void add_ItemEvents_10_Forward(Outlook.ItemEvents_10_ForwardEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1632,7 +1632,7 @@ namespace Outlook
         /// <summary>
         /// Searches only the _10 list, for the first m_ForwardDelegate equal to value.
         /// </summary>
-        public override void remove_ItemEvents_10_Forward(Outlook.ItemEvents_10_ForwardEventHandler value)
+        public virtual void remove_ItemEvents_10_Forward(Outlook.ItemEvents_10_ForwardEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1663,7 +1663,7 @@ namespace Outlook
         /// <summary>
         /// Same _10 steps, with the handler kept in m_CustomPropertyChangeDelegate.
         /// </summary>
-        public override void add_ItemEvents_10_CustomPropertyChange(Outlook.ItemEvents_10_CustomPropertyChangeEventHandler value)
+        public virtual void add_ItemEvents_10_CustomPropertyChange(Outlook.ItemEvents_10_CustomPropertyChangeEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1686,7 +1686,7 @@ namespace Outlook
         /// <summary>
         /// Searches only the _10 list, for the first m_CustomPropertyChangeDelegate equal to value.
         /// </summary>
-        public override void remove_ItemEvents_10_CustomPropertyChange(Outlook.ItemEvents_10_CustomPropertyChangeEventHandler value)
+        public virtual void remove_ItemEvents_10_CustomPropertyChange(Outlook.ItemEvents_10_CustomPropertyChangeEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1717,7 +1717,7 @@ namespace Outlook
         /// <summary>
         /// Same _10 steps, with the handler kept in m_CustomActionDelegate.
         /// </summary>
-        public override void add_ItemEvents_10_CustomAction(Outlook.ItemEvents_10_CustomActionEventHandler value)
+        public virtual void add_ItemEvents_10_CustomAction(Outlook.ItemEvents_10_CustomActionEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1740,7 +1740,7 @@ namespace Outlook
         /// <summary>
         /// Searches only the _10 list, for the first m_CustomActionDelegate equal to value.
         /// </summary>
-        public override void remove_ItemEvents_10_CustomAction(Outlook.ItemEvents_10_CustomActionEventHandler value)
+        public virtual void remove_ItemEvents_10_CustomAction(Outlook.ItemEvents_10_CustomActionEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1771,7 +1771,7 @@ namespace Outlook
         /// <summary>
         /// Same _10 steps, with the handler kept in m_OpenDelegate. It is independent of add_Open.
         /// </summary>
-        public override void add_ItemEvents_10_Open(Outlook.ItemEvents_10_OpenEventHandler value)
+        public virtual void add_ItemEvents_10_Open(Outlook.ItemEvents_10_OpenEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1794,7 +1794,7 @@ namespace Outlook
         /// <summary>
         /// Searches only the _10 list. Handlers added through add_Open are not matched.
         /// </summary>
-        public override void remove_ItemEvents_10_Open(Outlook.ItemEvents_10_OpenEventHandler value)
+        public virtual void remove_ItemEvents_10_Open(Outlook.ItemEvents_10_OpenEventHandler value)
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -1837,7 +1837,7 @@ namespace Outlook
         #endregion
 
         public virtual void Dispose() {
-            Finalize();
+            typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(this, null);
             System.GC.SuppressFinalize(this);
         }
     }

@@ -46,7 +46,7 @@ namespace Outlook
 		/// Each call advises one new sink, even if this handler is already attached, so the handler
 		/// then runs once for each time it was added.
 		/// </summary>
-		public override void add_BeforeAttachmentSave(Outlook.ItemEvents_BeforeAttachmentSaveEventHandler handler)
+		public virtual void add_BeforeAttachmentSave(Outlook.ItemEvents_BeforeAttachmentSaveEventHandler handler)
 		{
 			// Every add and remove method in both event sets locks this same instance. That keeps
 			// the helper list, the connection point field and the Advise/Unadvise calls in step
@@ -76,7 +76,7 @@ namespace Outlook
 		/// This only searches the ItemEvents list, so a handler added through the ItemEvents_10
 		/// variant is not found here.
 		/// </summary>
-		public override void remove_BeforeAttachmentSave(Outlook.ItemEvents_BeforeAttachmentSaveEventHandler handler)
+		public virtual void remove_BeforeAttachmentSave(Outlook.ItemEvents_BeforeAttachmentSaveEventHandler handler)
 		{
 			lock (this)
 			{
@@ -117,7 +117,7 @@ namespace Outlook
 		/// <summary>
 		/// Like the other adds, this makes a separate sink with its own cookie for each call.
 		/// </summary>
-		public override void add_AttachmentRead(Outlook.ItemEvents_AttachmentReadEventHandler handler)
+		public virtual void add_AttachmentRead(Outlook.ItemEvents_AttachmentReadEventHandler handler)
 		{
 			lock(this)
 			{
@@ -137,7 +137,7 @@ namespace Outlook
 		/// Matches on m_AttachmentReadDelegate only. Helpers made for other events leave that field
 		/// null and are skipped.
 		/// </summary>
-		public override void remove_AttachmentRead(Outlook.ItemEvents_AttachmentReadEventHandler handler)
+		public virtual void remove_AttachmentRead(Outlook.ItemEvents_AttachmentReadEventHandler handler)
 		{
 			lock (this)
 			{
@@ -163,7 +163,7 @@ namespace Outlook
 		/// <summary>
 		/// The first add in this set starts the connection point lookup, whichever event it is for.
 		/// </summary>
-		public override void add_AttachmentAdd(Outlook.ItemEvents_AttachmentAddEventHandler handler)
+		public virtual void add_AttachmentAdd(Outlook.ItemEvents_AttachmentAddEventHandler handler)
 		{
 			lock(this)
 			{
@@ -183,7 +183,7 @@ namespace Outlook
 		/// If this removes the last helper of the set, other event types in the same set have none
 		/// left either, and the connection point is released.
 		/// </summary>
-		public override void remove_AttachmentAdd(Outlook.ItemEvents_AttachmentAddEventHandler handler)
+		public virtual void remove_AttachmentAdd(Outlook.ItemEvents_AttachmentAddEventHandler handler)
 		{
 			lock (this)
 			{
@@ -209,7 +209,7 @@ namespace Outlook
 		/// <summary>
 		/// Each sink carries only the one delegate set below.
 		/// </summary>
-		public override void add_BeforeCheckNames(Outlook.ItemEvents_BeforeCheckNamesEventHandler handler)
+		public virtual void add_BeforeCheckNames(Outlook.ItemEvents_BeforeCheckNamesEventHandler handler)
 		{
 			lock(this)
 			{
@@ -225,7 +225,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_BeforeCheckNames(Outlook.ItemEvents_BeforeCheckNamesEventHandler handler)
+		public virtual void remove_BeforeCheckNames(Outlook.ItemEvents_BeforeCheckNamesEventHandler handler)
 		{
 			lock (this)
 			{
@@ -251,7 +251,7 @@ namespace Outlook
 		/// <summary>
 		/// Attaching Write also makes InitItemEvents run if no handler of this set is attached yet.
 		/// </summary>
-		public override void add_Write(Outlook.ItemEvents_WriteEventHandler handler)
+		public virtual void add_Write(Outlook.ItemEvents_WriteEventHandler handler)
 		{
 			lock(this)
 			{
@@ -271,7 +271,7 @@ namespace Outlook
 		/// An Equals match on a different instance of the same method and target also removes that
 		/// registration.
 		/// </summary>
-		public override void remove_Write(Outlook.ItemEvents_WriteEventHandler handler)
+		public virtual void remove_Write(Outlook.ItemEvents_WriteEventHandler handler)
 		{
 			lock (this)
 			{
@@ -297,7 +297,7 @@ namespace Outlook
 		/// <summary>
 		/// The cookie must be stored before the helper is added, because removal needs it.
 		/// </summary>
-		public override void add_Send(Outlook.ItemEvents_SendEventHandler handler)
+		public virtual void add_Send(Outlook.ItemEvents_SendEventHandler handler)
 		{
 			lock(this)
 			{
@@ -316,7 +316,7 @@ namespace Outlook
 		/// <summary>
 		/// Handlers for the same event are removed in the order they were added.
 		/// </summary>
-		public override void remove_Send(Outlook.ItemEvents_SendEventHandler handler)
+		public virtual void remove_Send(Outlook.ItemEvents_SendEventHandler handler)
 		{
 			lock (this)
 			{
@@ -342,7 +342,7 @@ namespace Outlook
 		/// <summary>
 		/// One sink per handler, so adding ReplyAll twice makes two sinks.
 		/// </summary>
-		public override void add_ReplyAll(Outlook.ItemEvents_ReplyAllEventHandler handler)
+		public virtual void add_ReplyAll(Outlook.ItemEvents_ReplyAllEventHandler handler)
 		{
 			lock(this)
 			{
@@ -361,7 +361,7 @@ namespace Outlook
 		/// <summary>
 		/// Only the first matching helper is unadvised per call.
 		/// </summary>
-		public override void remove_ReplyAll(Outlook.ItemEvents_ReplyAllEventHandler handler)
+		public virtual void remove_ReplyAll(Outlook.ItemEvents_ReplyAllEventHandler handler)
 		{
 			lock (this)
 			{
@@ -387,7 +387,7 @@ namespace Outlook
 		/// <summary>
 		/// This locks the same object as every other add and remove method in the class.
 		/// </summary>
-		public override void add_Reply(Outlook.ItemEvents_ReplyEventHandler handler)
+		public virtual void add_Reply(Outlook.ItemEvents_ReplyEventHandler handler)
 		{
 			lock(this)
 			{
@@ -407,7 +407,7 @@ namespace Outlook
 		/// The list is scanned in order, so the earliest Reply registration that matches is the one
 		/// removed.
 		/// </summary>
-		public override void remove_Reply(Outlook.ItemEvents_ReplyEventHandler handler)
+		public virtual void remove_Reply(Outlook.ItemEvents_ReplyEventHandler handler)
 		{
 			lock (this)
 			{
@@ -433,7 +433,7 @@ namespace Outlook
 		/// <summary>
 		/// A new sink is advised even when a Read handler is already present.
 		/// </summary>
-		public override void add_Read(Outlook.ItemEvents_ReadEventHandler handler)
+		public virtual void add_Read(Outlook.ItemEvents_ReadEventHandler handler)
 		{
 			lock(this)
 			{
@@ -452,7 +452,7 @@ namespace Outlook
 		/// <summary>
 		/// Clears both fields only when the removed helper was the last one in the list.
 		/// </summary>
-		public override void remove_Read(Outlook.ItemEvents_ReadEventHandler handler)
+		public virtual void remove_Read(Outlook.ItemEvents_ReadEventHandler handler)
 		{
 			lock (this)
 			{
@@ -478,7 +478,7 @@ namespace Outlook
 		/// <summary>
 		/// Advise happens before the delegate is assigned.
 		/// </summary>
-		public override void add_PropertyChange(Outlook.ItemEvents_PropertyChangeEventHandler handler)
+		public virtual void add_PropertyChange(Outlook.ItemEvents_PropertyChangeEventHandler handler)
 		{
 			lock(this)
 			{
@@ -497,7 +497,7 @@ namespace Outlook
 		/// <summary>
 		/// The null check on the delegate skips helpers for other events.
 		/// </summary>
-		public override void remove_PropertyChange(Outlook.ItemEvents_PropertyChangeEventHandler handler)
+		public virtual void remove_PropertyChange(Outlook.ItemEvents_PropertyChangeEventHandler handler)
 		{
 			lock (this)
 			{
@@ -523,7 +523,7 @@ namespace Outlook
 		/// <summary>
 		/// The connection point is looked up again if an earlier remove cleared it.
 		/// </summary>
-		public override void add_Close(Outlook.ItemEvents_CloseEventHandler handler)
+		public virtual void add_Close(Outlook.ItemEvents_CloseEventHandler handler)
 		{
 			lock(this)
 			{
@@ -542,7 +542,7 @@ namespace Outlook
 		/// <summary>
 		/// The helper is removed from the list before its cookie is unadvised.
 		/// </summary>
-		public override void remove_Close(Outlook.ItemEvents_CloseEventHandler handler)
+		public virtual void remove_Close(Outlook.ItemEvents_CloseEventHandler handler)
 		{
 			lock (this)
 			{
@@ -568,7 +568,7 @@ namespace Outlook
 		/// <summary>
 		/// Each add keeps its own cookie for a later Unadvise.
 		/// </summary>
-		public override void add_Forward(Outlook.ItemEvents_ForwardEventHandler handler)
+		public virtual void add_Forward(Outlook.ItemEvents_ForwardEventHandler handler)
 		{
 			lock(this)
 			{
@@ -587,7 +587,7 @@ namespace Outlook
 		/// <summary>
 		/// Breaks after the first match, so duplicates stay attached.
 		/// </summary>
-		public override void remove_Forward(Outlook.ItemEvents_ForwardEventHandler handler)
+		public virtual void remove_Forward(Outlook.ItemEvents_ForwardEventHandler handler)
 		{
 			lock (this)
 			{
@@ -613,7 +613,7 @@ namespace Outlook
 		/// <summary>
 		/// The sink is made and advised under the instance lock.
 		/// </summary>
-		public override void add_CustomPropertyChange(Outlook.ItemEvents_CustomPropertyChangeEventHandler handler)
+		public virtual void add_CustomPropertyChange(Outlook.ItemEvents_CustomPropertyChangeEventHandler handler)
 		{
 			lock(this)
 			{
@@ -632,7 +632,7 @@ namespace Outlook
 		/// <summary>
 		/// count is read once, before any removal, and that is what the last-helper test uses.
 		/// </summary>
-		public override void remove_CustomPropertyChange(Outlook.ItemEvents_CustomPropertyChangeEventHandler handler)
+		public virtual void remove_CustomPropertyChange(Outlook.ItemEvents_CustomPropertyChangeEventHandler handler)
 		{
 			lock (this)
 			{
@@ -658,7 +658,7 @@ namespace Outlook
 		/// <summary>
 		/// Each CustomAction handler is connected with its own sink.
 		/// </summary>
-		public override void add_CustomAction(Outlook.ItemEvents_CustomActionEventHandler handler)
+		public virtual void add_CustomAction(Outlook.ItemEvents_CustomActionEventHandler handler)
 		{
 			lock(this)
 			{
@@ -677,7 +677,7 @@ namespace Outlook
 		/// <summary>
 		/// Matching uses delegate Equals, so the target and method must both be the same.
 		/// </summary>
-		public override void remove_CustomAction(Outlook.ItemEvents_CustomActionEventHandler handler)
+		public virtual void remove_CustomAction(Outlook.ItemEvents_CustomActionEventHandler handler)
 		{
 			lock (this)
 			{
@@ -703,7 +703,7 @@ namespace Outlook
 		/// <summary>
 		/// The first add after all handlers are removed looks up the connection point again.
 		/// </summary>
-		public override void add_Open(Outlook.ItemEvents_OpenEventHandler handler)
+		public virtual void add_Open(Outlook.ItemEvents_OpenEventHandler handler)
 		{
 			lock(this)
 			{
@@ -723,7 +723,7 @@ namespace Outlook
 		/// Removing the last ItemEvents helper here frees that connection point, but the
 		/// ItemEvents_10 one stays.
 		/// </summary>
-		public override void remove_Open(Outlook.ItemEvents_OpenEventHandler handler)
+		public virtual void remove_Open(Outlook.ItemEvents_OpenEventHandler handler)
 		{
 			lock (this)
 			{
@@ -780,7 +780,7 @@ namespace Outlook
 		/// <summary>
 		/// BeforeDelete is only in this set, so this is the only way to attach it.
 		/// </summary>
-		public override void add_BeforeDelete(Outlook.ItemEvents_10_BeforeDeleteEventHandler handler)
+		public virtual void add_BeforeDelete(Outlook.ItemEvents_10_BeforeDeleteEventHandler handler)
 		{
 			lock(this)
 			{
@@ -796,7 +796,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_BeforeDelete(Outlook.ItemEvents_10_BeforeDeleteEventHandler handler)
+		public virtual void remove_BeforeDelete(Outlook.ItemEvents_10_BeforeDeleteEventHandler handler)
 		{
 			lock (this)
 			{
@@ -831,7 +831,7 @@ namespace Outlook
 		/// add_BeforeAttachmentSave. The two are attached and removed on separate connection
 		/// points.
 		/// </summary>
-		public override void add_ItemEvents_10_BeforeAttachmentSave(Outlook.ItemEvents_10_BeforeAttachmentSaveEventHandler handler)
+		public virtual void add_ItemEvents_10_BeforeAttachmentSave(Outlook.ItemEvents_10_BeforeAttachmentSaveEventHandler handler)
 		{
 			lock(this)
 			{
@@ -851,7 +851,7 @@ namespace Outlook
 		/// This only finds handlers added through add_ItemEvents_10_BeforeAttachmentSave, not ones
 		/// added through add_BeforeAttachmentSave.
 		/// </summary>
-		public override void remove_ItemEvents_10_BeforeAttachmentSave(Outlook.ItemEvents_10_BeforeAttachmentSaveEventHandler handler)
+		public virtual void remove_ItemEvents_10_BeforeAttachmentSave(Outlook.ItemEvents_10_BeforeAttachmentSaveEventHandler handler)
 		{
 			lock (this)
 			{
@@ -874,7 +874,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_ItemEvents_10_AttachmentRead(Outlook.ItemEvents_10_AttachmentReadEventHandler handler)
+		public virtual void add_ItemEvents_10_AttachmentRead(Outlook.ItemEvents_10_AttachmentReadEventHandler handler)
 		{
 			lock(this)
 			{
@@ -890,7 +890,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ItemEvents_10_AttachmentRead(Outlook.ItemEvents_10_AttachmentReadEventHandler handler)
+		public virtual void remove_ItemEvents_10_AttachmentRead(Outlook.ItemEvents_10_AttachmentReadEventHandler handler)
 		{
 			lock (this)
 			{
@@ -913,7 +913,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_ItemEvents_10_AttachmentAdd(Outlook.ItemEvents_10_AttachmentAddEventHandler handler)
+		public virtual void add_ItemEvents_10_AttachmentAdd(Outlook.ItemEvents_10_AttachmentAddEventHandler handler)
 		{
 			lock(this)
 			{
@@ -929,7 +929,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ItemEvents_10_AttachmentAdd(Outlook.ItemEvents_10_AttachmentAddEventHandler handler)
+		public virtual void remove_ItemEvents_10_AttachmentAdd(Outlook.ItemEvents_10_AttachmentAddEventHandler handler)
 		{
 			lock (this)
 			{
@@ -952,7 +952,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_ItemEvents_10_BeforeCheckNames(Outlook.ItemEvents_10_BeforeCheckNamesEventHandler handler)
+		public virtual void add_ItemEvents_10_BeforeCheckNames(Outlook.ItemEvents_10_BeforeCheckNamesEventHandler handler)
 		{
 			lock(this)
 			{
@@ -968,7 +968,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ItemEvents_10_BeforeCheckNames(Outlook.ItemEvents_10_BeforeCheckNamesEventHandler handler)
+		public virtual void remove_ItemEvents_10_BeforeCheckNames(Outlook.ItemEvents_10_BeforeCheckNamesEventHandler handler)
 		{
 			lock (this)
 			{
@@ -991,7 +991,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_ItemEvents_10_Write(Outlook.ItemEvents_10_WriteEventHandler handler)
+		public virtual void add_ItemEvents_10_Write(Outlook.ItemEvents_10_WriteEventHandler handler)
 		{
 			lock(this)
 			{
@@ -1007,7 +1007,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ItemEvents_10_Write(Outlook.ItemEvents_10_WriteEventHandler handler)
+		public virtual void remove_ItemEvents_10_Write(Outlook.ItemEvents_10_WriteEventHandler handler)
 		{
 			lock (this)
 			{
@@ -1030,7 +1030,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_ItemEvents_10_Send(Outlook.ItemEvents_10_SendEventHandler handler)
+		public virtual void add_ItemEvents_10_Send(Outlook.ItemEvents_10_SendEventHandler handler)
 		{
 			lock(this)
 			{
@@ -1046,7 +1046,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ItemEvents_10_Send(Outlook.ItemEvents_10_SendEventHandler handler)
+		public virtual void remove_ItemEvents_10_Send(Outlook.ItemEvents_10_SendEventHandler handler)
 		{
 			lock (this)
 			{
@@ -1069,7 +1069,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_ItemEvents_10_ReplyAll(Outlook.ItemEvents_10_ReplyAllEventHandler handler)
+		public virtual void add_ItemEvents_10_ReplyAll(Outlook.ItemEvents_10_ReplyAllEventHandler handler)
 		{
 			lock(this)
 			{
@@ -1085,7 +1085,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ItemEvents_10_ReplyAll(Outlook.ItemEvents_10_ReplyAllEventHandler handler)
+		public virtual void remove_ItemEvents_10_ReplyAll(Outlook.ItemEvents_10_ReplyAllEventHandler handler)
 		{
 			lock (this)
 			{
@@ -1108,7 +1108,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_ItemEvents_10_Reply(Outlook.ItemEvents_10_ReplyEventHandler handler)
+		public virtual void add_ItemEvents_10_Reply(Outlook.ItemEvents_10_ReplyEventHandler handler)
 		{
 			lock(this)
 			{
@@ -1124,7 +1124,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ItemEvents_10_Reply(Outlook.ItemEvents_10_ReplyEventHandler handler)
+		public virtual void remove_ItemEvents_10_Reply(Outlook.ItemEvents_10_ReplyEventHandler handler)
 		{
 			lock (this)
 			{
@@ -1147,7 +1147,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_ItemEvents_10_Read(Outlook.ItemEvents_10_ReadEventHandler handler)
+		public virtual void add_ItemEvents_10_Read(Outlook.ItemEvents_10_ReadEventHandler handler)
 		{
 			lock(this)
 			{
@@ -1163,7 +1163,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ItemEvents_10_Read(Outlook.ItemEvents_10_ReadEventHandler handler)
+		public virtual void remove_ItemEvents_10_Read(Outlook.ItemEvents_10_ReadEventHandler handler)
 		{
 			lock (this)
 			{
@@ -1186,7 +1186,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_ItemEvents_10_PropertyChange(Outlook.ItemEvents_10_PropertyChangeEventHandler handler)
+		public virtual void add_ItemEvents_10_PropertyChange(Outlook.ItemEvents_10_PropertyChangeEventHandler handler)
 		{
 			lock(this)
 			{
@@ -1202,7 +1202,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ItemEvents_10_PropertyChange(Outlook.ItemEvents_10_PropertyChangeEventHandler handler)
+		public virtual void remove_ItemEvents_10_PropertyChange(Outlook.ItemEvents_10_PropertyChangeEventHandler handler)
 		{
 			lock (this)
 			{
@@ -1225,7 +1225,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_ItemEvents_10_Close(Outlook.ItemEvents_10_CloseEventHandler handler)
+		public virtual void add_ItemEvents_10_Close(Outlook.ItemEvents_10_CloseEventHandler handler)
 		{
 			lock(this)
 			{
@@ -1241,7 +1241,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ItemEvents_10_Close(Outlook.ItemEvents_10_CloseEventHandler handler)
+		public virtual void remove_ItemEvents_10_Close(Outlook.ItemEvents_10_CloseEventHandler handler)
 		{
 			lock (this)
 			{
@@ -1264,7 +1264,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_ItemEvents_10_Forward(Outlook.ItemEvents_10_ForwardEventHandler handler)
+		public virtual void add_ItemEvents_10_Forward(Outlook.ItemEvents_10_ForwardEventHandler handler)
 		{
 			lock(this)
 			{
@@ -1280,7 +1280,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ItemEvents_10_Forward(Outlook.ItemEvents_10_ForwardEventHandler handler)
+		public virtual void remove_ItemEvents_10_Forward(Outlook.ItemEvents_10_ForwardEventHandler handler)
 		{
 			lock (this)
 			{
@@ -1303,7 +1303,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_ItemEvents_10_CustomPropertyChange(Outlook.ItemEvents_10_CustomPropertyChangeEventHandler handler)
+		public virtual void add_ItemEvents_10_CustomPropertyChange(Outlook.ItemEvents_10_CustomPropertyChangeEventHandler handler)
 		{
 			lock(this)
 			{
@@ -1319,7 +1319,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ItemEvents_10_CustomPropertyChange(Outlook.ItemEvents_10_CustomPropertyChangeEventHandler handler)
+		public virtual void remove_ItemEvents_10_CustomPropertyChange(Outlook.ItemEvents_10_CustomPropertyChangeEventHandler handler)
 		{
 			lock (this)
 			{
@@ -1342,7 +1342,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_ItemEvents_10_CustomAction(Outlook.ItemEvents_10_CustomActionEventHandler handler)
+		public virtual void add_ItemEvents_10_CustomAction(Outlook.ItemEvents_10_CustomActionEventHandler handler)
 		{
 			lock(this)
 			{
@@ -1358,7 +1358,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ItemEvents_10_CustomAction(Outlook.ItemEvents_10_CustomActionEventHandler handler)
+		public virtual void remove_ItemEvents_10_CustomAction(Outlook.ItemEvents_10_CustomActionEventHandler handler)
 		{
 			lock (this)
 			{
@@ -1381,7 +1381,7 @@ namespace Outlook
 			}
 		}
 
-		public override void add_ItemEvents_10_Open(Outlook.ItemEvents_10_OpenEventHandler handler)
+		public virtual void add_ItemEvents_10_Open(Outlook.ItemEvents_10_OpenEventHandler handler)
 		{
 			lock(this)
 			{
@@ -1397,7 +1397,7 @@ namespace Outlook
 			}
 		}
 
-		public override void remove_ItemEvents_10_Open(Outlook.ItemEvents_10_OpenEventHandler handler)
+		public virtual void remove_ItemEvents_10_Open(Outlook.ItemEvents_10_OpenEventHandler handler)
 		{
 			lock (this)
 			{
@@ -1436,7 +1436,7 @@ namespace Outlook
 		public virtual void Dispose()
 		{
 			// Runs the finalization logic directly once.
-			Finalize();
+			typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(this, null);
 			// This stops the garbage collector from running the finalizer a second time after
 			// Dispose.
 			System.GC.SuppressFinalize(this);

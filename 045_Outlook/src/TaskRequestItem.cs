@@ -47,7 +47,7 @@ namespace Outlook
 		/// creates a new sink with its own COM connection and cookie. Each remove drops the first
 		/// sink whose delegate for this event equals the given handler.
 		/// </summary>
-		public override event ItemEvents_BeforeAttachmentSaveEventHandler BeforeAttachmentSave
+		public virtual event ItemEvents_BeforeAttachmentSaveEventHandler BeforeAttachmentSave
 		{
 
 			add
@@ -124,7 +124,7 @@ namespace Outlook
 		/// <summary>
 		/// Same subscribe and unsubscribe pattern, using the sink's AttachmentRead delegate field.
 		/// </summary>
-		public override event ItemEvents_AttachmentReadEventHandler AttachmentRead
+		public virtual event ItemEvents_AttachmentReadEventHandler AttachmentRead
 		{
 
 			add
@@ -168,7 +168,7 @@ namespace Outlook
 		/// <summary>
 		/// Same pattern, using the sink's AttachmentAdd delegate field.
 		/// </summary>
-		public override event ItemEvents_AttachmentAddEventHandler AttachmentAdd
+		public virtual event ItemEvents_AttachmentAddEventHandler AttachmentAdd
 		{
 
 			add
@@ -212,7 +212,7 @@ namespace Outlook
 		/// <summary>
 		/// Same pattern, using the sink's BeforeCheckNames delegate field.
 		/// </summary>
-		public override event ItemEvents_BeforeCheckNamesEventHandler BeforeCheckNames
+		public virtual event ItemEvents_BeforeCheckNamesEventHandler BeforeCheckNames
 		{
 
 			add
@@ -256,7 +256,7 @@ namespace Outlook
 		/// <summary>
 		/// Same pattern, using the sink's Write delegate field.
 		/// </summary>
-		public override event ItemEvents_WriteEventHandler Write
+		public virtual event ItemEvents_WriteEventHandler Write
 		{
 
 			add
@@ -300,7 +300,7 @@ namespace Outlook
 		/// <summary>
 		/// Same pattern, using the sink's Send delegate field.
 		/// </summary>
-		public override event ItemEvents_SendEventHandler Send
+		public virtual event ItemEvents_SendEventHandler Send
 		{
 
 			add
@@ -344,7 +344,7 @@ namespace Outlook
 		/// <summary>
 		/// Same pattern, using the sink's ReplyAll delegate field.
 		/// </summary>
-		public override event ItemEvents_ReplyAllEventHandler ReplyAll
+		public virtual event ItemEvents_ReplyAllEventHandler ReplyAll
 		{
 
 			add
@@ -388,7 +388,7 @@ namespace Outlook
 		/// <summary>
 		/// Same pattern, using the sink's Reply delegate field.
 		/// </summary>
-		public override event ItemEvents_ReplyEventHandler Reply
+		public virtual event ItemEvents_ReplyEventHandler Reply
 		{
 
 			add
@@ -432,7 +432,7 @@ namespace Outlook
 		/// <summary>
 		/// Same pattern, using the sink's Read delegate field.
 		/// </summary>
-		public override event ItemEvents_ReadEventHandler Read
+		public virtual event ItemEvents_ReadEventHandler Read
 		{
 
 			add
@@ -476,7 +476,7 @@ namespace Outlook
 		/// <summary>
 		/// Same pattern, using the sink's PropertyChange delegate field.
 		/// </summary>
-		public override event ItemEvents_PropertyChangeEventHandler PropertyChange
+		public virtual event ItemEvents_PropertyChangeEventHandler PropertyChange
 		{
 
 			add
@@ -520,7 +520,7 @@ namespace Outlook
 		/// <summary>
 		/// Same pattern, using the sink's Close delegate field.
 		/// </summary>
-		public override event ItemEvents_CloseEventHandler Close
+		public virtual new event ItemEvents_CloseEventHandler Close
 		{
 
 			add
@@ -564,7 +564,7 @@ namespace Outlook
 		/// <summary>
 		/// Same pattern, using the sink's Forward delegate field.
 		/// </summary>
-		public override event ItemEvents_ForwardEventHandler Forward
+		public virtual event ItemEvents_ForwardEventHandler Forward
 		{
 
 			add
@@ -608,7 +608,7 @@ namespace Outlook
 		/// <summary>
 		/// Same pattern, using the sink's CustomPropertyChange delegate field.
 		/// </summary>
-		public override event ItemEvents_CustomPropertyChangeEventHandler CustomPropertyChange
+		public virtual event ItemEvents_CustomPropertyChangeEventHandler CustomPropertyChange
 		{
 
 			add
@@ -652,7 +652,7 @@ namespace Outlook
 		/// <summary>
 		/// Same pattern, using the sink's CustomAction delegate field.
 		/// </summary>
-		public override event ItemEvents_CustomActionEventHandler CustomAction
+		public virtual event ItemEvents_CustomActionEventHandler CustomAction
 		{
 
 			add
@@ -697,7 +697,7 @@ namespace Outlook
 		/// Same pattern, using the sink's Open delegate field. This is the last event of the
 		/// ItemEvents family.
 		/// </summary>
-		public override event ItemEvents_OpenEventHandler Open
+		public virtual event ItemEvents_OpenEventHandler Open
 		{
 
 			add
@@ -767,7 +767,7 @@ namespace Outlook
 		/// The ItemEvents_10 events use ItemEvents_10_SinkHelper and the _10 fields throughout.
 		/// Mixing in the ItemEvents fields would make the casts in remove fail.
 		/// </summary>
-		public override event ItemEvents_10_BeforeDeleteEventHandler BeforeDelete
+		public virtual event ItemEvents_10_BeforeDeleteEventHandler BeforeDelete
 		{
 
 			add
@@ -818,7 +818,7 @@ namespace Outlook
 		/// here must also be removed here, because removing it through BeforeAttachmentSave would
 		/// search the other list.
 		/// </summary>
-		public override event ItemEvents_10_BeforeAttachmentSaveEventHandler ItemEvents_10_BeforeAttachmentSave
+		public virtual event ItemEvents_10_BeforeAttachmentSaveEventHandler ItemEvents_10_BeforeAttachmentSave
 		{
 
 			add
@@ -863,7 +863,7 @@ namespace Outlook
 		/// ItemEvents_10 version of AttachmentRead. It is subscribed and removed separately from
 		/// the unprefixed event.
 		/// </summary>
-		public override event ItemEvents_10_AttachmentReadEventHandler ItemEvents_10_AttachmentRead
+		public virtual event ItemEvents_10_AttachmentReadEventHandler ItemEvents_10_AttachmentRead
 		{
 
 			add
@@ -907,7 +907,7 @@ namespace Outlook
 		/// <summary>
 		/// ItemEvents_10 version of AttachmentAdd. It has its own sink and cookie.
 		/// </summary>
-		public override event ItemEvents_10_AttachmentAddEventHandler ItemEvents_10_AttachmentAdd
+		public virtual event ItemEvents_10_AttachmentAddEventHandler ItemEvents_10_AttachmentAdd
 		{
 
 			add
@@ -951,7 +951,7 @@ namespace Outlook
 		/// <summary>
 		/// ItemEvents_10 version of BeforeCheckNames. It has its own sink and cookie.
 		/// </summary>
-		public override event ItemEvents_10_BeforeCheckNamesEventHandler ItemEvents_10_BeforeCheckNames
+		public virtual event ItemEvents_10_BeforeCheckNamesEventHandler ItemEvents_10_BeforeCheckNames
 		{
 
 			add
@@ -995,7 +995,7 @@ namespace Outlook
 		/// <summary>
 		/// ItemEvents_10 version of Write. It has its own sink and cookie.
 		/// </summary>
-		public override event ItemEvents_10_WriteEventHandler ItemEvents_10_Write
+		public virtual event ItemEvents_10_WriteEventHandler ItemEvents_10_Write
 		{
 
 			add
@@ -1039,7 +1039,7 @@ namespace Outlook
 		/// <summary>
 		/// ItemEvents_10 version of Send. It has its own sink and cookie.
 		/// </summary>
-		public override event ItemEvents_10_SendEventHandler ItemEvents_10_Send
+		public virtual event ItemEvents_10_SendEventHandler ItemEvents_10_Send
 		{
 
 			add
@@ -1083,7 +1083,7 @@ namespace Outlook
 		/// <summary>
 		/// ItemEvents_10 version of ReplyAll. It has its own sink and cookie.
 		/// </summary>
-		public override event ItemEvents_10_ReplyAllEventHandler ItemEvents_10_ReplyAll
+		public virtual event ItemEvents_10_ReplyAllEventHandler ItemEvents_10_ReplyAll
 		{
 
 			add
@@ -1127,7 +1127,7 @@ namespace Outlook
 		/// <summary>
 		/// ItemEvents_10 version of Reply. It has its own sink and cookie.
 		/// </summary>
-		public override event ItemEvents_10_ReplyEventHandler ItemEvents_10_Reply
+		public virtual event ItemEvents_10_ReplyEventHandler ItemEvents_10_Reply
 		{
 
 			add
@@ -1171,7 +1171,7 @@ namespace Outlook
 		/// <summary>
 		/// ItemEvents_10 version of Read. It has its own sink and cookie.
 		/// </summary>
-		public override event ItemEvents_10_ReadEventHandler ItemEvents_10_Read
+		public virtual event ItemEvents_10_ReadEventHandler ItemEvents_10_Read
 		{
 
 			add
@@ -1215,7 +1215,7 @@ namespace Outlook
 		/// <summary>
 		/// ItemEvents_10 version of PropertyChange. It has its own sink and cookie.
 		/// </summary>
-		public override event ItemEvents_10_PropertyChangeEventHandler ItemEvents_10_PropertyChange
+		public virtual event ItemEvents_10_PropertyChangeEventHandler ItemEvents_10_PropertyChange
 		{
 
 			add
@@ -1259,7 +1259,7 @@ namespace Outlook
 		/// <summary>
 		/// ItemEvents_10 version of Close. It has its own sink and cookie.
 		/// </summary>
-		public override event ItemEvents_10_CloseEventHandler ItemEvents_10_Close
+		public virtual event ItemEvents_10_CloseEventHandler ItemEvents_10_Close
 		{
 
 			add
@@ -1303,7 +1303,7 @@ namespace Outlook
 		/// <summary>
 		/// ItemEvents_10 version of Forward. It has its own sink and cookie.
 		/// </summary>
-		public override event ItemEvents_10_ForwardEventHandler ItemEvents_10_Forward
+		public virtual event ItemEvents_10_ForwardEventHandler ItemEvents_10_Forward
 		{
 
 			add
@@ -1347,7 +1347,7 @@ namespace Outlook
 		/// <summary>
 		/// ItemEvents_10 version of CustomPropertyChange. It has its own sink and cookie.
 		/// </summary>
-		public override event ItemEvents_10_CustomPropertyChangeEventHandler ItemEvents_10_CustomPropertyChange
+		public virtual event ItemEvents_10_CustomPropertyChangeEventHandler ItemEvents_10_CustomPropertyChange
 		{
 
 			add
@@ -1391,7 +1391,7 @@ namespace Outlook
 		/// <summary>
 		/// ItemEvents_10 version of CustomAction. It has its own sink and cookie.
 		/// </summary>
-		public override event ItemEvents_10_CustomActionEventHandler ItemEvents_10_CustomAction
+		public virtual event ItemEvents_10_CustomActionEventHandler ItemEvents_10_CustomAction
 		{
 
 			add
@@ -1435,7 +1435,7 @@ namespace Outlook
 		/// <summary>
 		/// ItemEvents_10 version of Open. This is the last event of the ItemEvents_10 family.
 		/// </summary>
-		public override event ItemEvents_10_OpenEventHandler ItemEvents_10_Open
+		public virtual event ItemEvents_10_OpenEventHandler ItemEvents_10_Open
 		{
 
 			add

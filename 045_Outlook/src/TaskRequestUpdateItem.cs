@@ -53,7 +53,7 @@ public class TaskRequestUpdateItem :
     /// handlers mean five live connections, each with its own cookie. The same pattern repeats for
     /// every event below.
     /// </summary>
-    public override event ItemEvents_BeforeAttachmentSaveEventHandler BeforeAttachmentSave
+    public virtual event ItemEvents_BeforeAttachmentSaveEventHandler BeforeAttachmentSave
     {
         add 
         {
@@ -124,7 +124,7 @@ public class TaskRequestUpdateItem :
     /// AttachmentRead uses the same per-handler helper, cookie and shared-lock scheme as
     /// BeforeAttachmentSave.
     /// </summary>
-    public override event ItemEvents_AttachmentReadEventHandler AttachmentRead
+    public virtual event ItemEvents_AttachmentReadEventHandler AttachmentRead
     {
         add 
         {
@@ -168,7 +168,7 @@ public class TaskRequestUpdateItem :
     /// AttachmentAdd uses the same per-handler connection scheme. Its remove detaches the earliest
     /// equal handler only.
     /// </summary>
-    public override event ItemEvents_AttachmentAddEventHandler AttachmentAdd
+    public virtual event ItemEvents_AttachmentAddEventHandler AttachmentAdd
     {
         add 
         {
@@ -212,7 +212,7 @@ public class TaskRequestUpdateItem :
     /// BeforeCheckNames uses the same per-handler connection scheme on the ItemEvents connection
     /// point.
     /// </summary>
-    public override event ItemEvents_BeforeCheckNamesEventHandler BeforeCheckNames
+    public virtual event ItemEvents_BeforeCheckNamesEventHandler BeforeCheckNames
     {
         add 
         {
@@ -255,7 +255,7 @@ public class TaskRequestUpdateItem :
     /// <summary>
     /// Write uses the same per-handler connection scheme. Each added handler is a separate Advise.
     /// </summary>
-    public override event ItemEvents_WriteEventHandler Write
+    public virtual event ItemEvents_WriteEventHandler Write
     {
         add 
         {
@@ -298,7 +298,7 @@ public class TaskRequestUpdateItem :
     /// <summary>
     /// Send uses the same per-handler connection scheme on the ItemEvents connection point.
     /// </summary>
-    public override event ItemEvents_SendEventHandler Send
+    public virtual event ItemEvents_SendEventHandler Send
     {
         add 
         {
@@ -341,7 +341,7 @@ public class TaskRequestUpdateItem :
     /// <summary>
     /// ReplyAll uses the same per-handler connection scheme on the ItemEvents connection point.
     /// </summary>
-    public override event ItemEvents_ReplyAllEventHandler ReplyAll
+    public virtual event ItemEvents_ReplyAllEventHandler ReplyAll
     {
         add 
         {
@@ -384,7 +384,7 @@ public class TaskRequestUpdateItem :
     /// <summary>
     /// Reply uses the same per-handler connection scheme on the ItemEvents connection point.
     /// </summary>
-    public override event ItemEvents_ReplyEventHandler Reply
+    public virtual event ItemEvents_ReplyEventHandler Reply
     {
         add 
         {
@@ -427,7 +427,7 @@ public class TaskRequestUpdateItem :
     /// <summary>
     /// Read uses the same per-handler connection scheme on the ItemEvents connection point.
     /// </summary>
-    public override event ItemEvents_ReadEventHandler Read
+    public virtual event ItemEvents_ReadEventHandler Read
     {
         add 
         {
@@ -471,7 +471,7 @@ public class TaskRequestUpdateItem :
     /// PropertyChange uses the same per-handler connection scheme on the ItemEvents connection
     /// point.
     /// </summary>
-    public override event ItemEvents_PropertyChangeEventHandler PropertyChange
+    public virtual event ItemEvents_PropertyChangeEventHandler PropertyChange
     {
         add 
         {
@@ -514,7 +514,7 @@ public class TaskRequestUpdateItem :
     /// <summary>
     /// Close uses the same per-handler connection scheme on the ItemEvents connection point.
     /// </summary>
-    public override event ItemEvents_CloseEventHandler Close
+    public virtual new event ItemEvents_CloseEventHandler Close
     {
         add 
         {
@@ -557,7 +557,7 @@ public class TaskRequestUpdateItem :
     /// <summary>
     /// Forward uses the same per-handler connection scheme on the ItemEvents connection point.
     /// </summary>
-    public override event ItemEvents_ForwardEventHandler Forward
+    public virtual event ItemEvents_ForwardEventHandler Forward
     {
         add 
         {
@@ -601,7 +601,7 @@ public class TaskRequestUpdateItem :
     /// CustomPropertyChange uses the same per-handler connection scheme on the ItemEvents
     /// connection point.
     /// </summary>
-    public override event ItemEvents_CustomPropertyChangeEventHandler CustomPropertyChange
+    public virtual event ItemEvents_CustomPropertyChangeEventHandler CustomPropertyChange
     {
         add 
         {
@@ -644,7 +644,7 @@ public class TaskRequestUpdateItem :
     /// <summary>
     /// CustomAction uses the same per-handler connection scheme on the ItemEvents connection point.
     /// </summary>
-    public override event ItemEvents_CustomActionEventHandler CustomAction
+    public virtual event ItemEvents_CustomActionEventHandler CustomAction
     {
         add 
         {
@@ -687,7 +687,7 @@ public class TaskRequestUpdateItem :
     /// <summary>
     /// Open uses the same per-handler connection scheme on the ItemEvents connection point.
     /// </summary>
-    public override event ItemEvents_OpenEventHandler Open
+    public virtual event ItemEvents_OpenEventHandler Open
     {
         add 
         {
@@ -763,7 +763,7 @@ public class TaskRequestUpdateItem :
     /// BeforeDelete exists only on ItemEvents_10. It follows the same one-helper-per-handler
     /// pattern as the ItemEvents events.
     /// </summary>
-    public override event ItemEvents_10_BeforeDeleteEventHandler BeforeDelete
+    public virtual event ItemEvents_10_BeforeDeleteEventHandler BeforeDelete
     {
         add 
         {
@@ -817,7 +817,7 @@ public class TaskRequestUpdateItem :
     /// Both interfaces declare the same event names, so the ItemEvents_10 versions carry a prefix.
     /// A handler added here gets a connection on the ItemEvents_10 source, not the ItemEvents one.
     /// </summary>
-    public override event ItemEvents_10_BeforeAttachmentSaveEventHandler ItemEvents_10_BeforeAttachmentSave
+    public virtual event ItemEvents_10_BeforeAttachmentSaveEventHandler ItemEvents_10_BeforeAttachmentSave
     {
         add 
         {
@@ -861,7 +861,7 @@ public class TaskRequestUpdateItem :
     /// This event is prefixed for the same reason. It is subscribed through the ItemEvents_10
     /// connection point.
     /// </summary>
-    public override event ItemEvents_10_AttachmentReadEventHandler ItemEvents_10_AttachmentRead
+    public virtual event ItemEvents_10_AttachmentReadEventHandler ItemEvents_10_AttachmentRead
     {
         add 
         {
@@ -905,7 +905,7 @@ public class TaskRequestUpdateItem :
     /// This is the ItemEvents_10 counterpart of AttachmentAdd. It has a separate connection and
     /// cookie.
     /// </summary>
-    public override event ItemEvents_10_AttachmentAddEventHandler ItemEvents_10_AttachmentAdd
+    public virtual event ItemEvents_10_AttachmentAddEventHandler ItemEvents_10_AttachmentAdd
     {
         add 
         {
@@ -949,7 +949,7 @@ public class TaskRequestUpdateItem :
     /// This is the ItemEvents_10 counterpart of BeforeCheckNames, using the same per-handler
     /// scheme.
     /// </summary>
-    public override event ItemEvents_10_BeforeCheckNamesEventHandler ItemEvents_10_BeforeCheckNames
+    public virtual event ItemEvents_10_BeforeCheckNamesEventHandler ItemEvents_10_BeforeCheckNames
     {
         add 
         {
@@ -992,7 +992,7 @@ public class TaskRequestUpdateItem :
     /// <summary>
     /// This is the ItemEvents_10 counterpart of Write, using the same per-handler scheme.
     /// </summary>
-    public override event ItemEvents_10_WriteEventHandler ItemEvents_10_Write
+    public virtual event ItemEvents_10_WriteEventHandler ItemEvents_10_Write
     {
         add 
         {
@@ -1035,7 +1035,7 @@ public class TaskRequestUpdateItem :
     /// <summary>
     /// This is the ItemEvents_10 counterpart of Send, using the same per-handler scheme.
     /// </summary>
-    public override event ItemEvents_10_SendEventHandler ItemEvents_10_Send
+    public virtual event ItemEvents_10_SendEventHandler ItemEvents_10_Send
     {
         add 
         {
@@ -1078,7 +1078,7 @@ public class TaskRequestUpdateItem :
     /// <summary>
     /// This is the ItemEvents_10 counterpart of ReplyAll, using the same per-handler scheme.
     /// </summary>
-    public override event ItemEvents_10_ReplyAllEventHandler ItemEvents_10_ReplyAll
+    public virtual event ItemEvents_10_ReplyAllEventHandler ItemEvents_10_ReplyAll
     {
         add 
         {
@@ -1121,7 +1121,7 @@ public class TaskRequestUpdateItem :
     /// <summary>
     /// This is the ItemEvents_10 counterpart of Reply, using the same per-handler scheme.
     /// </summary>
-    public override event ItemEvents_10_ReplyEventHandler ItemEvents_10_Reply
+    public virtual event ItemEvents_10_ReplyEventHandler ItemEvents_10_Reply
     {
         add 
         {
@@ -1164,7 +1164,7 @@ public class TaskRequestUpdateItem :
     /// <summary>
     /// This is the ItemEvents_10 counterpart of Read, using the same per-handler scheme.
     /// </summary>
-    public override event ItemEvents_10_ReadEventHandler ItemEvents_10_Read
+    public virtual event ItemEvents_10_ReadEventHandler ItemEvents_10_Read
     {
         add 
         {
@@ -1207,7 +1207,7 @@ public class TaskRequestUpdateItem :
     /// <summary>
     /// This is the ItemEvents_10 counterpart of PropertyChange, using the same per-handler scheme.
     /// </summary>
-    public override event ItemEvents_10_PropertyChangeEventHandler ItemEvents_10_PropertyChange
+    public virtual event ItemEvents_10_PropertyChangeEventHandler ItemEvents_10_PropertyChange
     {
         add 
         {
@@ -1250,7 +1250,7 @@ public class TaskRequestUpdateItem :
     /// <summary>
     /// This is the ItemEvents_10 counterpart of Close, using the same per-handler scheme.
     /// </summary>
-    public override event ItemEvents_10_CloseEventHandler ItemEvents_10_Close
+    public virtual event ItemEvents_10_CloseEventHandler ItemEvents_10_Close
     {
         add 
         {
@@ -1293,7 +1293,7 @@ public class TaskRequestUpdateItem :
     /// <summary>
     /// This is the ItemEvents_10 counterpart of Forward, using the same per-handler scheme.
     /// </summary>
-    public override event ItemEvents_10_ForwardEventHandler ItemEvents_10_Forward
+    public virtual event ItemEvents_10_ForwardEventHandler ItemEvents_10_Forward
     {
         add 
         {
@@ -1337,7 +1337,7 @@ public class TaskRequestUpdateItem :
     /// This is the ItemEvents_10 counterpart of CustomPropertyChange, using the same per-handler
     /// scheme.
     /// </summary>
-    public override event ItemEvents_10_CustomPropertyChangeEventHandler ItemEvents_10_CustomPropertyChange
+    public virtual event ItemEvents_10_CustomPropertyChangeEventHandler ItemEvents_10_CustomPropertyChange
     {
         add 
         {
@@ -1380,7 +1380,7 @@ public class TaskRequestUpdateItem :
     /// <summary>
     /// This is the ItemEvents_10 counterpart of CustomAction, using the same per-handler scheme.
     /// </summary>
-    public override event ItemEvents_10_CustomActionEventHandler ItemEvents_10_CustomAction
+    public virtual event ItemEvents_10_CustomActionEventHandler ItemEvents_10_CustomAction
     {
         add 
         {
@@ -1423,7 +1423,7 @@ public class TaskRequestUpdateItem :
     /// <summary>
     /// This is the ItemEvents_10 counterpart of Open, using the same per-handler scheme.
     /// </summary>
-    public override event ItemEvents_10_OpenEventHandler ItemEvents_10_Open
+    public virtual event ItemEvents_10_OpenEventHandler ItemEvents_10_Open
     {
         add 
         {
