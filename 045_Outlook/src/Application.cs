@@ -110,7 +110,7 @@ namespace Outlook
             	System.Threading.Monitor.Enter(this);
 				try
 				{
-					int counter =  m_aApplicationEventsHelpers.Count;
+					int counter =  m_aApplicationEventsHelpers == null ? 0 : m_aApplicationEventsHelpers.Count;
 					// The bound is the count taken before any removal. One call removes at most
 					// one helper, the first whose delegate for this event equals value, so a
 					// handler added twice has to be removed twice.
@@ -190,7 +190,7 @@ namespace Outlook
             	System.Threading.Monitor.Enter(this);
 				try
 				{
-					int counter =  m_aApplicationEventsHelpers.Count;
+					int counter =  m_aApplicationEventsHelpers == null ? 0 : m_aApplicationEventsHelpers.Count;
 					for (int i = 0; i < counter; i++)
 					{
 						ApplicationEvents_SinkHelper Helper = (ApplicationEvents_SinkHelper)(m_aApplicationEventsHelpers[i]);
@@ -266,7 +266,7 @@ namespace Outlook
             	System.Threading.Monitor.Enter(this);
 				try
 				{
-					int counter =  m_aApplicationEventsHelpers.Count;
+					int counter =  m_aApplicationEventsHelpers == null ? 0 : m_aApplicationEventsHelpers.Count;
 					for (int i = 0; i < counter; i++)
 					{
 						ApplicationEvents_SinkHelper Helper = (ApplicationEvents_SinkHelper)(m_aApplicationEventsHelpers[i]);
@@ -337,7 +337,7 @@ namespace Outlook
             	System.Threading.Monitor.Enter(this);
 				try
 				{
-					int counter =  m_aApplicationEventsHelpers.Count;
+					int counter =  m_aApplicationEventsHelpers == null ? 0 : m_aApplicationEventsHelpers.Count;
 					for (int i = 0; i < counter; i++)
 					{
 						ApplicationEvents_SinkHelper Helper = (ApplicationEvents_SinkHelper)(m_aApplicationEventsHelpers[i]);
@@ -409,7 +409,7 @@ namespace Outlook
             	System.Threading.Monitor.Enter(this);
 				try
 				{
-					int counter =  m_aApplicationEventsHelpers.Count;
+					int counter =  m_aApplicationEventsHelpers == null ? 0 : m_aApplicationEventsHelpers.Count;
 					for (int i = 0; i < counter; i++)
 					{
 						ApplicationEvents_SinkHelper Helper = (ApplicationEvents_SinkHelper)(m_aApplicationEventsHelpers[i]);
@@ -483,7 +483,7 @@ namespace Outlook
             	System.Threading.Monitor.Enter(this);
 				try
 				{
-					int counter =  m_aApplicationEventsHelpers.Count;
+					int counter =  m_aApplicationEventsHelpers == null ? 0 : m_aApplicationEventsHelpers.Count;
 					for (int i = 0; i < counter; i++)
 					{
 						ApplicationEvents_SinkHelper Helper = (ApplicationEvents_SinkHelper)(m_aApplicationEventsHelpers[i]);
@@ -577,7 +577,7 @@ namespace Outlook
             	System.Threading.Monitor.Enter(this);
 				try
 				{
-					int counter =  m_aApplicationEvents_10Helpers.Count;
+					int counter =  m_aApplicationEvents_10Helpers == null ? 0 : m_aApplicationEvents_10Helpers.Count;
 					for (int i = 0; i < counter; i++)
 					{
 						ApplicationEvents_10_SinkHelper Helper = (ApplicationEvents_10_SinkHelper)(m_aApplicationEvents_10Helpers[i]);
@@ -653,7 +653,7 @@ namespace Outlook
             	System.Threading.Monitor.Enter(this);
 				try
 				{
-					int counter =  m_aApplicationEvents_10Helpers.Count;
+					int counter =  m_aApplicationEvents_10Helpers == null ? 0 : m_aApplicationEvents_10Helpers.Count;
 					for (int i = 0; i < counter; i++)
 					{
 						ApplicationEvents_10_SinkHelper Helper = (ApplicationEvents_10_SinkHelper)(m_aApplicationEvents_10Helpers[i]);
@@ -724,7 +724,7 @@ namespace Outlook
             	System.Threading.Monitor.Enter(this);
 				try
 				{
-					int counter =  m_aApplicationEvents_10Helpers.Count;
+					int counter =  m_aApplicationEvents_10Helpers == null ? 0 : m_aApplicationEvents_10Helpers.Count;
 					for (int i = 0; i < counter; i++)
 					{
 						ApplicationEvents_10_SinkHelper Helper = (ApplicationEvents_10_SinkHelper)(m_aApplicationEvents_10Helpers[i]);
@@ -795,7 +795,7 @@ namespace Outlook
             	System.Threading.Monitor.Enter(this);
 				try
 				{
-					int counter =  m_aApplicationEvents_10Helpers.Count;
+					int counter =  m_aApplicationEvents_10Helpers == null ? 0 : m_aApplicationEvents_10Helpers.Count;
 					for (int i = 0; i < counter; i++)
 					{
 						ApplicationEvents_10_SinkHelper Helper = (ApplicationEvents_10_SinkHelper)(m_aApplicationEvents_10Helpers[i]);
@@ -865,7 +865,7 @@ namespace Outlook
             	System.Threading.Monitor.Enter(this);
 				try
 				{
-					int counter =  m_aApplicationEvents_10Helpers.Count;
+					int counter =  m_aApplicationEvents_10Helpers == null ? 0 : m_aApplicationEvents_10Helpers.Count;
 					for (int i = 0; i < counter; i++)
 					{
 						ApplicationEvents_10_SinkHelper Helper = (ApplicationEvents_10_SinkHelper)(m_aApplicationEvents_10Helpers[i]);
@@ -937,7 +937,7 @@ namespace Outlook
             	System.Threading.Monitor.Enter(this);
 				try
 				{
-					int counter =  m_aApplicationEvents_10Helpers.Count;
+					int counter =  m_aApplicationEvents_10Helpers == null ? 0 : m_aApplicationEvents_10Helpers.Count;
 					for (int i = 0; i < counter; i++)
 					{
 						ApplicationEvents_10_SinkHelper Helper = (ApplicationEvents_10_SinkHelper)(m_aApplicationEvents_10Helpers[i]);
@@ -1006,7 +1006,7 @@ namespace Outlook
             	System.Threading.Monitor.Enter(this);
 				try
 				{
-					int counter =  m_aApplicationEvents_10Helpers.Count;
+					int counter =  m_aApplicationEvents_10Helpers == null ? 0 : m_aApplicationEvents_10Helpers.Count;
 					for (int i = 0; i < counter; i++)
 					{
 						ApplicationEvents_10_SinkHelper Helper = (ApplicationEvents_10_SinkHelper)(m_aApplicationEvents_10Helpers[i]);
@@ -1076,7 +1076,7 @@ namespace Outlook
             	System.Threading.Monitor.Enter(this);
 				try
 				{
-					int counter =  m_aApplicationEvents_10Helpers.Count;
+					int counter =  m_aApplicationEvents_10Helpers == null ? 0 : m_aApplicationEvents_10Helpers.Count;
 					for (int i = 0; i < counter; i++)
 					{
 						ApplicationEvents_10_SinkHelper Helper = (ApplicationEvents_10_SinkHelper)(m_aApplicationEvents_10Helpers[i]);
@@ -1148,7 +1148,7 @@ namespace Outlook
             	System.Threading.Monitor.Enter(this);
 				try
 				{
-					int counter =  m_aApplicationEvents_10Helpers.Count;
+					int counter =  m_aApplicationEvents_10Helpers == null ? 0 : m_aApplicationEvents_10Helpers.Count;
 					for (int i = 0; i < counter; i++)
 					{
 						ApplicationEvents_10_SinkHelper Helper = (ApplicationEvents_10_SinkHelper)(m_aApplicationEvents_10Helpers[i]);
