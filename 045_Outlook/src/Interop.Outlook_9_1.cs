@@ -247,7 +247,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter (this);
 			try
 			{
-				int cnt = m_aInspectorEventsHelpers.Count;
+				int cnt = (m_aInspectorEventsHelpers == null) ? 0 : m_aInspectorEventsHelpers.Count;
 				int index = 0;
 				while (index < cnt)
 				{
@@ -266,8 +266,7 @@ namespace Outlook
 						// cnt is the count taken before RemoveAt, so cnt == 1 means this call
 						// removed the last sink. Nulling the connection point makes the next add
 						// call InitInspectorEvents again for a fresh one. A remove call made after
-						// this reads Count on a null list, so at least one add must come before
-						// any remove.
+						// this finds no list and does nothing.
 						if (cnt == 1)
 						{
 							m_InspectorEventsCP = null;
@@ -312,7 +311,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter (this);
 			try
 			{
-				int cnt = m_aInspectorEventsHelpers.Count;
+				int cnt = (m_aInspectorEventsHelpers == null) ? 0 : m_aInspectorEventsHelpers.Count;
 				int index = 0;
 				while (index < cnt)
 				{
@@ -365,7 +364,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter (this);
 			try
 			{
-				int cnt = m_aInspectorEventsHelpers.Count;
+				int cnt = (m_aInspectorEventsHelpers == null) ? 0 : m_aInspectorEventsHelpers.Count;
 				int index = 0;
 				while (index < cnt)
 				{
@@ -418,7 +417,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter (this);
 			try
 			{
-				int cnt = m_aInspectorEvents_10Helpers.Count;
+				int cnt = (m_aInspectorEvents_10Helpers == null) ? 0 : m_aInspectorEvents_10Helpers.Count;
 				int index = 0;
 				while (index < cnt)
 				{
@@ -471,7 +470,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter (this);
 			try
 			{
-				int cnt = m_aInspectorEvents_10Helpers.Count;
+				int cnt = (m_aInspectorEvents_10Helpers == null) ? 0 : m_aInspectorEvents_10Helpers.Count;
 				int index = 0;
 				while (index < cnt)
 				{
@@ -524,7 +523,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter (this);
 			try
 			{
-				int cnt = m_aInspectorEvents_10Helpers.Count;
+				int cnt = (m_aInspectorEvents_10Helpers == null) ? 0 : m_aInspectorEvents_10Helpers.Count;
 				int index = 0;
 				while (index < cnt)
 				{
@@ -577,7 +576,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter (this);
 			try
 			{
-				int cnt = m_aInspectorEvents_10Helpers.Count;
+				int cnt = (m_aInspectorEvents_10Helpers == null) ? 0 : m_aInspectorEvents_10Helpers.Count;
 				int index = 0;
 				while (index < cnt)
 				{
@@ -634,7 +633,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter (this);
 			try
 			{
-				int cnt = m_aInspectorEvents_10Helpers.Count;
+				int cnt = (m_aInspectorEvents_10Helpers == null) ? 0 : m_aInspectorEvents_10Helpers.Count;
 				int index = 0;
 				while (index < cnt)
 				{
@@ -687,7 +686,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter (this);
 			try
 			{
-				int cnt = m_aInspectorEvents_10Helpers.Count;
+				int cnt = (m_aInspectorEvents_10Helpers == null) ? 0 : m_aInspectorEvents_10Helpers.Count;
 				int index = 0;
 				while (index < cnt)
 				{
@@ -740,7 +739,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter (this);
 			try
 			{
-				int cnt = m_aInspectorEvents_10Helpers.Count;
+				int cnt = (m_aInspectorEvents_10Helpers == null) ? 0 : m_aInspectorEvents_10Helpers.Count;
 				int index = 0;
 				while (index < cnt)
 				{
@@ -1110,7 +1109,7 @@ namespace Outlook {
                 System.Threading.Monitor.Enter(this);
                 try {
                     // When n is 0 the loop body never runs and the call has no effect.
-                    int n = this.m_aItemEventsHelpers.Count;
+                    int n = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_SinkHelper SH = ((ItemEvents_SinkHelper)(this.m_aItemEventsHelpers[i]));
@@ -1182,7 +1181,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEventsHelpers.Count;
+                    int n = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_SinkHelper SH = ((ItemEvents_SinkHelper)(this.m_aItemEventsHelpers[i]));
@@ -1231,7 +1230,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEventsHelpers.Count;
+                    int n = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_SinkHelper SH = ((ItemEvents_SinkHelper)(this.m_aItemEventsHelpers[i]));
@@ -1279,7 +1278,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEventsHelpers.Count;
+                    int n = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_SinkHelper SH = ((ItemEvents_SinkHelper)(this.m_aItemEventsHelpers[i]));
@@ -1327,7 +1326,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEventsHelpers.Count;
+                    int n = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_SinkHelper SH = ((ItemEvents_SinkHelper)(this.m_aItemEventsHelpers[i]));
@@ -1374,7 +1373,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEventsHelpers.Count;
+                    int n = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_SinkHelper SH = ((ItemEvents_SinkHelper)(this.m_aItemEventsHelpers[i]));
@@ -1421,7 +1420,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEventsHelpers.Count;
+                    int n = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_SinkHelper SH = ((ItemEvents_SinkHelper)(this.m_aItemEventsHelpers[i]));
@@ -1469,7 +1468,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEventsHelpers.Count;
+                    int n = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_SinkHelper SH = ((ItemEvents_SinkHelper)(this.m_aItemEventsHelpers[i]));
@@ -1516,7 +1515,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEventsHelpers.Count;
+                    int n = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_SinkHelper SH = ((ItemEvents_SinkHelper)(this.m_aItemEventsHelpers[i]));
@@ -1564,7 +1563,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEventsHelpers.Count;
+                    int n = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_SinkHelper SH = ((ItemEvents_SinkHelper)(this.m_aItemEventsHelpers[i]));
@@ -1612,7 +1611,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEventsHelpers.Count;
+                    int n = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_SinkHelper SH = ((ItemEvents_SinkHelper)(this.m_aItemEventsHelpers[i]));
@@ -1659,7 +1658,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEventsHelpers.Count;
+                    int n = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_SinkHelper SH = ((ItemEvents_SinkHelper)(this.m_aItemEventsHelpers[i]));
@@ -1706,7 +1705,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEventsHelpers.Count;
+                    int n = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_SinkHelper SH = ((ItemEvents_SinkHelper)(this.m_aItemEventsHelpers[i]));
@@ -1753,7 +1752,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEventsHelpers.Count;
+                    int n = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_SinkHelper SH = ((ItemEvents_SinkHelper)(this.m_aItemEventsHelpers[i]));
@@ -1801,7 +1800,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEventsHelpers.Count;
+                    int n = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_SinkHelper SH = ((ItemEvents_SinkHelper)(this.m_aItemEventsHelpers[i]));
@@ -1872,7 +1871,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEvents_10Helpers.Count;
+                    int n = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_10_SinkHelper SH = ((ItemEvents_10_SinkHelper)(this.m_aItemEvents_10Helpers[i]));
@@ -1925,7 +1924,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEvents_10Helpers.Count;
+                    int n = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_10_SinkHelper SH = ((ItemEvents_10_SinkHelper)(this.m_aItemEvents_10Helpers[i]));
@@ -1972,7 +1971,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEvents_10Helpers.Count;
+                    int n = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_10_SinkHelper SH = ((ItemEvents_10_SinkHelper)(this.m_aItemEvents_10Helpers[i]));
@@ -2019,7 +2018,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEvents_10Helpers.Count;
+                    int n = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_10_SinkHelper SH = ((ItemEvents_10_SinkHelper)(this.m_aItemEvents_10Helpers[i]));
@@ -2066,7 +2065,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEvents_10Helpers.Count;
+                    int n = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_10_SinkHelper SH = ((ItemEvents_10_SinkHelper)(this.m_aItemEvents_10Helpers[i]));
@@ -2114,7 +2113,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEvents_10Helpers.Count;
+                    int n = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_10_SinkHelper SH = ((ItemEvents_10_SinkHelper)(this.m_aItemEvents_10Helpers[i]));
@@ -2161,7 +2160,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEvents_10Helpers.Count;
+                    int n = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_10_SinkHelper SH = ((ItemEvents_10_SinkHelper)(this.m_aItemEvents_10Helpers[i]));
@@ -2208,7 +2207,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEvents_10Helpers.Count;
+                    int n = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_10_SinkHelper SH = ((ItemEvents_10_SinkHelper)(this.m_aItemEvents_10Helpers[i]));
@@ -2255,7 +2254,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEvents_10Helpers.Count;
+                    int n = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_10_SinkHelper SH = ((ItemEvents_10_SinkHelper)(this.m_aItemEvents_10Helpers[i]));
@@ -2302,7 +2301,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEvents_10Helpers.Count;
+                    int n = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_10_SinkHelper SH = ((ItemEvents_10_SinkHelper)(this.m_aItemEvents_10Helpers[i]));
@@ -2349,7 +2348,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEvents_10Helpers.Count;
+                    int n = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_10_SinkHelper SH = ((ItemEvents_10_SinkHelper)(this.m_aItemEvents_10Helpers[i]));
@@ -2396,7 +2395,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEvents_10Helpers.Count;
+                    int n = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_10_SinkHelper SH = ((ItemEvents_10_SinkHelper)(this.m_aItemEvents_10Helpers[i]));
@@ -2443,7 +2442,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEvents_10Helpers.Count;
+                    int n = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_10_SinkHelper SH = ((ItemEvents_10_SinkHelper)(this.m_aItemEvents_10Helpers[i]));
@@ -2490,7 +2489,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEvents_10Helpers.Count;
+                    int n = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_10_SinkHelper SH = ((ItemEvents_10_SinkHelper)(this.m_aItemEvents_10Helpers[i]));
@@ -2537,7 +2536,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEvents_10Helpers.Count;
+                    int n = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_10_SinkHelper SH = ((ItemEvents_10_SinkHelper)(this.m_aItemEvents_10Helpers[i]));
@@ -2585,7 +2584,7 @@ namespace Outlook {
             remove {
                 System.Threading.Monitor.Enter(this);
                 try {
-                    int n = this.m_aItemEvents_10Helpers.Count;
+                    int n = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int i = 0;
                     for (; (i < n); i = (i + 1)) {
                         ItemEvents_10_SinkHelper SH = ((ItemEvents_10_SinkHelper)(this.m_aItemEvents_10Helpers[i]));
@@ -3258,7 +3257,7 @@ namespace Outlook
             {
                 // Count is read before any removal so the test below sees the size the list had on
                 // entry.
-                int count = this.m_aNameSpaceEventsHelpers.Count;
+                int count = (this.m_aNameSpaceEventsHelpers == null) ? 0 : this.m_aNameSpaceEventsHelpers.Count;
                 int index = 0;
                 if (0 < count)
                 {
@@ -3424,7 +3423,7 @@ namespace Outlook
             {
                 // Count is taken before RemoveAt, so the test further down sees the size the list
                 // had before this removal.
-                int count = this.m_aOutlookBarGroupsEventsHelpers.Count;
+                int count = (this.m_aOutlookBarGroupsEventsHelpers == null) ? 0 : this.m_aOutlookBarGroupsEventsHelpers.Count;
                 int index = 0;
                 if (0 < count)
                 {
@@ -3491,7 +3490,7 @@ namespace Outlook
             Monitor.Enter(this);
             try
             {
-                int count = this.m_aOutlookBarGroupsEventsHelpers.Count;
+                int count = (this.m_aOutlookBarGroupsEventsHelpers == null) ? 0 : this.m_aOutlookBarGroupsEventsHelpers.Count;
                 int index = 0;
                 if (0 < count)
                 {
@@ -3550,7 +3549,7 @@ namespace Outlook
             Monitor.Enter(this);
             try
             {
-                int count = this.m_aOutlookBarGroupsEventsHelpers.Count;
+                int count = (this.m_aOutlookBarGroupsEventsHelpers == null) ? 0 : this.m_aOutlookBarGroupsEventsHelpers.Count;
                 int index = 0;
                 if (0 < count)
                 {
@@ -3688,7 +3687,7 @@ namespace Outlook
             {
                 // Count is taken before RemoveAt; a value of one means the list is empty after
                 // this removal.
-                int count = this.m_aOutlookBarPaneEventsHelpers.Count;
+                int count = (this.m_aOutlookBarPaneEventsHelpers == null) ? 0 : this.m_aOutlookBarPaneEventsHelpers.Count;
                 int index = 0;
                 if (0 < count)
                 {
@@ -3751,7 +3750,7 @@ namespace Outlook
             Monitor.Enter(this);
             try
             {
-                int count = this.m_aOutlookBarPaneEventsHelpers.Count;
+                int count = (this.m_aOutlookBarPaneEventsHelpers == null) ? 0 : this.m_aOutlookBarPaneEventsHelpers.Count;
                 int index = 0;
                 if (0 < count)
                 {
@@ -3897,7 +3896,7 @@ namespace Outlook
             Monitor.Enter(this);
             try
             {
-                int count = this.m_aOutlookBarShortcutsEventsHelpers.Count;
+                int count = (this.m_aOutlookBarShortcutsEventsHelpers == null) ? 0 : this.m_aOutlookBarShortcutsEventsHelpers.Count;
                 int index = 0;
                 if (0 < count)
                 {
@@ -3960,7 +3959,7 @@ namespace Outlook
             Monitor.Enter(this);
             try
             {
-                int count = this.m_aOutlookBarShortcutsEventsHelpers.Count;
+                int count = (this.m_aOutlookBarShortcutsEventsHelpers == null) ? 0 : this.m_aOutlookBarShortcutsEventsHelpers.Count;
                 int index = 0;
                 if (0 < count)
                 {
@@ -4019,7 +4018,7 @@ namespace Outlook
             Monitor.Enter(this);
             try
             {
-                int count = this.m_aOutlookBarShortcutsEventsHelpers.Count;
+                int count = (this.m_aOutlookBarShortcutsEventsHelpers == null) ? 0 : this.m_aOutlookBarShortcutsEventsHelpers.Count;
                 int index = 0;
                 if (0 < count)
                 {
@@ -4176,7 +4175,7 @@ namespace Outlook
                     // right after its single RemoveAt, so the shrunken list is never indexed with
                     // the old bound. The value also tells whether the list is about to become
                     // empty.
-                    int helperCount = m_aItemEventsHelpers.Count;
+                    int helperCount = (m_aItemEventsHelpers == null) ? 0 : m_aItemEventsHelpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_SinkHelper tmpSinkHelper =
@@ -4232,7 +4231,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEventsHelpers.Count;
+                    int helperCount = (m_aItemEventsHelpers == null) ? 0 : m_aItemEventsHelpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_SinkHelper tmpSinkHelper =
@@ -4277,7 +4276,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEventsHelpers.Count;
+                    int helperCount = (m_aItemEventsHelpers == null) ? 0 : m_aItemEventsHelpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_SinkHelper tmpSinkHelper =
@@ -4322,7 +4321,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEventsHelpers.Count;
+                    int helperCount = (m_aItemEventsHelpers == null) ? 0 : m_aItemEventsHelpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_SinkHelper tmpSinkHelper =
@@ -4367,7 +4366,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEventsHelpers.Count;
+                    int helperCount = (m_aItemEventsHelpers == null) ? 0 : m_aItemEventsHelpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_SinkHelper tmpSinkHelper =
@@ -4412,7 +4411,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEventsHelpers.Count;
+                    int helperCount = (m_aItemEventsHelpers == null) ? 0 : m_aItemEventsHelpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_SinkHelper tmpSinkHelper =
@@ -4457,7 +4456,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEventsHelpers.Count;
+                    int helperCount = (m_aItemEventsHelpers == null) ? 0 : m_aItemEventsHelpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_SinkHelper tmpSinkHelper =
@@ -4502,7 +4501,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEventsHelpers.Count;
+                    int helperCount = (m_aItemEventsHelpers == null) ? 0 : m_aItemEventsHelpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_SinkHelper tmpSinkHelper =
@@ -4547,7 +4546,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEventsHelpers.Count;
+                    int helperCount = (m_aItemEventsHelpers == null) ? 0 : m_aItemEventsHelpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_SinkHelper tmpSinkHelper =
@@ -4592,7 +4591,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEventsHelpers.Count;
+                    int helperCount = (m_aItemEventsHelpers == null) ? 0 : m_aItemEventsHelpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_SinkHelper tmpSinkHelper =
@@ -4637,7 +4636,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEventsHelpers.Count;
+                    int helperCount = (m_aItemEventsHelpers == null) ? 0 : m_aItemEventsHelpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_SinkHelper tmpSinkHelper =
@@ -4682,7 +4681,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEventsHelpers.Count;
+                    int helperCount = (m_aItemEventsHelpers == null) ? 0 : m_aItemEventsHelpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_SinkHelper tmpSinkHelper =
@@ -4727,7 +4726,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEventsHelpers.Count;
+                    int helperCount = (m_aItemEventsHelpers == null) ? 0 : m_aItemEventsHelpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_SinkHelper tmpSinkHelper =
@@ -4772,7 +4771,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEventsHelpers.Count;
+                    int helperCount = (m_aItemEventsHelpers == null) ? 0 : m_aItemEventsHelpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_SinkHelper tmpSinkHelper =
@@ -4817,7 +4816,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEventsHelpers.Count;
+                    int helperCount = (m_aItemEventsHelpers == null) ? 0 : m_aItemEventsHelpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_SinkHelper tmpSinkHelper =
@@ -4913,7 +4912,7 @@ namespace Outlook
                 {
                     // Read once. This is valid because the loop stops right after the one RemoveAt
                     // below.
-                    int helperCount = m_aItemEvents_10Helpers.Count;
+                    int helperCount = (m_aItemEvents_10Helpers == null) ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_10_SinkHelper tmpSinkHelper =
@@ -4961,7 +4960,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEvents_10Helpers.Count;
+                    int helperCount = (m_aItemEvents_10Helpers == null) ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_10_SinkHelper tmpSinkHelper =
@@ -5006,7 +5005,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEvents_10Helpers.Count;
+                    int helperCount = (m_aItemEvents_10Helpers == null) ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_10_SinkHelper tmpSinkHelper =
@@ -5051,7 +5050,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEvents_10Helpers.Count;
+                    int helperCount = (m_aItemEvents_10Helpers == null) ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_10_SinkHelper tmpSinkHelper =
@@ -5096,7 +5095,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEvents_10Helpers.Count;
+                    int helperCount = (m_aItemEvents_10Helpers == null) ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_10_SinkHelper tmpSinkHelper =
@@ -5141,7 +5140,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEvents_10Helpers.Count;
+                    int helperCount = (m_aItemEvents_10Helpers == null) ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_10_SinkHelper tmpSinkHelper =
@@ -5185,7 +5184,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEvents_10Helpers.Count;
+                    int helperCount = (m_aItemEvents_10Helpers == null) ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_10_SinkHelper tmpSinkHelper =
@@ -5229,7 +5228,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEvents_10Helpers.Count;
+                    int helperCount = (m_aItemEvents_10Helpers == null) ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_10_SinkHelper tmpSinkHelper =
@@ -5274,7 +5273,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEvents_10Helpers.Count;
+                    int helperCount = (m_aItemEvents_10Helpers == null) ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_10_SinkHelper tmpSinkHelper =
@@ -5319,7 +5318,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEvents_10Helpers.Count;
+                    int helperCount = (m_aItemEvents_10Helpers == null) ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_10_SinkHelper tmpSinkHelper =
@@ -5364,7 +5363,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEvents_10Helpers.Count;
+                    int helperCount = (m_aItemEvents_10Helpers == null) ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_10_SinkHelper tmpSinkHelper =
@@ -5408,7 +5407,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEvents_10Helpers.Count;
+                    int helperCount = (m_aItemEvents_10Helpers == null) ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_10_SinkHelper tmpSinkHelper =
@@ -5452,7 +5451,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEvents_10Helpers.Count;
+                    int helperCount = (m_aItemEvents_10Helpers == null) ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_10_SinkHelper tmpSinkHelper =
@@ -5496,7 +5495,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEvents_10Helpers.Count;
+                    int helperCount = (m_aItemEvents_10Helpers == null) ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_10_SinkHelper tmpSinkHelper =
@@ -5541,7 +5540,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEvents_10Helpers.Count;
+                    int helperCount = (m_aItemEvents_10Helpers == null) ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_10_SinkHelper tmpSinkHelper =
@@ -5585,7 +5584,7 @@ namespace Outlook
             {
                 lock(this)
                 {
-                    int helperCount = m_aItemEvents_10Helpers.Count;
+                    int helperCount = (m_aItemEvents_10Helpers == null) ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int i = 0;i < helperCount;i++)
                     {
                         ItemEvents_10_SinkHelper tmpSinkHelper =
