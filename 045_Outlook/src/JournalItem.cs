@@ -119,7 +119,7 @@ namespace Outlook
                 {
                     // c counts the sinks for every ItemEvents event, not just this one. With three
                     // handlers on different events, c is 3.
-                    int c = this.m_aItemEventsHelpers.Count;
+                    int c = ((this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count);
                     int i = 0;
                     // An empty list leaves nothing to match, so removing a handler that was never
                     // added does nothing.
@@ -197,7 +197,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int c = this.m_aItemEventsHelpers.Count;
+                    int c = ((this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -262,7 +262,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int c = this.m_aItemEventsHelpers.Count;
+                    int c = ((this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -325,7 +325,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int c = this.m_aItemEventsHelpers.Count;
+                    int c = ((this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -387,7 +387,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int c = this.m_aItemEventsHelpers.Count;
+                    int c = ((this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -450,7 +450,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int c = this.m_aItemEventsHelpers.Count;
+                    int c = ((this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -511,7 +511,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int c = this.m_aItemEventsHelpers.Count;
+                    int c = ((this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -573,7 +573,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int c = this.m_aItemEventsHelpers.Count;
+                    int c = ((this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -634,7 +634,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int c = this.m_aItemEventsHelpers.Count;
+                    int c = ((this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -695,7 +695,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int c = this.m_aItemEventsHelpers.Count;
+                    int c = ((this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -756,7 +756,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int c = this.m_aItemEventsHelpers.Count;
+                    int c = ((this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -817,7 +817,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int c = this.m_aItemEventsHelpers.Count;
+                    int c = ((this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -879,7 +879,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int c = this.m_aItemEventsHelpers.Count;
+                    int c = ((this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -940,7 +940,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int c = this.m_aItemEventsHelpers.Count;
+                    int c = ((this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -1004,7 +1004,7 @@ namespace Outlook
                 {
                     // As in each remove here, c is read once under the lock. No add can change the
                     // list while this loop runs.
-                    int c = this.m_aItemEventsHelpers.Count;
+                    int c = ((this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -1097,7 +1097,7 @@ namespace Outlook
                 {
                     // Counts only ItemEvents_10 sinks. Removing the last one here leaves the
                     // ItemEvents connection point and its list alone.
-                    int c = this.m_aItemEvents_10Helpers.Count;
+                    int c = ((this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -1164,7 +1164,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int c = this.m_aItemEvents_10Helpers.Count;
+                    int c = ((this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -1226,7 +1226,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int c = this.m_aItemEvents_10Helpers.Count;
+                    int c = ((this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -1287,7 +1287,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int c = this.m_aItemEvents_10Helpers.Count;
+                    int c = ((this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -1348,7 +1348,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int c = this.m_aItemEvents_10Helpers.Count;
+                    int c = ((this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -1410,7 +1410,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int c = this.m_aItemEvents_10Helpers.Count;
+                    int c = ((this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -1471,7 +1471,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int c = this.m_aItemEvents_10Helpers.Count;
+                    int c = ((this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -1532,7 +1532,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int c = this.m_aItemEvents_10Helpers.Count;
+                    int c = ((this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -1593,7 +1593,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int c = this.m_aItemEvents_10Helpers.Count;
+                    int c = ((this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -1654,7 +1654,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int c = this.m_aItemEvents_10Helpers.Count;
+                    int c = ((this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -1715,7 +1715,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int c = this.m_aItemEvents_10Helpers.Count;
+                    int c = ((this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -1776,7 +1776,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int c = this.m_aItemEvents_10Helpers.Count;
+                    int c = ((this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -1837,7 +1837,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int c = this.m_aItemEvents_10Helpers.Count;
+                    int c = ((this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -1899,7 +1899,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int c = this.m_aItemEvents_10Helpers.Count;
+                    int c = ((this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -1960,7 +1960,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int c = this.m_aItemEvents_10Helpers.Count;
+                    int c = ((this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
@@ -2021,7 +2021,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int c = this.m_aItemEvents_10Helpers.Count;
+                    int c = ((this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count);
                     int i = 0;
                     if ((0 < c))
                     {
