@@ -122,7 +122,7 @@ namespace Outlook
                 {
                     // Count is taken once. This is sound only because the loop always breaks right
                     // after RemoveAt, before the shifted list is indexed again.
-                    System.Int32 lCount = m_aItemEventsHelpers.Count;
+                    System.Int32 lCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                     // Scans from the front, so with duplicates the earliest subscription goes
                     // first. A handler that was never added matches nothing and the call changes
                     // nothing.
@@ -193,7 +193,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEventsHelpers.Count;
+                    System.Int32 lCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -246,7 +246,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEventsHelpers.Count;
+                    System.Int32 lCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -301,7 +301,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEventsHelpers.Count;
+                    System.Int32 lCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -354,7 +354,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEventsHelpers.Count;
+                    System.Int32 lCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -407,7 +407,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEventsHelpers.Count;
+                    System.Int32 lCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -460,7 +460,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEventsHelpers.Count;
+                    System.Int32 lCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -513,7 +513,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEventsHelpers.Count;
+                    System.Int32 lCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -565,7 +565,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEventsHelpers.Count;
+                    System.Int32 lCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -618,7 +618,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEventsHelpers.Count;
+                    System.Int32 lCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -671,7 +671,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEventsHelpers.Count;
+                    System.Int32 lCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -723,7 +723,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEventsHelpers.Count;
+                    System.Int32 lCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -776,7 +776,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEventsHelpers.Count;
+                    System.Int32 lCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -828,7 +828,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEventsHelpers.Count;
+                    System.Int32 lCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -880,7 +880,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEventsHelpers.Count;
+                    System.Int32 lCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -959,7 +959,7 @@ namespace Outlook
                     // Counts every ItemEvents_10 helper, whatever event it serves, so the
                     // connection point is released only when the whole second source has no
                     // handlers.
-                    System.Int32 lCount = m_aItemEvents_10Helpers.Count;
+                    System.Int32 lCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -1014,7 +1014,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEvents_10Helpers.Count;
+                    System.Int32 lCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -1067,7 +1067,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEvents_10Helpers.Count;
+                    System.Int32 lCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -1120,7 +1120,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEvents_10Helpers.Count;
+                    System.Int32 lCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -1172,7 +1172,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEvents_10Helpers.Count;
+                    System.Int32 lCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -1225,7 +1225,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEvents_10Helpers.Count;
+                    System.Int32 lCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -1277,7 +1277,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEvents_10Helpers.Count;
+                    System.Int32 lCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -1329,7 +1329,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEvents_10Helpers.Count;
+                    System.Int32 lCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -1381,7 +1381,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEvents_10Helpers.Count;
+                    System.Int32 lCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -1433,7 +1433,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEvents_10Helpers.Count;
+                    System.Int32 lCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -1486,7 +1486,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEvents_10Helpers.Count;
+                    System.Int32 lCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -1538,7 +1538,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEvents_10Helpers.Count;
+                    System.Int32 lCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -1590,7 +1590,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEvents_10Helpers.Count;
+                    System.Int32 lCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -1644,7 +1644,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEvents_10Helpers.Count;
+                    System.Int32 lCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -1697,7 +1697,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEvents_10Helpers.Count;
+                    System.Int32 lCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -1750,7 +1750,7 @@ namespace Outlook
                 Monitor.Enter(this);
                 try
                 {
-                    System.Int32 lCount = m_aItemEvents_10Helpers.Count;
+                    System.Int32 lCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                     for (int index = 0; index < lCount; ++index)
                     {
                         ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
