@@ -121,7 +121,7 @@ namespace Outlook
 			[MethodImpl(MethodImplOptions.Synchronized)]
 			remove
 			{
-				int num = m_aSyncObjectEventsHelpers.Count;
+				int num = m_aSyncObjectEventsHelpers == null ? 0 : m_aSyncObjectEventsHelpers.Count;
 				int num2 = 0;
 				// With no registered sinks there is nothing to match, so removing an unknown
 				// handler is a silent no-op.
@@ -182,7 +182,7 @@ namespace Outlook
 			[MethodImpl(MethodImplOptions.Synchronized)]
 			remove
 			{
-				int num = m_aSyncObjectEventsHelpers.Count;
+				int num = m_aSyncObjectEventsHelpers == null ? 0 : m_aSyncObjectEventsHelpers.Count;
 				int num2 = 0;
 				if (0 >= num)
 				{
@@ -233,7 +233,7 @@ namespace Outlook
 			[MethodImpl(MethodImplOptions.Synchronized)]
 			remove
 			{
-				int num = m_aSyncObjectEventsHelpers.Count;
+				int num = m_aSyncObjectEventsHelpers == null ? 0 : m_aSyncObjectEventsHelpers.Count;
 				int num2 = 0;
 				if (0 >= num)
 				{
@@ -284,7 +284,7 @@ namespace Outlook
 			[MethodImpl(MethodImplOptions.Synchronized)]
 			remove
 			{
-				int num = m_aSyncObjectEventsHelpers.Count;
+				int num = m_aSyncObjectEventsHelpers == null ? 0 : m_aSyncObjectEventsHelpers.Count;
 				int num2 = 0;
 				if (0 >= num)
 				{
