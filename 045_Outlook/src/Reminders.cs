@@ -65,7 +65,7 @@ namespace Outlook
                 {
                     // Count taken before the loop; the loop breaks right after RemoveAt, so
                     // indexing stays within bounds.
-                    int index = this.m_aReminderCollectionEventsHelpers.Count;
+                    int index = this.m_aReminderCollectionEventsHelpers == null ? 0 : this.m_aReminderCollectionEventsHelpers.Count;
                     for(int i = 0; i < index; i++)
                     {
                         ReminderCollectionEvents_SinkHelper helper = (ReminderCollectionEvents_SinkHelper)this.m_aReminderCollectionEventsHelpers[i];
@@ -126,7 +126,7 @@ namespace Outlook
                 try
                 {
                     // Same first-match removal and last-sink cleanup as Snooze.
-                    int index = this.m_aReminderCollectionEventsHelpers.Count;
+                    int index = this.m_aReminderCollectionEventsHelpers == null ? 0 : this.m_aReminderCollectionEventsHelpers.Count;
                     for(int i = 0; i < index; i++)
                     {
                         ReminderCollectionEvents_SinkHelper helper = (ReminderCollectionEvents_SinkHelper)this.m_aReminderCollectionEventsHelpers[i];
@@ -182,7 +182,7 @@ namespace Outlook
                 {
                     // Same first-match removal as Snooze; other events' sinks keep the connection
                     // point alive.
-                    int index = this.m_aReminderCollectionEventsHelpers.Count;
+                    int index = this.m_aReminderCollectionEventsHelpers == null ? 0 : this.m_aReminderCollectionEventsHelpers.Count;
                     for(int i = 0; i < index; i++)
                     {
                         ReminderCollectionEvents_SinkHelper helper = (ReminderCollectionEvents_SinkHelper)this.m_aReminderCollectionEventsHelpers[i];
@@ -237,7 +237,7 @@ namespace Outlook
                 try
                 {
                     // Same removal rules as Snooze.
-                    int index = this.m_aReminderCollectionEventsHelpers.Count;
+                    int index = this.m_aReminderCollectionEventsHelpers == null ? 0 : this.m_aReminderCollectionEventsHelpers.Count;
                     for(int i = 0; i < index; i++)
                     {
                         ReminderCollectionEvents_SinkHelper helper = (ReminderCollectionEvents_SinkHelper)this.m_aReminderCollectionEventsHelpers[i];
@@ -292,7 +292,7 @@ namespace Outlook
                 try
                 {
                     // Same removal rules as Snooze.
-                    int index = this.m_aReminderCollectionEventsHelpers.Count;
+                    int index = this.m_aReminderCollectionEventsHelpers == null ? 0 : this.m_aReminderCollectionEventsHelpers.Count;
                     for(int i = 0; i < index; i++)
                     {
                         ReminderCollectionEvents_SinkHelper helper = (ReminderCollectionEvents_SinkHelper)this.m_aReminderCollectionEventsHelpers[i];
@@ -348,7 +348,7 @@ namespace Outlook
                 try
                 {
                     // Same removal rules as Snooze.
-                    int index = this.m_aReminderCollectionEventsHelpers.Count;
+                    int index = this.m_aReminderCollectionEventsHelpers == null ? 0 : this.m_aReminderCollectionEventsHelpers.Count;
                     for(int i = 0; i < index; i++)
                     {
                         ReminderCollectionEvents_SinkHelper helper = (ReminderCollectionEvents_SinkHelper)this.m_aReminderCollectionEventsHelpers[i];
