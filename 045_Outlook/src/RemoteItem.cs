@@ -99,7 +99,7 @@ namespace Outlook
 			{
 				// The count is taken before anything is removed. It tells whether the helper found
 				// is the only subscription left on this connection point.
-				int len = m_aItemEventsHelpers.Count;
+				int len = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -163,7 +163,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEventsHelpers.Count;
+				int len = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -217,7 +217,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEventsHelpers.Count;
+				int len = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -269,7 +269,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEventsHelpers.Count;
+				int len = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -323,7 +323,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEventsHelpers.Count;
+				int len = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -377,7 +377,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEventsHelpers.Count;
+				int len = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -429,7 +429,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEventsHelpers.Count;
+				int len = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -481,7 +481,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEventsHelpers.Count;
+				int len = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -535,7 +535,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEventsHelpers.Count;
+				int len = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -589,7 +589,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEventsHelpers.Count;
+				int len = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -642,7 +642,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEventsHelpers.Count;
+				int len = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -694,7 +694,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEventsHelpers.Count;
+				int len = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -746,7 +746,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEventsHelpers.Count;
+				int len = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -798,7 +798,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEventsHelpers.Count;
+				int len = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -851,7 +851,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEventsHelpers.Count;
+				int len = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_SinkHelper sinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -931,7 +931,7 @@ namespace Outlook
 			{
 				// The count is taken before removal, to detect when the last ItemEvents_10
 				// subscription is going away.
-				int len = m_aItemEvents_10Helpers.Count;
+				int len = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -994,7 +994,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEvents_10Helpers.Count;
+				int len = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1048,7 +1048,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEvents_10Helpers.Count;
+				int len = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1100,7 +1100,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEvents_10Helpers.Count;
+				int len = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1152,7 +1152,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEvents_10Helpers.Count;
+				int len = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1208,7 +1208,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEvents_10Helpers.Count;
+				int len = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1263,7 +1263,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEvents_10Helpers.Count;
+				int len = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1315,7 +1315,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEvents_10Helpers.Count;
+				int len = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1367,7 +1367,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEvents_10Helpers.Count;
+				int len = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1422,7 +1422,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEvents_10Helpers.Count;
+				int len = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1474,7 +1474,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEvents_10Helpers.Count;
+				int len = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1529,7 +1529,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEvents_10Helpers.Count;
+				int len = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1581,7 +1581,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEvents_10Helpers.Count;
+				int len = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1633,7 +1633,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEvents_10Helpers.Count;
+				int len = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1685,7 +1685,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEvents_10Helpers.Count;
+				int len = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1744,7 +1744,7 @@ namespace Outlook
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int len = m_aItemEvents_10Helpers.Count;
+				int len = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < len; i++)
 				{
 					ItemEvents_10_SinkHelper sinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
