@@ -96,7 +96,7 @@ namespace Outlook
                     // The count is read before anything is removed. The loop stops at the first
                     // match, so the shift caused by RemoveAt never moves an entry the loop still
                     // has to visit.
-                    int count = this.m_aItemEventsHelpers.Count;
+                    int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int exitLoopVar0 = 0;
                     // An empty list skips the loop entirely. Removing a handler that was never
                     // added, or one that was already removed, falls through with no change.
@@ -181,7 +181,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEventsHelpers.Count;
+                    int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -247,7 +247,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEventsHelpers.Count;
+                    int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -312,7 +312,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEventsHelpers.Count;
+                    int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -377,7 +377,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEventsHelpers.Count;
+                    int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -443,7 +443,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEventsHelpers.Count;
+                    int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -509,7 +509,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEventsHelpers.Count;
+                    int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -575,7 +575,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEventsHelpers.Count;
+                    int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -640,7 +640,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEventsHelpers.Count;
+                    int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -706,7 +706,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEventsHelpers.Count;
+                    int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -772,7 +772,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEventsHelpers.Count;
+                    int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -837,7 +837,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEventsHelpers.Count;
+                    int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -902,7 +902,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEventsHelpers.Count;
+                    int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -967,7 +967,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEventsHelpers.Count;
+                    int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -1033,7 +1033,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEventsHelpers.Count;
+                    int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -1135,7 +1135,7 @@ namespace Outlook
                 {
                     // The count is taken from the ItemEvents_10 list, and the ItemEvents list has
                     // no effect on this remove.
-                    int count = this.m_aItemEvents_10Helpers.Count;
+                    int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -1204,7 +1204,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEvents_10Helpers.Count;
+                    int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -1268,7 +1268,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEvents_10Helpers.Count;
+                    int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -1332,7 +1332,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEvents_10Helpers.Count;
+                    int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -1396,7 +1396,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEvents_10Helpers.Count;
+                    int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -1459,7 +1459,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEvents_10Helpers.Count;
+                    int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -1522,7 +1522,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEvents_10Helpers.Count;
+                    int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -1585,7 +1585,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEvents_10Helpers.Count;
+                    int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -1648,7 +1648,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEvents_10Helpers.Count;
+                    int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -1711,7 +1711,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEvents_10Helpers.Count;
+                    int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -1774,7 +1774,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEvents_10Helpers.Count;
+                    int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -1837,7 +1837,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEvents_10Helpers.Count;
+                    int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -1900,7 +1900,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEvents_10Helpers.Count;
+                    int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -1963,7 +1963,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEvents_10Helpers.Count;
+                    int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -2026,7 +2026,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEvents_10Helpers.Count;
+                    int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
@@ -2090,7 +2090,7 @@ namespace Outlook
                 System.Threading.Monitor.Enter(this);
                 try
                 {
-                    int count = this.m_aItemEvents_10Helpers.Count;
+                    int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
                     int exitLoopVar0 = 0;
                     if (0 < count)
                     {
