@@ -72,7 +72,7 @@ namespace Outlook
                 {
                     // Count is taken before the loop; the loop stops at the first match, so the
                     // shrinking list is never indexed past its end.
-                    int index = this.m_aResultsEventsHelpers.Count;
+                    int index = this.m_aResultsEventsHelpers == null ? 0 : this.m_aResultsEventsHelpers.Count;
                     for(int i = 0; i < index; i++)
                     {
                         ResultsEvents_SinkHelper helper = (ResultsEvents_SinkHelper)this.m_aResultsEventsHelpers[i];
@@ -135,7 +135,7 @@ namespace Outlook
                 {
                     // Same single-match removal as ItemRemove; the connection point is dropped
                     // only when the last sink of any event goes.
-                    int index = this.m_aResultsEventsHelpers.Count;
+                    int index = this.m_aResultsEventsHelpers == null ? 0 : this.m_aResultsEventsHelpers.Count;
                     for(int i = 0; i < index; i++)
                     {
                         ResultsEvents_SinkHelper helper = (ResultsEvents_SinkHelper)this.m_aResultsEventsHelpers[i];
@@ -190,7 +190,7 @@ namespace Outlook
                 try
                 {
                     // Same single-match removal as ItemRemove.
-                    int index = this.m_aResultsEventsHelpers.Count;
+                    int index = this.m_aResultsEventsHelpers == null ? 0 : this.m_aResultsEventsHelpers.Count;
                     for(int i = 0; i < index; i++)
                     {
                         ResultsEvents_SinkHelper helper = (ResultsEvents_SinkHelper)this.m_aResultsEventsHelpers[i];
