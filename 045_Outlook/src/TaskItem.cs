@@ -99,7 +99,7 @@ namespace Outlook
 				{
 					// The count is read before anything is removed, so it shows whether the
 					// matched helper was the only one left.
-					int aLen = m_aItemEventsHelpers.Count;
+					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEventsHelpers[i];
@@ -154,7 +154,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEventsHelpers.Count;
+					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEventsHelpers[i];
@@ -199,7 +199,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEventsHelpers.Count;
+					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEventsHelpers[i];
@@ -244,7 +244,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEventsHelpers.Count;
+					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEventsHelpers[i];
@@ -289,7 +289,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEventsHelpers.Count;
+					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEventsHelpers[i];
@@ -334,7 +334,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEventsHelpers.Count;
+					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEventsHelpers[i];
@@ -379,7 +379,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEventsHelpers.Count;
+					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEventsHelpers[i];
@@ -424,7 +424,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEventsHelpers.Count;
+					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEventsHelpers[i];
@@ -469,7 +469,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEventsHelpers.Count;
+					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEventsHelpers[i];
@@ -514,7 +514,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEventsHelpers.Count;
+					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEventsHelpers[i];
@@ -559,7 +559,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEventsHelpers.Count;
+					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEventsHelpers[i];
@@ -604,7 +604,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEventsHelpers.Count;
+					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEventsHelpers[i];
@@ -649,7 +649,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEventsHelpers.Count;
+					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEventsHelpers[i];
@@ -694,7 +694,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEventsHelpers.Count;
+					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEventsHelpers[i];
@@ -739,7 +739,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEventsHelpers.Count;
+					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEventsHelpers[i];
@@ -814,7 +814,7 @@ namespace Outlook
 				{
 					// The count is read before removal and then decides the teardown, exactly as
 					// for the first source.
-					int aLen = m_aItemEvents_10Helpers.Count;
+					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEvents_10Helpers[i];
@@ -863,7 +863,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEvents_10Helpers.Count;
+					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEvents_10Helpers[i];
@@ -909,7 +909,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEvents_10Helpers.Count;
+					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEvents_10Helpers[i];
@@ -954,7 +954,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEvents_10Helpers.Count;
+					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEvents_10Helpers[i];
@@ -999,7 +999,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEvents_10Helpers.Count;
+					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEvents_10Helpers[i];
@@ -1045,7 +1045,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEvents_10Helpers.Count;
+					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEvents_10Helpers[i];
@@ -1090,7 +1090,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEvents_10Helpers.Count;
+					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEvents_10Helpers[i];
@@ -1135,7 +1135,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEvents_10Helpers.Count;
+					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEvents_10Helpers[i];
@@ -1180,7 +1180,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEvents_10Helpers.Count;
+					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEvents_10Helpers[i];
@@ -1225,7 +1225,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEvents_10Helpers.Count;
+					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEvents_10Helpers[i];
@@ -1270,7 +1270,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEvents_10Helpers.Count;
+					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEvents_10Helpers[i];
@@ -1315,7 +1315,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEvents_10Helpers.Count;
+					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEvents_10Helpers[i];
@@ -1360,7 +1360,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEvents_10Helpers.Count;
+					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEvents_10Helpers[i];
@@ -1405,7 +1405,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEvents_10Helpers.Count;
+					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEvents_10Helpers[i];
@@ -1450,7 +1450,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEvents_10Helpers.Count;
+					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEvents_10Helpers[i];
@@ -1495,7 +1495,7 @@ namespace Outlook
 			{
 				lock( this )
 				{
-					int aLen = m_aItemEvents_10Helpers.Count;
+					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
 						object o = m_aItemEvents_10Helpers[i];
