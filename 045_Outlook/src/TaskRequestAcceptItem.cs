@@ -41,8 +41,7 @@ namespace Outlook
             // Construct our helper array list
             m_ItemEventsCP = pCP;
             // The list is created in the same step as the connection point, which keeps the rule
-            // that both fields are null or both non-null. The remove accessors read Count on it
-            // without a null check and rely on that rule.
+            // that both fields are null or both non-null.
             m_aItemEventsHelpers = new System.Collections.ArrayList();
         }
 
@@ -95,7 +94,7 @@ namespace Outlook
                 // count is read once, before the loop. This stays in range because the loop breaks
                 // right after RemoveAt, so it never reads an index that has shifted down or past
                 // the end.
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_SinkHelper aItemEventsHelper = (Outlook.ItemEvents_SinkHelper)(m_aItemEventsHelpers[index]);
@@ -167,7 +166,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_SinkHelper aItemEventsHelper = (Outlook.ItemEvents_SinkHelper)(m_aItemEventsHelpers[index]);
@@ -223,7 +222,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_SinkHelper aItemEventsHelper = (Outlook.ItemEvents_SinkHelper)(m_aItemEventsHelpers[index]);
@@ -279,7 +278,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_SinkHelper aItemEventsHelper = (Outlook.ItemEvents_SinkHelper)(m_aItemEventsHelpers[index]);
@@ -334,7 +333,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_SinkHelper aItemEventsHelper = (Outlook.ItemEvents_SinkHelper)(m_aItemEventsHelpers[index]);
@@ -389,7 +388,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_SinkHelper aItemEventsHelper = (Outlook.ItemEvents_SinkHelper)(m_aItemEventsHelpers[index]);
@@ -444,7 +443,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_SinkHelper aItemEventsHelper = (Outlook.ItemEvents_SinkHelper)(m_aItemEventsHelpers[index]);
@@ -498,7 +497,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_SinkHelper aItemEventsHelper = (Outlook.ItemEvents_SinkHelper)(m_aItemEventsHelpers[index]);
@@ -553,7 +552,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_SinkHelper aItemEventsHelper = (Outlook.ItemEvents_SinkHelper)(m_aItemEventsHelpers[index]);
@@ -609,7 +608,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_SinkHelper aItemEventsHelper = (Outlook.ItemEvents_SinkHelper)(m_aItemEventsHelpers[index]);
@@ -663,7 +662,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_SinkHelper aItemEventsHelper = (Outlook.ItemEvents_SinkHelper)(m_aItemEventsHelpers[index]);
@@ -717,7 +716,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_SinkHelper aItemEventsHelper = (Outlook.ItemEvents_SinkHelper)(m_aItemEventsHelpers[index]);
@@ -772,7 +771,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_SinkHelper aItemEventsHelper = (Outlook.ItemEvents_SinkHelper)(m_aItemEventsHelpers[index]);
@@ -826,7 +825,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_SinkHelper aItemEventsHelper = (Outlook.ItemEvents_SinkHelper)(m_aItemEventsHelpers[index]);
@@ -880,7 +879,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_SinkHelper aItemEventsHelper = (Outlook.ItemEvents_SinkHelper)(m_aItemEventsHelpers[index]);
@@ -933,8 +932,7 @@ namespace Outlook
             pCPContainer.FindConnectionPoint(ref outgoingInterfaceID, out pCP);
             // Construct our helper array list
             m_ItemEvents_10CP = pCP;
-            // Created together with m_ItemEvents_10CP. The _10 remove accessors read Count on it
-            // without a null check and rely on that.
+            // Created together with m_ItemEvents_10CP.
             m_aItemEvents_10Helpers = new System.Collections.ArrayList();
         }
 
@@ -976,7 +974,7 @@ namespace Outlook
             {
                 // Same single read of count as in the ItemEvents removes. It is safe only because
                 // the loop breaks immediately after RemoveAt.
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_10_SinkHelper aItemEvents_10Helper = (Outlook.ItemEvents_10_SinkHelper)(m_aItemEvents_10Helpers[index]);
@@ -1040,7 +1038,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_10_SinkHelper aItemEvents_10Helper = (Outlook.ItemEvents_10_SinkHelper)(m_aItemEvents_10Helpers[index]);
@@ -1095,7 +1093,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_10_SinkHelper aItemEvents_10Helper = (Outlook.ItemEvents_10_SinkHelper)(m_aItemEvents_10Helpers[index]);
@@ -1149,7 +1147,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_10_SinkHelper aItemEvents_10Helper = (Outlook.ItemEvents_10_SinkHelper)(m_aItemEvents_10Helpers[index]);
@@ -1203,7 +1201,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_10_SinkHelper aItemEvents_10Helper = (Outlook.ItemEvents_10_SinkHelper)(m_aItemEvents_10Helpers[index]);
@@ -1258,7 +1256,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_10_SinkHelper aItemEvents_10Helper = (Outlook.ItemEvents_10_SinkHelper)(m_aItemEvents_10Helpers[index]);
@@ -1312,7 +1310,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_10_SinkHelper aItemEvents_10Helper = (Outlook.ItemEvents_10_SinkHelper)(m_aItemEvents_10Helpers[index]);
@@ -1366,7 +1364,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_10_SinkHelper aItemEvents_10Helper = (Outlook.ItemEvents_10_SinkHelper)(m_aItemEvents_10Helpers[index]);
@@ -1420,7 +1418,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_10_SinkHelper aItemEvents_10Helper = (Outlook.ItemEvents_10_SinkHelper)(m_aItemEvents_10Helpers[index]);
@@ -1474,7 +1472,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_10_SinkHelper aItemEvents_10Helper = (Outlook.ItemEvents_10_SinkHelper)(m_aItemEvents_10Helpers[index]);
@@ -1528,7 +1526,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_10_SinkHelper aItemEvents_10Helper = (Outlook.ItemEvents_10_SinkHelper)(m_aItemEvents_10Helpers[index]);
@@ -1583,7 +1581,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_10_SinkHelper aItemEvents_10Helper = (Outlook.ItemEvents_10_SinkHelper)(m_aItemEvents_10Helpers[index]);
@@ -1637,7 +1635,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_10_SinkHelper aItemEvents_10Helper = (Outlook.ItemEvents_10_SinkHelper)(m_aItemEvents_10Helpers[index]);
@@ -1691,7 +1689,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_10_SinkHelper aItemEvents_10Helper = (Outlook.ItemEvents_10_SinkHelper)(m_aItemEvents_10Helpers[index]);
@@ -1745,7 +1743,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_10_SinkHelper aItemEvents_10Helper = (Outlook.ItemEvents_10_SinkHelper)(m_aItemEvents_10Helpers[index]);
@@ -1799,7 +1797,7 @@ namespace Outlook
             System.Threading.Monitor.Enter(this);
             try
             {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index++)
                 {
                     Outlook.ItemEvents_10_SinkHelper aItemEvents_10Helper = (Outlook.ItemEvents_10_SinkHelper)(m_aItemEvents_10Helpers[index]);
