@@ -90,7 +90,7 @@ namespace Outlook
 					// The count is taken before any removal. A value of 1 or less then means the
 					// list held only the sink being removed, so nothing is left attached for this
 					// family afterwards.
-					int nIndex = m_aItemEventsHelpers.Count;
+					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -145,7 +145,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEventsHelpers.Count;
+					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -189,7 +189,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEventsHelpers.Count;
+					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -233,7 +233,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEventsHelpers.Count;
+					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -277,7 +277,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEventsHelpers.Count;
+					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -321,7 +321,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEventsHelpers.Count;
+					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -365,7 +365,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEventsHelpers.Count;
+					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -409,7 +409,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEventsHelpers.Count;
+					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -453,7 +453,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEventsHelpers.Count;
+					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -497,7 +497,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEventsHelpers.Count;
+					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -541,7 +541,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEventsHelpers.Count;
+					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -585,7 +585,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEventsHelpers.Count;
+					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -629,7 +629,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEventsHelpers.Count;
+					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -673,7 +673,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEventsHelpers.Count;
+					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -718,7 +718,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEventsHelpers.Count;
+					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -791,7 +791,7 @@ namespace Outlook
 					// The count is captured before removal for the same reason as in the
 					// ItemEvents family. A value of 1 or less means this remove empties the
 					// ItemEvents_10 list.
-					int nIndex = m_aItemEvents_10Helpers.Count;
+					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -839,7 +839,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers.Count;
+					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -884,7 +884,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers.Count;
+					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -928,7 +928,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers.Count;
+					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -972,7 +972,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers.Count;
+					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1016,7 +1016,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers.Count;
+					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1060,7 +1060,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers.Count;
+					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1104,7 +1104,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers.Count;
+					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1148,7 +1148,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers.Count;
+					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1192,7 +1192,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers.Count;
+					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1236,7 +1236,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers.Count;
+					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1280,7 +1280,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers.Count;
+					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1324,7 +1324,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers.Count;
+					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1368,7 +1368,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers.Count;
+					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1412,7 +1412,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers.Count;
+					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1456,7 +1456,7 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers.Count;
+					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for(int i = 0; i < nIndex; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
