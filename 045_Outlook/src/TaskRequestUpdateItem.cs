@@ -89,7 +89,7 @@ public class TaskRequestUpdateItem :
 		    {
 				// The count is taken before any removal. The later test against 1 therefore means
 				// this was the last helper in the list.
-				int nCount = m_aItemEventsHelpers.Count;
+				int nCount = (null == m_aItemEventsHelpers) ? 0 : m_aItemEventsHelpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -145,7 +145,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEventsHelpers.Count;
+				int nCount = (null == m_aItemEventsHelpers) ? 0 : m_aItemEventsHelpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -189,7 +189,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEventsHelpers.Count;
+				int nCount = (null == m_aItemEventsHelpers) ? 0 : m_aItemEventsHelpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -233,7 +233,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEventsHelpers.Count;
+				int nCount = (null == m_aItemEventsHelpers) ? 0 : m_aItemEventsHelpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -276,7 +276,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEventsHelpers.Count;
+				int nCount = (null == m_aItemEventsHelpers) ? 0 : m_aItemEventsHelpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -319,7 +319,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEventsHelpers.Count;
+				int nCount = (null == m_aItemEventsHelpers) ? 0 : m_aItemEventsHelpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -362,7 +362,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEventsHelpers.Count;
+				int nCount = (null == m_aItemEventsHelpers) ? 0 : m_aItemEventsHelpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -405,7 +405,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEventsHelpers.Count;
+				int nCount = (null == m_aItemEventsHelpers) ? 0 : m_aItemEventsHelpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -448,7 +448,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEventsHelpers.Count;
+				int nCount = (null == m_aItemEventsHelpers) ? 0 : m_aItemEventsHelpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -492,7 +492,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEventsHelpers.Count;
+				int nCount = (null == m_aItemEventsHelpers) ? 0 : m_aItemEventsHelpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -535,7 +535,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEventsHelpers.Count;
+				int nCount = (null == m_aItemEventsHelpers) ? 0 : m_aItemEventsHelpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -578,7 +578,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEventsHelpers.Count;
+				int nCount = (null == m_aItemEventsHelpers) ? 0 : m_aItemEventsHelpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -622,7 +622,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEventsHelpers.Count;
+				int nCount = (null == m_aItemEventsHelpers) ? 0 : m_aItemEventsHelpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -665,7 +665,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEventsHelpers.Count;
+				int nCount = (null == m_aItemEventsHelpers) ? 0 : m_aItemEventsHelpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -708,7 +708,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEventsHelpers.Count;
+				int nCount = (null == m_aItemEventsHelpers) ? 0 : m_aItemEventsHelpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
@@ -790,7 +790,7 @@ public class TaskRequestUpdateItem :
 		    {
 				// The count is captured before removal. A value of 1 means this ItemEvents_10 list
 				// becomes empty.
-				int nCount = m_aItemEvents_10Helpers.Count;
+				int nCount = (null == m_aItemEvents_10Helpers) ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -838,7 +838,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEvents_10Helpers.Count;
+				int nCount = (null == m_aItemEvents_10Helpers) ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -882,7 +882,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEvents_10Helpers.Count;
+				int nCount = (null == m_aItemEvents_10Helpers) ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -926,7 +926,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEvents_10Helpers.Count;
+				int nCount = (null == m_aItemEvents_10Helpers) ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -970,7 +970,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEvents_10Helpers.Count;
+				int nCount = (null == m_aItemEvents_10Helpers) ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1013,7 +1013,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEvents_10Helpers.Count;
+				int nCount = (null == m_aItemEvents_10Helpers) ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1056,7 +1056,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEvents_10Helpers.Count;
+				int nCount = (null == m_aItemEvents_10Helpers) ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1099,7 +1099,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEvents_10Helpers.Count;
+				int nCount = (null == m_aItemEvents_10Helpers) ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1142,7 +1142,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEvents_10Helpers.Count;
+				int nCount = (null == m_aItemEvents_10Helpers) ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1185,7 +1185,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEvents_10Helpers.Count;
+				int nCount = (null == m_aItemEvents_10Helpers) ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1228,7 +1228,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEvents_10Helpers.Count;
+				int nCount = (null == m_aItemEvents_10Helpers) ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1271,7 +1271,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEvents_10Helpers.Count;
+				int nCount = (null == m_aItemEvents_10Helpers) ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1314,7 +1314,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEvents_10Helpers.Count;
+				int nCount = (null == m_aItemEvents_10Helpers) ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1358,7 +1358,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEvents_10Helpers.Count;
+				int nCount = (null == m_aItemEvents_10Helpers) ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1401,7 +1401,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEvents_10Helpers.Count;
+				int nCount = (null == m_aItemEvents_10Helpers) ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
@@ -1444,7 +1444,7 @@ public class TaskRequestUpdateItem :
         {
 		    lock (this)
 		    {
-				int nCount = m_aItemEvents_10Helpers.Count;
+				int nCount = (null == m_aItemEvents_10Helpers) ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
