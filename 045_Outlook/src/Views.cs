@@ -61,7 +61,7 @@ namespace Outlook
                 {
                     // The count from before the removal drives both the loop bound and the
                     // last-sink test below.
-                    int index = this.m_a_ViewsEventsHelpers.Count;
+                    int index = this.m_a_ViewsEventsHelpers == null ? 0 : this.m_a_ViewsEventsHelpers.Count;
                     for(int i = 0; i < index; i++)
                     {
                         _ViewsEvents_SinkHelper helper = (_ViewsEvents_SinkHelper)this.m_a_ViewsEventsHelpers[i];
@@ -121,7 +121,7 @@ namespace Outlook
                 try
                 {
                     // Removes only the first matching sink, as in ViewRemove.
-                    int index = this.m_a_ViewsEventsHelpers.Count;
+                    int index = this.m_a_ViewsEventsHelpers == null ? 0 : this.m_a_ViewsEventsHelpers.Count;
                     for(int i = 0; i < index; i++)
                     {
                         _ViewsEvents_SinkHelper helper = (_ViewsEvents_SinkHelper)this.m_a_ViewsEventsHelpers[i];
