@@ -96,7 +96,7 @@ namespace Outlook
 			{
 				// The count is read before any removal. When it is 1 and a match is found, that
 				// match was the last helper on this connection point.
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -174,7 +174,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -241,7 +241,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -308,7 +308,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -374,7 +374,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -439,7 +439,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -504,7 +504,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -569,7 +569,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -635,7 +635,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -701,7 +701,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -766,7 +766,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -831,7 +831,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -898,7 +898,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -964,7 +964,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -1029,7 +1029,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -1117,7 +1117,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -1184,7 +1184,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -1250,7 +1250,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -1316,7 +1316,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -1381,7 +1381,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -1446,7 +1446,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -1511,7 +1511,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -1576,7 +1576,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -1641,7 +1641,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -1706,7 +1706,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -1771,7 +1771,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -1836,7 +1836,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -1901,7 +1901,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -1966,7 +1966,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -2031,7 +2031,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				//
 				// Find this delegate in the array list.
 				//
@@ -2096,7 +2096,7 @@ namespace Outlook
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				//
 				// Find this delegate in the array list.
 				//

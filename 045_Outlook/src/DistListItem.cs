@@ -92,7 +92,7 @@ namespace Outlook {
             lock(this) {
                 // Counted once before the loop. The loop exits right after its single RemoveAt, so
                 // the stale count is never used to index the shorter list.
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
                     // One helper type carries a field for each event in this set, and an add fills
@@ -148,7 +148,7 @@ namespace Outlook {
         /// </summary>
         public virtual void remove_AttachmentRead(ItemEvents_AttachmentReadEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
                     if (tmp.m_AttachmentReadDelegate != null && tmp.m_AttachmentReadDelegate.Equals(eventHandler)) {
@@ -184,7 +184,7 @@ namespace Outlook {
         }
         public virtual void remove_AttachmentAdd(ItemEvents_AttachmentAddEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
                     if (tmp.m_AttachmentAddDelegate != null && tmp.m_AttachmentAddDelegate.Equals(eventHandler)) {
@@ -220,7 +220,7 @@ namespace Outlook {
         }
         public virtual void remove_BeforeCheckNames(ItemEvents_BeforeCheckNamesEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
                     if (tmp.m_BeforeCheckNamesDelegate != null && tmp.m_BeforeCheckNamesDelegate.Equals(eventHandler)) {
@@ -256,7 +256,7 @@ namespace Outlook {
         }
         public virtual void remove_Write(ItemEvents_WriteEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
                     if (tmp.m_WriteDelegate != null && tmp.m_WriteDelegate.Equals(eventHandler)) {
@@ -292,7 +292,7 @@ namespace Outlook {
         }
         public virtual void remove_Send(ItemEvents_SendEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
                     if (tmp.m_SendDelegate != null && tmp.m_SendDelegate.Equals(eventHandler)) {
@@ -328,7 +328,7 @@ namespace Outlook {
         }
         public virtual void remove_ReplyAll(ItemEvents_ReplyAllEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
                     if (tmp.m_ReplyAllDelegate != null && tmp.m_ReplyAllDelegate.Equals(eventHandler)) {
@@ -364,7 +364,7 @@ namespace Outlook {
         }
         public virtual void remove_Reply(ItemEvents_ReplyEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
                     if (tmp.m_ReplyDelegate != null && tmp.m_ReplyDelegate.Equals(eventHandler)) {
@@ -400,7 +400,7 @@ namespace Outlook {
         }
         public virtual void remove_Read(ItemEvents_ReadEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
                     if (tmp.m_ReadDelegate != null && tmp.m_ReadDelegate.Equals(eventHandler)) {
@@ -436,7 +436,7 @@ namespace Outlook {
         }
         public virtual void remove_PropertyChange(ItemEvents_PropertyChangeEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
                     if (tmp.m_PropertyChangeDelegate != null && tmp.m_PropertyChangeDelegate.Equals(eventHandler)) {
@@ -472,7 +472,7 @@ namespace Outlook {
         }
         public virtual void remove_Close(ItemEvents_CloseEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
                     if (tmp.m_CloseDelegate != null && tmp.m_CloseDelegate.Equals(eventHandler)) {
@@ -508,7 +508,7 @@ namespace Outlook {
         }
         public virtual void remove_Forward(ItemEvents_ForwardEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
                     if (tmp.m_ForwardDelegate != null && tmp.m_ForwardDelegate.Equals(eventHandler)) {
@@ -544,7 +544,7 @@ namespace Outlook {
         }
         public virtual void remove_CustomPropertyChange(ItemEvents_CustomPropertyChangeEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
                     if (tmp.m_CustomPropertyChangeDelegate != null && tmp.m_CustomPropertyChangeDelegate.Equals(eventHandler)) {
@@ -580,7 +580,7 @@ namespace Outlook {
         }
         public virtual void remove_CustomAction(ItemEvents_CustomActionEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
                     if (tmp.m_CustomActionDelegate != null && tmp.m_CustomActionDelegate.Equals(eventHandler)) {
@@ -616,7 +616,7 @@ namespace Outlook {
         }
         public virtual void remove_Open(ItemEvents_OpenEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEventsHelpers.Count;
+                int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
                     if (tmp.m_OpenDelegate != null && tmp.m_OpenDelegate.Equals(eventHandler)) {
@@ -668,7 +668,7 @@ namespace Outlook {
         }
         public virtual void remove_BeforeDelete(ItemEvents_10_BeforeDeleteEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
                     if (tmp.m_BeforeDeleteDelegate != null && tmp.m_BeforeDeleteDelegate.Equals(eventHandler)) {
@@ -711,7 +711,7 @@ namespace Outlook {
         /// </summary>
         public virtual void remove_ItemEvents_10_BeforeAttachmentSave(ItemEvents_10_BeforeAttachmentSaveEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
                     if (tmp.m_BeforeAttachmentSaveDelegate != null && tmp.m_BeforeAttachmentSaveDelegate.Equals(eventHandler)) {
@@ -744,7 +744,7 @@ namespace Outlook {
         }
         public virtual void remove_ItemEvents_10_AttachmentRead(ItemEvents_10_AttachmentReadEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
                     if (tmp.m_AttachmentReadDelegate != null && tmp.m_AttachmentReadDelegate.Equals(eventHandler)) {
@@ -777,7 +777,7 @@ namespace Outlook {
         }
         public virtual void remove_ItemEvents_10_AttachmentAdd(ItemEvents_10_AttachmentAddEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
                     if (tmp.m_AttachmentAddDelegate != null && tmp.m_AttachmentAddDelegate.Equals(eventHandler)) {
@@ -810,7 +810,7 @@ namespace Outlook {
         }
         public virtual void remove_ItemEvents_10_BeforeCheckNames(ItemEvents_10_BeforeCheckNamesEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
                     if (tmp.m_BeforeCheckNamesDelegate != null && tmp.m_BeforeCheckNamesDelegate.Equals(eventHandler)) {
@@ -843,7 +843,7 @@ namespace Outlook {
         }
         public virtual void remove_ItemEvents_10_Write(ItemEvents_10_WriteEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
                     if (tmp.m_WriteDelegate != null && tmp.m_WriteDelegate.Equals(eventHandler)) {
@@ -876,7 +876,7 @@ namespace Outlook {
         }
         public virtual void remove_ItemEvents_10_Send(ItemEvents_10_SendEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
                     if (tmp.m_SendDelegate != null && tmp.m_SendDelegate.Equals(eventHandler)) {
@@ -909,7 +909,7 @@ namespace Outlook {
         }
         public virtual void remove_ItemEvents_10_ReplyAll(ItemEvents_10_ReplyAllEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
                     if (tmp.m_ReplyAllDelegate != null && tmp.m_ReplyAllDelegate.Equals(eventHandler)) {
@@ -942,7 +942,7 @@ namespace Outlook {
         }
         public virtual void remove_ItemEvents_10_Reply(ItemEvents_10_ReplyEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
                     if (tmp.m_ReplyDelegate != null && tmp.m_ReplyDelegate.Equals(eventHandler)) {
@@ -975,7 +975,7 @@ namespace Outlook {
         }
         public virtual void remove_ItemEvents_10_Read(ItemEvents_10_ReadEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
                     if (tmp.m_ReadDelegate != null && tmp.m_ReadDelegate.Equals(eventHandler)) {
@@ -1008,7 +1008,7 @@ namespace Outlook {
         }
         public virtual void remove_ItemEvents_10_PropertyChange(ItemEvents_10_PropertyChangeEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
                     if (tmp.m_PropertyChangeDelegate != null && tmp.m_PropertyChangeDelegate.Equals(eventHandler)) {
@@ -1041,7 +1041,7 @@ namespace Outlook {
         }
         public virtual void remove_ItemEvents_10_Close(ItemEvents_10_CloseEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
                     if (tmp.m_CloseDelegate != null && tmp.m_CloseDelegate.Equals(eventHandler)) {
@@ -1074,7 +1074,7 @@ namespace Outlook {
         }
         public virtual void remove_ItemEvents_10_Forward(ItemEvents_10_ForwardEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
                     if (tmp.m_ForwardDelegate != null && tmp.m_ForwardDelegate.Equals(eventHandler)) {
@@ -1107,7 +1107,7 @@ namespace Outlook {
         }
         public virtual void remove_ItemEvents_10_CustomPropertyChange(ItemEvents_10_CustomPropertyChangeEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
                     if (tmp.m_CustomPropertyChangeDelegate != null && tmp.m_CustomPropertyChangeDelegate.Equals(eventHandler)) {
@@ -1140,7 +1140,7 @@ namespace Outlook {
         }
         public virtual void remove_ItemEvents_10_CustomAction(ItemEvents_10_CustomActionEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
                     if (tmp.m_CustomActionDelegate != null && tmp.m_CustomActionDelegate.Equals(eventHandler)) {
@@ -1173,7 +1173,7 @@ namespace Outlook {
         }
         public virtual void remove_ItemEvents_10_Open(ItemEvents_10_OpenEventHandler eventHandler) {
             lock(this) {
-                int count = m_aItemEvents_10Helpers.Count;
+                int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
                     ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
                     if (tmp.m_OpenDelegate != null && tmp.m_OpenDelegate.Equals(eventHandler)) {

@@ -97,7 +97,7 @@ namespace Outlook {
 			{
 				// Count is read before any removal. The loop stops right after a RemoveAt, so the
 				// stale value is never used to index the shrunk list.
-				int count = m_aExplorerEventsHelpers.Count;
+				int count = m_aExplorerEventsHelpers == null ? 0 : m_aExplorerEventsHelpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					ExplorerEvents_SinkHelper helper = (ExplorerEvents_SinkHelper) m_aExplorerEventsHelpers[i];
@@ -163,7 +163,7 @@ namespace Outlook {
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aExplorerEventsHelpers.Count;
+				int count = m_aExplorerEventsHelpers == null ? 0 : m_aExplorerEventsHelpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					ExplorerEvents_SinkHelper helper = (ExplorerEvents_SinkHelper) m_aExplorerEventsHelpers[i];
@@ -214,7 +214,7 @@ namespace Outlook {
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aExplorerEventsHelpers.Count;
+				int count = m_aExplorerEventsHelpers == null ? 0 : m_aExplorerEventsHelpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					ExplorerEvents_SinkHelper helper = (ExplorerEvents_SinkHelper) m_aExplorerEventsHelpers[i];
@@ -265,7 +265,7 @@ namespace Outlook {
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aExplorerEventsHelpers.Count;
+				int count = m_aExplorerEventsHelpers == null ? 0 : m_aExplorerEventsHelpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					ExplorerEvents_SinkHelper helper = (ExplorerEvents_SinkHelper) m_aExplorerEventsHelpers[i];
@@ -316,7 +316,7 @@ namespace Outlook {
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aExplorerEventsHelpers.Count;
+				int count = m_aExplorerEventsHelpers == null ? 0 : m_aExplorerEventsHelpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					ExplorerEvents_SinkHelper helper = (ExplorerEvents_SinkHelper) m_aExplorerEventsHelpers[i];
@@ -367,7 +367,7 @@ namespace Outlook {
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aExplorerEventsHelpers.Count;
+				int count = m_aExplorerEventsHelpers == null ? 0 : m_aExplorerEventsHelpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					ExplorerEvents_SinkHelper helper = (ExplorerEvents_SinkHelper) m_aExplorerEventsHelpers[i];
@@ -418,7 +418,7 @@ namespace Outlook {
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aExplorerEventsHelpers.Count;
+				int count = m_aExplorerEventsHelpers == null ? 0 : m_aExplorerEventsHelpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					ExplorerEvents_SinkHelper helper = (ExplorerEvents_SinkHelper) m_aExplorerEventsHelpers[i];
@@ -469,7 +469,7 @@ namespace Outlook {
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aExplorerEventsHelpers.Count;
+				int count = m_aExplorerEventsHelpers == null ? 0 : m_aExplorerEventsHelpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					ExplorerEvents_SinkHelper helper = (ExplorerEvents_SinkHelper) m_aExplorerEventsHelpers[i];
@@ -538,7 +538,7 @@ namespace Outlook {
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aExplorerEvents_10Helpers.Count;
+				int count = m_aExplorerEvents_10Helpers == null ? 0 : m_aExplorerEvents_10Helpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					ExplorerEvents_10_SinkHelper helper = (ExplorerEvents_10_SinkHelper) m_aExplorerEvents_10Helpers[i];
@@ -586,7 +586,7 @@ namespace Outlook {
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aExplorerEvents_10Helpers.Count;
+				int count = m_aExplorerEvents_10Helpers == null ? 0 : m_aExplorerEvents_10Helpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					ExplorerEvents_10_SinkHelper helper = (ExplorerEvents_10_SinkHelper) m_aExplorerEvents_10Helpers[i];
@@ -634,7 +634,7 @@ namespace Outlook {
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aExplorerEvents_10Helpers.Count;
+				int count = m_aExplorerEvents_10Helpers == null ? 0 : m_aExplorerEvents_10Helpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					ExplorerEvents_10_SinkHelper helper = (ExplorerEvents_10_SinkHelper) m_aExplorerEvents_10Helpers[i];
@@ -686,7 +686,7 @@ namespace Outlook {
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aExplorerEvents_10Helpers.Count;
+				int count = m_aExplorerEvents_10Helpers == null ? 0 : m_aExplorerEvents_10Helpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					ExplorerEvents_10_SinkHelper helper = (ExplorerEvents_10_SinkHelper) m_aExplorerEvents_10Helpers[i];
@@ -734,7 +734,7 @@ namespace Outlook {
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aExplorerEvents_10Helpers.Count;
+				int count = m_aExplorerEvents_10Helpers == null ? 0 : m_aExplorerEvents_10Helpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					ExplorerEvents_10_SinkHelper helper = (ExplorerEvents_10_SinkHelper) m_aExplorerEvents_10Helpers[i];
@@ -782,7 +782,7 @@ namespace Outlook {
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aExplorerEvents_10Helpers.Count;
+				int count = m_aExplorerEvents_10Helpers == null ? 0 : m_aExplorerEvents_10Helpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					ExplorerEvents_10_SinkHelper helper = (ExplorerEvents_10_SinkHelper) m_aExplorerEvents_10Helpers[i];
@@ -830,7 +830,7 @@ namespace Outlook {
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aExplorerEvents_10Helpers.Count;
+				int count = m_aExplorerEvents_10Helpers == null ? 0 : m_aExplorerEvents_10Helpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					ExplorerEvents_10_SinkHelper helper = (ExplorerEvents_10_SinkHelper) m_aExplorerEvents_10Helpers[i];
@@ -887,7 +887,7 @@ namespace Outlook {
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aExplorerEvents_10Helpers.Count;
+				int count = m_aExplorerEvents_10Helpers == null ? 0 : m_aExplorerEvents_10Helpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					ExplorerEvents_10_SinkHelper helper = (ExplorerEvents_10_SinkHelper) m_aExplorerEvents_10Helpers[i];
@@ -935,7 +935,7 @@ namespace Outlook {
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aExplorerEvents_10Helpers.Count;
+				int count = m_aExplorerEvents_10Helpers == null ? 0 : m_aExplorerEvents_10Helpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					ExplorerEvents_10_SinkHelper helper = (ExplorerEvents_10_SinkHelper) m_aExplorerEvents_10Helpers[i];
@@ -983,7 +983,7 @@ namespace Outlook {
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aExplorerEvents_10Helpers.Count;
+				int count = m_aExplorerEvents_10Helpers == null ? 0 : m_aExplorerEvents_10Helpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					ExplorerEvents_10_SinkHelper helper = (ExplorerEvents_10_SinkHelper) m_aExplorerEvents_10Helpers[i];
@@ -1031,7 +1031,7 @@ namespace Outlook {
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aExplorerEvents_10Helpers.Count;
+				int count = m_aExplorerEvents_10Helpers == null ? 0 : m_aExplorerEvents_10Helpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					ExplorerEvents_10_SinkHelper helper = (ExplorerEvents_10_SinkHelper) m_aExplorerEvents_10Helpers[i];
@@ -1079,7 +1079,7 @@ namespace Outlook {
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aExplorerEvents_10Helpers.Count;
+				int count = m_aExplorerEvents_10Helpers == null ? 0 : m_aExplorerEvents_10Helpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					ExplorerEvents_10_SinkHelper helper = (ExplorerEvents_10_SinkHelper) m_aExplorerEvents_10Helpers[i];
@@ -1127,7 +1127,7 @@ namespace Outlook {
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aExplorerEvents_10Helpers.Count;
+				int count = m_aExplorerEvents_10Helpers == null ? 0 : m_aExplorerEvents_10Helpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					ExplorerEvents_10_SinkHelper helper = (ExplorerEvents_10_SinkHelper) m_aExplorerEvents_10Helpers[i];
@@ -1175,7 +1175,7 @@ namespace Outlook {
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aExplorerEvents_10Helpers.Count;
+				int count = m_aExplorerEvents_10Helpers == null ? 0 : m_aExplorerEvents_10Helpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					ExplorerEvents_10_SinkHelper helper = (ExplorerEvents_10_SinkHelper) m_aExplorerEvents_10Helpers[i];
@@ -1223,7 +1223,7 @@ namespace Outlook {
 			Monitor.Enter(this);
 			try
 			{
-				int count = m_aExplorerEvents_10Helpers.Count;
+				int count = m_aExplorerEvents_10Helpers == null ? 0 : m_aExplorerEvents_10Helpers.Count;
 				for (int i = 0; i < count; i++)
 				{
 					ExplorerEvents_10_SinkHelper helper = (ExplorerEvents_10_SinkHelper) m_aExplorerEvents_10Helpers[i];

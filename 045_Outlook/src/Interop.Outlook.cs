@@ -319,7 +319,7 @@ namespace Outlook
 			{
 				// Count is taken before any removal. iCnt equal to 1 therefore means the list held
 				// only this sink and is empty after RemoveAt.
-				System.Int32 iCnt = m_aItemEventsHelpers.Count;
+				System.Int32 iCnt = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				Outlook.ItemEvents_SinkHelper tmp_SinkHelper;
 				// Linear search in add order. With duplicates, the earliest added matching sink is
 				// removed first.
@@ -383,7 +383,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEventsHelpers.Count;
+				System.Int32 iCnt = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				Outlook.ItemEvents_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -433,7 +433,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEventsHelpers.Count;
+				System.Int32 iCnt = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				Outlook.ItemEvents_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -483,7 +483,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEventsHelpers.Count;
+				System.Int32 iCnt = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				Outlook.ItemEvents_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -533,7 +533,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEventsHelpers.Count;
+				System.Int32 iCnt = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				Outlook.ItemEvents_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -583,7 +583,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEventsHelpers.Count;
+				System.Int32 iCnt = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				Outlook.ItemEvents_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -633,7 +633,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEventsHelpers.Count;
+				System.Int32 iCnt = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				Outlook.ItemEvents_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -683,7 +683,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEventsHelpers.Count;
+				System.Int32 iCnt = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				Outlook.ItemEvents_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -733,7 +733,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEventsHelpers.Count;
+				System.Int32 iCnt = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				Outlook.ItemEvents_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -783,7 +783,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEventsHelpers.Count;
+				System.Int32 iCnt = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				Outlook.ItemEvents_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -833,7 +833,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEventsHelpers.Count;
+				System.Int32 iCnt = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				Outlook.ItemEvents_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -883,7 +883,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEventsHelpers.Count;
+				System.Int32 iCnt = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				Outlook.ItemEvents_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -933,7 +933,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEventsHelpers.Count;
+				System.Int32 iCnt = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				Outlook.ItemEvents_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -983,7 +983,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEventsHelpers.Count;
+				System.Int32 iCnt = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				Outlook.ItemEvents_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -1033,7 +1033,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEventsHelpers.Count;
+				System.Int32 iCnt = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				Outlook.ItemEvents_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -1118,7 +1118,7 @@ namespace Outlook
 			{
 				// As in the ItemEvents set, a count of 1 before removal means this is the last
 				// ItemEvents_10 sink.
-				System.Int32 iCnt = m_aItemEvents_10Helpers.Count;
+				System.Int32 iCnt = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				Outlook.ItemEvents_10_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -1177,7 +1177,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEvents_10Helpers.Count;
+				System.Int32 iCnt = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				Outlook.ItemEvents_10_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -1227,7 +1227,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEvents_10Helpers.Count;
+				System.Int32 iCnt = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				Outlook.ItemEvents_10_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -1277,7 +1277,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEvents_10Helpers.Count;
+				System.Int32 iCnt = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				Outlook.ItemEvents_10_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -1327,7 +1327,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEvents_10Helpers.Count;
+				System.Int32 iCnt = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				Outlook.ItemEvents_10_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -1377,7 +1377,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEvents_10Helpers.Count;
+				System.Int32 iCnt = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				Outlook.ItemEvents_10_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -1427,7 +1427,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEvents_10Helpers.Count;
+				System.Int32 iCnt = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				Outlook.ItemEvents_10_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -1477,7 +1477,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEvents_10Helpers.Count;
+				System.Int32 iCnt = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				Outlook.ItemEvents_10_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -1527,7 +1527,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEvents_10Helpers.Count;
+				System.Int32 iCnt = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				Outlook.ItemEvents_10_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -1577,7 +1577,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEvents_10Helpers.Count;
+				System.Int32 iCnt = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				Outlook.ItemEvents_10_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -1627,7 +1627,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEvents_10Helpers.Count;
+				System.Int32 iCnt = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				Outlook.ItemEvents_10_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -1677,7 +1677,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEvents_10Helpers.Count;
+				System.Int32 iCnt = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				Outlook.ItemEvents_10_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -1727,7 +1727,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEvents_10Helpers.Count;
+				System.Int32 iCnt = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				Outlook.ItemEvents_10_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -1777,7 +1777,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEvents_10Helpers.Count;
+				System.Int32 iCnt = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				Outlook.ItemEvents_10_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -1827,7 +1827,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEvents_10Helpers.Count;
+				System.Int32 iCnt = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				Outlook.ItemEvents_10_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{
@@ -1877,7 +1877,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				System.Int32 iCnt = m_aItemEvents_10Helpers.Count;
+				System.Int32 iCnt = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				Outlook.ItemEvents_10_SinkHelper tmp_SinkHelper;
 				for(System.Int32 i=0;i<iCnt;i++)
 				{

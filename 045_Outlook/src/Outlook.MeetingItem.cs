@@ -58,7 +58,7 @@ namespace Outlook
 			{
 				// The count is read once before the loop. Because the loop breaks as soon as it
 				// removes an item, this stale bound is never used after the list shrinks.
-				int limit = m_aItemEventsHelpers.Count;
+				int limit = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_SinkHelper theSinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -113,7 +113,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEventsHelpers.Count;
+				int limit = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_SinkHelper theSinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -157,7 +157,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEventsHelpers.Count;
+				int limit = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_SinkHelper theSinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -201,7 +201,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEventsHelpers.Count;
+				int limit = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_SinkHelper theSinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -245,7 +245,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEventsHelpers.Count;
+				int limit = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_SinkHelper theSinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -289,7 +289,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEventsHelpers.Count;
+				int limit = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_SinkHelper theSinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -333,7 +333,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEventsHelpers.Count;
+				int limit = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_SinkHelper theSinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -377,7 +377,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEventsHelpers.Count;
+				int limit = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_SinkHelper theSinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -421,7 +421,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEventsHelpers.Count;
+				int limit = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_SinkHelper theSinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -465,7 +465,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEventsHelpers.Count;
+				int limit = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_SinkHelper theSinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -509,7 +509,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEventsHelpers.Count;
+				int limit = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_SinkHelper theSinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -553,7 +553,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEventsHelpers.Count;
+				int limit = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_SinkHelper theSinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -597,7 +597,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEventsHelpers.Count;
+				int limit = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_SinkHelper theSinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -641,7 +641,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEventsHelpers.Count;
+				int limit = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_SinkHelper theSinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -685,7 +685,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEventsHelpers.Count;
+				int limit = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_SinkHelper theSinkHelper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
@@ -766,7 +766,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEvents_10Helpers.Count;
+				int limit = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_10_SinkHelper theSinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -815,7 +815,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEvents_10Helpers.Count;
+				int limit = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_10_SinkHelper theSinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -859,7 +859,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEvents_10Helpers.Count;
+				int limit = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_10_SinkHelper theSinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -903,7 +903,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEvents_10Helpers.Count;
+				int limit = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_10_SinkHelper theSinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -947,7 +947,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEvents_10Helpers.Count;
+				int limit = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_10_SinkHelper theSinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -991,7 +991,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEvents_10Helpers.Count;
+				int limit = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_10_SinkHelper theSinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -1035,7 +1035,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEvents_10Helpers.Count;
+				int limit = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_10_SinkHelper theSinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -1079,7 +1079,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEvents_10Helpers.Count;
+				int limit = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_10_SinkHelper theSinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -1123,7 +1123,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEvents_10Helpers.Count;
+				int limit = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_10_SinkHelper theSinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -1167,7 +1167,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEvents_10Helpers.Count;
+				int limit = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_10_SinkHelper theSinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -1211,7 +1211,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEvents_10Helpers.Count;
+				int limit = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_10_SinkHelper theSinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -1255,7 +1255,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEvents_10Helpers.Count;
+				int limit = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_10_SinkHelper theSinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -1299,7 +1299,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEvents_10Helpers.Count;
+				int limit = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_10_SinkHelper theSinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -1343,7 +1343,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEvents_10Helpers.Count;
+				int limit = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_10_SinkHelper theSinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -1387,7 +1387,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEvents_10Helpers.Count;
+				int limit = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_10_SinkHelper theSinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
@@ -1431,7 +1431,7 @@ namespace Outlook
 		{
 			lock(this)
 			{
-				int limit = m_aItemEvents_10Helpers.Count;
+				int limit = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for(int index = 0; index < limit; index++)
 				{
 					ItemEvents_10_SinkHelper theSinkHelper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];

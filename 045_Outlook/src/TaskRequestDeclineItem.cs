@@ -80,7 +80,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_SinkHelper) m_aItemEventsHelpers[i];
@@ -141,7 +141,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_SinkHelper) m_aItemEventsHelpers[i];
@@ -187,7 +187,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_SinkHelper) m_aItemEventsHelpers[i];
@@ -229,7 +229,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_SinkHelper) m_aItemEventsHelpers[i];
@@ -275,7 +275,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_SinkHelper) m_aItemEventsHelpers[i];
@@ -320,7 +320,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_SinkHelper) m_aItemEventsHelpers[i];
@@ -365,7 +365,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_SinkHelper) m_aItemEventsHelpers[i];
@@ -411,7 +411,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_SinkHelper) m_aItemEventsHelpers[i];
@@ -456,7 +456,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_SinkHelper) m_aItemEventsHelpers[i];
@@ -501,7 +501,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_SinkHelper) m_aItemEventsHelpers[i];
@@ -546,7 +546,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_SinkHelper) m_aItemEventsHelpers[i];
@@ -591,7 +591,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_SinkHelper) m_aItemEventsHelpers[i];
@@ -636,7 +636,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_SinkHelper) m_aItemEventsHelpers[i];
@@ -681,7 +681,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_SinkHelper) m_aItemEventsHelpers[i];
@@ -727,7 +727,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEventsHelpers.Count;
+				int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_SinkHelper) m_aItemEventsHelpers[i];
@@ -800,7 +800,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_10_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_10_SinkHelper) m_aItemEvents_10Helpers[i];
@@ -855,7 +855,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_10_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_10_SinkHelper) m_aItemEvents_10Helpers[i];
@@ -894,7 +894,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_10_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_10_SinkHelper) m_aItemEvents_10Helpers[i];
@@ -933,7 +933,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_10_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_10_SinkHelper) m_aItemEvents_10Helpers[i];
@@ -972,7 +972,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_10_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_10_SinkHelper) m_aItemEvents_10Helpers[i];
@@ -1011,7 +1011,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_10_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_10_SinkHelper) m_aItemEvents_10Helpers[i];
@@ -1050,7 +1050,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_10_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_10_SinkHelper) m_aItemEvents_10Helpers[i];
@@ -1089,7 +1089,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_10_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_10_SinkHelper) m_aItemEvents_10Helpers[i];
@@ -1128,7 +1128,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_10_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_10_SinkHelper) m_aItemEvents_10Helpers[i];
@@ -1167,7 +1167,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_10_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_10_SinkHelper) m_aItemEvents_10Helpers[i];
@@ -1206,7 +1206,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_10_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_10_SinkHelper) m_aItemEvents_10Helpers[i];
@@ -1245,7 +1245,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_10_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_10_SinkHelper) m_aItemEvents_10Helpers[i];
@@ -1284,7 +1284,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_10_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_10_SinkHelper) m_aItemEvents_10Helpers[i];
@@ -1323,7 +1323,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_10_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_10_SinkHelper) m_aItemEvents_10Helpers[i];
@@ -1362,7 +1362,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_10_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_10_SinkHelper) m_aItemEvents_10Helpers[i];
@@ -1401,7 +1401,7 @@ namespace Outlook
 		{
 			lock (this)
 			{
-				int count = m_aItemEvents_10Helpers.Count;
+				int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 				for (int i = 0; i < count; i += 1)
 				{
 					Outlook.ItemEvents_10_SinkHelper tmpSinkHelper = (Outlook.ItemEvents_10_SinkHelper) m_aItemEvents_10Helpers[i];
