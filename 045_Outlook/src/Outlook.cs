@@ -121,28 +121,28 @@ namespace Outlook
 			[MethodImpl(MethodImplOptions.Synchronized)]
 			remove
 			{
-				int num = m_aSyncObjectEventsHelpers == null ? 0 : m_aSyncObjectEventsHelpers.Count;
-				int num2 = 0;
+				int count = m_aSyncObjectEventsHelpers == null ? 0 : m_aSyncObjectEventsHelpers.Count;
+				int i = 0;
 				// With no registered sinks there is nothing to match, so removing an unknown
 				// handler is a silent no-op.
-				if (0 >= num)
+				if (0 >= count)
 				{
 					return;
 				}
 				do
 				{
-					SyncObjectEvents_SinkHelper sinkHelper = (SyncObjectEvents_SinkHelper)m_aSyncObjectEventsHelpers[num2];
+					SyncObjectEvents_SinkHelper sinkHelper = (SyncObjectEvents_SinkHelper)m_aSyncObjectEventsHelpers[i];
 					// Delegate Equals compares target and method, so removal works with a freshly
 					// built delegate for the same method. Only the first match is detached.
 					if (sinkHelper.m_SyncEndDelegate != null && sinkHelper.m_SyncEndDelegate.Equals(value))
 					{
 						// The helper leaves the list before Unadvise runs, so it is gone from the
 						// list even if Unadvise throws.
-						m_aSyncObjectEventsHelpers.RemoveAt(num2);
+						m_aSyncObjectEventsHelpers.RemoveAt(i);
 						m_SyncObjectEventsCP.Unadvise(sinkHelper.m_dwCookie);
-						// num is the count taken before RemoveAt, so num <= 1 means the sink just
+						// count was taken before RemoveAt, so count <= 1 means the sink just
 						// removed was the last one.
-						if (num <= 1)
+						if (count <= 1)
 						{
 							// Dropping the connection point and list makes the next add run
 							// InitSyncObjectEvents again and start a fresh list.
@@ -153,10 +153,10 @@ namespace Outlook
 					}
 					checked
 					{
-						num2++;
+						i++;
 					}
 				}
-				while (num2 < num);
+				while (i < count);
 			}
 		}
 
@@ -182,20 +182,20 @@ namespace Outlook
 			[MethodImpl(MethodImplOptions.Synchronized)]
 			remove
 			{
-				int num = m_aSyncObjectEventsHelpers == null ? 0 : m_aSyncObjectEventsHelpers.Count;
-				int num2 = 0;
-				if (0 >= num)
+				int count = m_aSyncObjectEventsHelpers == null ? 0 : m_aSyncObjectEventsHelpers.Count;
+				int i = 0;
+				if (0 >= count)
 				{
 					return;
 				}
 				do
 				{
-					SyncObjectEvents_SinkHelper sinkHelper = (SyncObjectEvents_SinkHelper)m_aSyncObjectEventsHelpers[num2];
+					SyncObjectEvents_SinkHelper sinkHelper = (SyncObjectEvents_SinkHelper)m_aSyncObjectEventsHelpers[i];
 					if (sinkHelper.m_OnErrorDelegate != null && sinkHelper.m_OnErrorDelegate.Equals(value))
 					{
-						m_aSyncObjectEventsHelpers.RemoveAt(num2);
+						m_aSyncObjectEventsHelpers.RemoveAt(i);
 						m_SyncObjectEventsCP.Unadvise(sinkHelper.m_dwCookie);
-						if (num <= 1)
+						if (count <= 1)
 						{
 							m_SyncObjectEventsCP = null;
 							m_aSyncObjectEventsHelpers = null;
@@ -204,10 +204,10 @@ namespace Outlook
 					}
 					checked
 					{
-						num2++;
+						i++;
 					}
 				}
-				while (num2 < num);
+				while (i < count);
 			}
 		}
 
@@ -233,20 +233,20 @@ namespace Outlook
 			[MethodImpl(MethodImplOptions.Synchronized)]
 			remove
 			{
-				int num = m_aSyncObjectEventsHelpers == null ? 0 : m_aSyncObjectEventsHelpers.Count;
-				int num2 = 0;
-				if (0 >= num)
+				int count = m_aSyncObjectEventsHelpers == null ? 0 : m_aSyncObjectEventsHelpers.Count;
+				int i = 0;
+				if (0 >= count)
 				{
 					return;
 				}
 				do
 				{
-					SyncObjectEvents_SinkHelper sinkHelper = (SyncObjectEvents_SinkHelper)m_aSyncObjectEventsHelpers[num2];
+					SyncObjectEvents_SinkHelper sinkHelper = (SyncObjectEvents_SinkHelper)m_aSyncObjectEventsHelpers[i];
 					if (sinkHelper.m_ProgressDelegate != null && sinkHelper.m_ProgressDelegate.Equals(value))
 					{
-						m_aSyncObjectEventsHelpers.RemoveAt(num2);
+						m_aSyncObjectEventsHelpers.RemoveAt(i);
 						m_SyncObjectEventsCP.Unadvise(sinkHelper.m_dwCookie);
-						if (num <= 1)
+						if (count <= 1)
 						{
 							m_SyncObjectEventsCP = null;
 							m_aSyncObjectEventsHelpers = null;
@@ -255,10 +255,10 @@ namespace Outlook
 					}
 					checked
 					{
-						num2++;
+						i++;
 					}
 				}
-				while (num2 < num);
+				while (i < count);
 			}
 		}
 
@@ -284,20 +284,20 @@ namespace Outlook
 			[MethodImpl(MethodImplOptions.Synchronized)]
 			remove
 			{
-				int num = m_aSyncObjectEventsHelpers == null ? 0 : m_aSyncObjectEventsHelpers.Count;
-				int num2 = 0;
-				if (0 >= num)
+				int count = m_aSyncObjectEventsHelpers == null ? 0 : m_aSyncObjectEventsHelpers.Count;
+				int i = 0;
+				if (0 >= count)
 				{
 					return;
 				}
 				do
 				{
-					SyncObjectEvents_SinkHelper sinkHelper = (SyncObjectEvents_SinkHelper)m_aSyncObjectEventsHelpers[num2];
+					SyncObjectEvents_SinkHelper sinkHelper = (SyncObjectEvents_SinkHelper)m_aSyncObjectEventsHelpers[i];
 					if (sinkHelper.m_SyncStartDelegate != null && sinkHelper.m_SyncStartDelegate.Equals(value))
 					{
-						m_aSyncObjectEventsHelpers.RemoveAt(num2);
+						m_aSyncObjectEventsHelpers.RemoveAt(i);
 						m_SyncObjectEventsCP.Unadvise(sinkHelper.m_dwCookie);
-						if (num <= 1)
+						if (count <= 1)
 						{
 							m_SyncObjectEventsCP = null;
 							m_aSyncObjectEventsHelpers = null;
@@ -306,10 +306,10 @@ namespace Outlook
 					}
 					checked
 					{
-						num2++;
+						i++;
 					}
 				}
-				while (num2 < num);
+				while (i < count);
 			}
 	}
 
