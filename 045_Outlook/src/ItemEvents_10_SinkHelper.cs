@@ -52,10 +52,7 @@ namespace Outlook
         {
             if (m_BeforeAttachmentSaveDelegate != null)
             {
-                int r;
-                
-                r = m_BeforeAttachmentSaveDelegate.Invoke(a, ref b);
-                return r;
+                return m_BeforeAttachmentSaveDelegate.Invoke(a, ref b);
             }
             // With no handler registered every int-returning event reports 0 and leaves its ref
             // arguments as they arrived, so a missing handler never cancels anything.
@@ -65,10 +62,7 @@ namespace Outlook
         {
             if (m_AttachmentReadDelegate != null)
             {
-                int r;
-                
-                r = m_AttachmentReadDelegate.Invoke(a);
-                return r;
+                return m_AttachmentReadDelegate.Invoke(a);
             }
             return 0;
         }
@@ -76,10 +70,7 @@ namespace Outlook
         {
             if (m_AttachmentAddDelegate != null)
             {
-                int r;
-                
-                r = m_AttachmentAddDelegate.Invoke(a);
-                return r;
+                return m_AttachmentAddDelegate.Invoke(a);
             }
             return 0;
         }
@@ -87,10 +78,7 @@ namespace Outlook
         {
             if (m_BeforeCheckNamesDelegate != null)
             {
-                int r;
-                
-                r = m_BeforeCheckNamesDelegate.Invoke(ref a);
-                return r;
+                return m_BeforeCheckNamesDelegate.Invoke(ref a);
             }
             return 0;
         }
@@ -98,10 +86,7 @@ namespace Outlook
         {
             if (m_WriteDelegate != null)
             {
-                int r;
-                
-                r = m_WriteDelegate.Invoke(ref a);
-                return r;
+                return m_WriteDelegate.Invoke(ref a);
             }
             return 0;
         }
@@ -109,10 +94,7 @@ namespace Outlook
         {
             if (m_SendDelegate != null)
             {
-                int r;
-                
-                r = m_SendDelegate.Invoke(ref a);
-                return r;
+                return m_SendDelegate.Invoke(ref a);
             }
             return 0;
         }
@@ -120,10 +102,7 @@ namespace Outlook
         {
             if (m_ReplyAllDelegate != null)
             {
-                int r;
-                
-                r = m_ReplyAllDelegate.Invoke(a, ref b);
-                return r;
+                return m_ReplyAllDelegate.Invoke(a, ref b);
             }
             return 0;
         }
@@ -131,10 +110,7 @@ namespace Outlook
         {
             if (m_ReplyDelegate != null)
             {
-                int r;
-                
-                r = m_ReplyDelegate.Invoke(a, ref b);
-                return r;
+                return m_ReplyDelegate.Invoke(a, ref b);
             }
             return 0;
         }
@@ -142,10 +118,7 @@ namespace Outlook
         {
             if (m_ReadDelegate != null)
             {
-                int r;
-                
-                r = m_ReadDelegate.Invoke();
-                return r;
+                return m_ReadDelegate.Invoke();
             }
             return 0;
         }
@@ -157,10 +130,7 @@ namespace Outlook
         {
             if (m_PropertyChangeDelegate != null)
             {
-                int r;
-                
-                r = m_PropertyChangeDelegate.Invoke(a);
-                return r;
+                return m_PropertyChangeDelegate.Invoke(a);
             }
             return 0;
         }
@@ -168,10 +138,7 @@ namespace Outlook
         {
             if (m_CloseDelegate != null)
             {
-                int r;
-                
-                r = m_CloseDelegate.Invoke(ref a);
-                return r;
+                return m_CloseDelegate.Invoke(ref a);
             }
             return 0;
         }
@@ -179,10 +146,7 @@ namespace Outlook
         {
             if (m_ForwardDelegate != null)
             {
-                int r;
-                
-                r = m_ForwardDelegate.Invoke(a, ref b);
-                return r;
+                return m_ForwardDelegate.Invoke(a, ref b);
             }
             return 0;
         }
@@ -190,10 +154,7 @@ namespace Outlook
         {
             if (m_CustomPropertyChangeDelegate != null)
             {
-                int r;
-                
-                r = m_CustomPropertyChangeDelegate.Invoke(a);
-                return r;
+                return m_CustomPropertyChangeDelegate.Invoke(a);
             }
             return 0;
         }
@@ -205,10 +166,7 @@ namespace Outlook
         {
             if (m_CustomActionDelegate != null)
             {
-                int r;
-                
-                r = m_CustomActionDelegate.Invoke(a, b, ref c);
-                return r;
+                return m_CustomActionDelegate.Invoke(a, b, ref c);
             }
             return 0;
         }
@@ -216,10 +174,7 @@ namespace Outlook
         {
             if (m_OpenDelegate != null)
             {
-                int r;
-                
-                r = m_OpenDelegate.Invoke(ref a);
-                return r;
+                return m_OpenDelegate.Invoke(ref a);
             }
             return 0;
         }
