@@ -46,7 +46,7 @@ namespace Outlook {
 			// A failed HRESULT from this call comes back as an exception. In that case tmp is
 			// never stored.
 			oCPC.FindConnectionPoint(ref tmp2, out tmp);
-			m_ExplorerEventsCP = (UCOMIConnectionPoint) tmp;
+			m_ExplorerEventsCP = tmp;
 			// The list is created only after the connection point is found. Code that sees a
 			// non-null m_ExplorerEventsCP can therefore rely on the list existing too.
 			m_aExplorerEventsHelpers = new ArrayList();
@@ -502,7 +502,7 @@ namespace Outlook {
 			UCOMIConnectionPointContainer oCPC = (UCOMIConnectionPointContainer) this;
 			Guid tmp2 = new Guid(new byte[] { 15, 48, 6, 0, 0, 0, 0, 0, 192, 0, 0, 0, 0, 0, 0, 70 }); // {0006300F-0000-0000-C000-000000000046}
 			oCPC.FindConnectionPoint(ref tmp2, out tmp);
-			m_ExplorerEvents_10CP = (UCOMIConnectionPoint) tmp;
+			m_ExplorerEvents_10CP = tmp;
 			m_aExplorerEvents_10Helpers = new ArrayList();
 		}
 		/// <summary>
