@@ -37,16 +37,16 @@ namespace Outlook {
 		/// </summary>
 		void InitExplorerEvents()
 		{
-			UCOMIConnectionPoint tmp;
+			UCOMIConnectionPoint cp;
 			// The class does not declare UCOMIConnectionPointContainer. The cast works only if the
 			// runtime can get that interface from the underlying COM object; if it cannot, an
 			// InvalidCastException is thrown here.
 			UCOMIConnectionPointContainer oCPC = (UCOMIConnectionPointContainer) this;
-			Guid tmp2 = new Guid(new byte[] { 79, 48, 6, 0, 0, 0, 0, 0, 192, 0, 0, 0, 0, 0, 0, 70 }); // {0006304F-0000-0000-C000-000000000046}
-			// A failed HRESULT from this call comes back as an exception. In that case tmp is
+			Guid iid = new Guid(new byte[] { 79, 48, 6, 0, 0, 0, 0, 0, 192, 0, 0, 0, 0, 0, 0, 70 }); // {0006304F-0000-0000-C000-000000000046}
+			// A failed HRESULT from this call comes back as an exception. In that case cp is
 			// never stored.
-			oCPC.FindConnectionPoint(ref tmp2, out tmp);
-			m_ExplorerEventsCP = tmp;
+			oCPC.FindConnectionPoint(ref iid, out cp);
+			m_ExplorerEventsCP = cp;
 			// The list is created only after the connection point is found. Code that sees a
 			// non-null m_ExplorerEventsCP can therefore rely on the list existing too.
 			m_aExplorerEventsHelpers = new ArrayList();
@@ -498,11 +498,11 @@ namespace Outlook {
 		/// </summary>
 		void InitExplorerEvents_10()
 		{
-			UCOMIConnectionPoint tmp;
+			UCOMIConnectionPoint cp;
 			UCOMIConnectionPointContainer oCPC = (UCOMIConnectionPointContainer) this;
-			Guid tmp2 = new Guid(new byte[] { 15, 48, 6, 0, 0, 0, 0, 0, 192, 0, 0, 0, 0, 0, 0, 70 }); // {0006300F-0000-0000-C000-000000000046}
-			oCPC.FindConnectionPoint(ref tmp2, out tmp);
-			m_ExplorerEvents_10CP = tmp;
+			Guid iid = new Guid(new byte[] { 15, 48, 6, 0, 0, 0, 0, 0, 192, 0, 0, 0, 0, 0, 0, 70 }); // {0006300F-0000-0000-C000-000000000046}
+			oCPC.FindConnectionPoint(ref iid, out cp);
+			m_ExplorerEvents_10CP = cp;
 			m_aExplorerEvents_10Helpers = new ArrayList();
 		}
 		/// <summary>
