@@ -260,7 +260,7 @@ namespace Outlook
 			// If the object has no connection point for this ID, the call throws. In that case the
 			// fields below stay unset and the add that triggered it fails before Advise.
 			pConnPointContainer.FindConnectionPoint(ref tmp_guid, out pConnPoint);
-			m_ItemEventsCP = (System.Runtime.InteropServices.UCOMIConnectionPoint)pConnPoint;
+			m_ItemEventsCP = pConnPoint;
 			// A fresh list each time. Init only runs when the previous list was dropped, so no
 			// sinks carry over.
 			m_aItemEventsHelpers = new System.Collections.ArrayList();
@@ -1074,7 +1074,7 @@ namespace Outlook
 				= new System.Guid
 				(new byte[] {43, 48, 6, 0, 0, 0, 0, 0, 192, 0, 0, 0, 0, 0, 0, 70});
 			pConnPointContainer.FindConnectionPoint(ref tmp_guid, out pConnPoint);
-			m_ItemEvents_10CP = (System.Runtime.InteropServices.UCOMIConnectionPoint)pConnPoint;
+			m_ItemEvents_10CP = pConnPoint;
 			m_aItemEvents_10Helpers = new System.Collections.ArrayList();
 		}
 
