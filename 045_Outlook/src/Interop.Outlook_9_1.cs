@@ -205,7 +205,7 @@ namespace Outlook
 			System.Runtime.InteropServices.UCOMIConnectionPointContainer CPC = (System.Runtime.InteropServices.UCOMIConnectionPointContainer) this;
 			System.Guid tmpGUID = new System.Guid ("0006307D-0000-0000-C000-000000000046");
 			CPC.FindConnectionPoint (ref tmpGUID,out tempConnectionPoint);
-			m_InspectorEventsCP = (System.Runtime.InteropServices.UCOMIConnectionPoint) tempConnectionPoint;
+			m_InspectorEventsCP = tempConnectionPoint;
 			m_aInspectorEventsHelpers = new System.Collections.ArrayList();
 		}
 
@@ -798,7 +798,7 @@ namespace Outlook
 			System.Runtime.InteropServices.UCOMIConnectionPointContainer CPC = (System.Runtime.InteropServices.UCOMIConnectionPointContainer) this;
 			System.Guid tmpGUID = new System.Guid ("0006302A-0000-0000-C000-000000000046");
 			CPC.FindConnectionPoint (ref tmpGUID,out tempConnectionPoint);
-			m_InspectorEvents_10CP = (System.Runtime.InteropServices.UCOMIConnectionPoint) tempConnectionPoint;
+			m_InspectorEvents_10CP = tempConnectionPoint;
 			m_aInspectorEvents_10Helpers = new System.Collections.ArrayList();
 		}
 	}
@@ -1060,7 +1060,7 @@ namespace Outlook {
             // case neither field is assigned, m_ItemEventsCP stays null, and the next add tries
             // again.
             pCPC.FindConnectionPoint(ref g, out pCP);
-            this.m_ItemEventsCP = ((System.Runtime.InteropServices.UCOMIConnectionPoint)(pCP));
+            this.m_ItemEventsCP = pCP;
             // The list is set together with the connection point, which keeps the rule that both
             // are null or both are set.
             this.m_aItemEventsHelpers = new System.Collections.ArrayList();
@@ -1839,7 +1839,7 @@ namespace Outlook {
             // A failed lookup leaves m_ItemEvents_10CP null, so the next ItemEvents_10 add tries
             // again.
             pCPC.FindConnectionPoint(ref g, out pCP);
-            this.m_ItemEvents_10CP = ((System.Runtime.InteropServices.UCOMIConnectionPoint)(pCP));
+            this.m_ItemEvents_10CP = pCP;
             this.m_aItemEvents_10Helpers = new System.Collections.ArrayList();
         }
         
@@ -2649,7 +2649,7 @@ namespace Outlook {
 			// match the event interface the sink helpers implement.
 			System.Guid outTemp; byte[] outBytes = new byte[16]; outBytes[0] = 0x78; outBytes[1] = 0x30; outBytes[2] = 0x6; outBytes[3] = 0x0; outBytes[4] = 0x0; outBytes[5] = 0x0; outBytes[6] = 0x0; outBytes[7] = 0x0; outBytes[8] = 0xc0; outBytes[9] = 0x0; outBytes[10] = 0x0; outBytes[11] = 0x0; outBytes[12] = 0x0; outBytes[13] = 0x0; outBytes[14] = 0x0; outBytes[15] = 0x46; outTemp = new System.Guid(outBytes);
 			pCPContainer.FindConnectionPoint(ref outTemp, out pCP);
-			m_ExplorersEventsCP = (UCOMIConnectionPoint)pCP;
+			m_ExplorersEventsCP = pCP;
 			m_aExplorersEventsHelpers = new ArrayList();
 		}
 
@@ -2725,7 +2725,7 @@ namespace Outlook {
 			UCOMIConnectionPointContainer pCPContainer = (UCOMIConnectionPointContainer)this;
 			System.Guid outTemp; byte[] outBytes = new byte[16]; outBytes[0] = 0x79; outBytes[1] = 0x30; outBytes[2] = 0x6; outBytes[3] = 0x0; outBytes[4] = 0x0; outBytes[5] = 0x0; outBytes[6] = 0x0; outBytes[7] = 0x0; outBytes[8] = 0xc0; outBytes[9] = 0x0; outBytes[10] = 0x0; outBytes[11] = 0x0; outBytes[12] = 0x0; outBytes[13] = 0x0; outBytes[14] = 0x0; outBytes[15] = 0x46; outTemp = new System.Guid(outBytes);
 			pCPContainer.FindConnectionPoint(ref outTemp, out pCP);
-			m_InspectorsEventsCP = (UCOMIConnectionPoint)pCP;
+			m_InspectorsEventsCP = pCP;
 			m_aInspectorsEventsHelpers = new ArrayList();
 		}
 
@@ -2788,7 +2788,7 @@ namespace Outlook {
 			UCOMIConnectionPointContainer pCPContainer = (UCOMIConnectionPointContainer)this;
 			System.Guid outTemp; byte[] outBytes = new byte[16]; outBytes[0] = 0x76; outBytes[1] = 0x30; outBytes[2] = 0x6; outBytes[3] = 0x0; outBytes[4] = 0x0; outBytes[5] = 0x0; outBytes[6] = 0x0; outBytes[7] = 0x0; outBytes[8] = 0xc0; outBytes[9] = 0x0; outBytes[10] = 0x0; outBytes[11] = 0x0; outBytes[12] = 0x0; outBytes[13] = 0x0; outBytes[14] = 0x0; outBytes[15] = 0x46; outTemp = new System.Guid(outBytes);
 			pCPContainer.FindConnectionPoint(ref outTemp, out pCP);
-			m_FoldersEventsCP = (UCOMIConnectionPoint)pCP;
+			m_FoldersEventsCP = pCP;
 			m_aFoldersEventsHelpers = new ArrayList();
 		}
 
@@ -2999,7 +2999,7 @@ namespace Outlook {
 			UCOMIConnectionPointContainer pCPContainer = (UCOMIConnectionPointContainer)this;
 			System.Guid outTemp; byte[] outBytes = new byte[16]; outBytes[0] = 0x77; outBytes[1] = 0x30; outBytes[2] = 0x6; outBytes[3] = 0x0; outBytes[4] = 0x0; outBytes[5] = 0x0; outBytes[6] = 0x0; outBytes[7] = 0x0; outBytes[8] = 0xc0; outBytes[9] = 0x0; outBytes[10] = 0x0; outBytes[11] = 0x0; outBytes[12] = 0x0; outBytes[13] = 0x0; outBytes[14] = 0x0; outBytes[15] = 0x46; outTemp = new System.Guid(outBytes);
 			pCPContainer.FindConnectionPoint(ref outTemp, out pCP);
-			m_ItemsEventsCP = (UCOMIConnectionPoint)pCP;
+			m_ItemsEventsCP = pCP;
 			m_aItemsEventsHelpers = new ArrayList();
 		}
 
@@ -3218,7 +3218,7 @@ namespace Outlook
                 0x8c, 0x30, 6, 0, 0, 0, 0, 0, 0xc0, 0, 0, 0, 0, 0, 0, 0x46
              });
             container.FindConnectionPoint(ref riid, out ppCP);
-            this.m_NameSpaceEventsCP = (UCOMIConnectionPoint) ppCP;
+            this.m_NameSpaceEventsCP = ppCP;
             this.m_aNameSpaceEventsHelpers = new ArrayList();
         }
 
@@ -3380,7 +3380,7 @@ namespace Outlook
             // The connection point is looked up once and reused by every later add until the last
             // handler is removed.
             container.FindConnectionPoint(ref riid, out ppCP);
-            this.m_OutlookBarGroupsEventsCP = (UCOMIConnectionPoint) ppCP;
+            this.m_OutlookBarGroupsEventsCP = ppCP;
             this.m_aOutlookBarGroupsEventsHelpers = new ArrayList();
         }
 
@@ -3650,7 +3650,7 @@ namespace Outlook
                 0x7a, 0x30, 6, 0, 0, 0, 0, 0, 0xc0, 0, 0, 0, 0, 0, 0, 0x46
              });
             container.FindConnectionPoint(ref riid, out ppCP);
-            this.m_OutlookBarPaneEventsCP = (UCOMIConnectionPoint) ppCP;
+            this.m_OutlookBarPaneEventsCP = ppCP;
             this.m_aOutlookBarPaneEventsHelpers = new ArrayList();
         }
 
@@ -3862,7 +3862,7 @@ namespace Outlook
                 0x7c, 0x30, 6, 0, 0, 0, 0, 0, 0xc0, 0, 0, 0, 0, 0, 0, 0x46
              });
             container.FindConnectionPoint(ref riid, out ppCP);
-            this.m_OutlookBarShortcutsEventsCP = (UCOMIConnectionPoint) ppCP;
+            this.m_OutlookBarShortcutsEventsCP = ppCP;
             this.m_aOutlookBarShortcutsEventsHelpers = new ArrayList();
         }
 
@@ -4121,7 +4121,7 @@ namespace Outlook
             // A failing HRESULT from the lookup surfaces as an exception, not as a null connection
             // point. So the line below assigns only after a successful lookup.
             cpc.FindConnectionPoint(ref tmpGuid, out tmpConnectionPoint);
-            m_ItemEventsCP = (UCOMIConnectionPoint)tmpConnectionPoint;
+            m_ItemEventsCP = tmpConnectionPoint;
             // The list is set right after the connection point. The add path can rely on both
             // being non-null once m_ItemEventsCP is.
             m_aItemEventsHelpers = new ArrayList();
@@ -4873,7 +4873,7 @@ namespace Outlook
             // connection point and its own cookies.
             Guid tmpGuid = new Guid(0x0006302B, 0x0000, 0x0000, 0xC0, 0x00, 0x00, 0x00, 0x00, 0x00, 0x00, 0x46);
             cpc.FindConnectionPoint(ref tmpGuid, out tmpConnectionPoint);
-            m_ItemEvents_10CP = (UCOMIConnectionPoint)tmpConnectionPoint;
+            m_ItemEvents_10CP = tmpConnectionPoint;
             // Set right after the connection point, as in the first family. A non-null
             // m_ItemEvents_10CP always comes with a list.
             m_aItemEvents_10Helpers = new ArrayList();
