@@ -2647,8 +2647,8 @@ namespace Outlook {
 			UCOMIConnectionPointContainer pCPContainer = (UCOMIConnectionPointContainer)this;
 			// The sixteen bytes form the interface id passed to FindConnectionPoint; they must
 			// match the event interface the sink helpers implement.
-			System.Guid outTemp; byte[] outBytes = new byte[16]; outBytes[0] = 0x78; outBytes[1] = 0x30; outBytes[2] = 0x6; outBytes[3] = 0x0; outBytes[4] = 0x0; outBytes[5] = 0x0; outBytes[6] = 0x0; outBytes[7] = 0x0; outBytes[8] = 0xc0; outBytes[9] = 0x0; outBytes[10] = 0x0; outBytes[11] = 0x0; outBytes[12] = 0x0; outBytes[13] = 0x0; outBytes[14] = 0x0; outBytes[15] = 0x46; outTemp = new System.Guid(outBytes);
-			pCPContainer.FindConnectionPoint(ref outTemp, out pCP);
+			System.Guid iid; byte[] iidBytes = new byte[16]; iidBytes[0] = 0x78; iidBytes[1] = 0x30; iidBytes[2] = 0x6; iidBytes[3] = 0x0; iidBytes[4] = 0x0; iidBytes[5] = 0x0; iidBytes[6] = 0x0; iidBytes[7] = 0x0; iidBytes[8] = 0xc0; iidBytes[9] = 0x0; iidBytes[10] = 0x0; iidBytes[11] = 0x0; iidBytes[12] = 0x0; iidBytes[13] = 0x0; iidBytes[14] = 0x0; iidBytes[15] = 0x46; iid = new System.Guid(iidBytes);
+			pCPContainer.FindConnectionPoint(ref iid, out pCP);
 			m_ExplorersEventsCP = pCP;
 			m_aExplorersEventsHelpers = new ArrayList();
 		}
@@ -2723,8 +2723,8 @@ namespace Outlook {
 		void InitInspectorsEvents() {
 			UCOMIConnectionPoint pCP = null;
 			UCOMIConnectionPointContainer pCPContainer = (UCOMIConnectionPointContainer)this;
-			System.Guid outTemp; byte[] outBytes = new byte[16]; outBytes[0] = 0x79; outBytes[1] = 0x30; outBytes[2] = 0x6; outBytes[3] = 0x0; outBytes[4] = 0x0; outBytes[5] = 0x0; outBytes[6] = 0x0; outBytes[7] = 0x0; outBytes[8] = 0xc0; outBytes[9] = 0x0; outBytes[10] = 0x0; outBytes[11] = 0x0; outBytes[12] = 0x0; outBytes[13] = 0x0; outBytes[14] = 0x0; outBytes[15] = 0x46; outTemp = new System.Guid(outBytes);
-			pCPContainer.FindConnectionPoint(ref outTemp, out pCP);
+			System.Guid iid; byte[] iidBytes = new byte[16]; iidBytes[0] = 0x79; iidBytes[1] = 0x30; iidBytes[2] = 0x6; iidBytes[3] = 0x0; iidBytes[4] = 0x0; iidBytes[5] = 0x0; iidBytes[6] = 0x0; iidBytes[7] = 0x0; iidBytes[8] = 0xc0; iidBytes[9] = 0x0; iidBytes[10] = 0x0; iidBytes[11] = 0x0; iidBytes[12] = 0x0; iidBytes[13] = 0x0; iidBytes[14] = 0x0; iidBytes[15] = 0x46; iid = new System.Guid(iidBytes);
+			pCPContainer.FindConnectionPoint(ref iid, out pCP);
 			m_InspectorsEventsCP = pCP;
 			m_aInspectorsEventsHelpers = new ArrayList();
 		}
@@ -2786,8 +2786,8 @@ namespace Outlook {
 		void InitFoldersEvents() {
 			UCOMIConnectionPoint pCP = null;
 			UCOMIConnectionPointContainer pCPContainer = (UCOMIConnectionPointContainer)this;
-			System.Guid outTemp; byte[] outBytes = new byte[16]; outBytes[0] = 0x76; outBytes[1] = 0x30; outBytes[2] = 0x6; outBytes[3] = 0x0; outBytes[4] = 0x0; outBytes[5] = 0x0; outBytes[6] = 0x0; outBytes[7] = 0x0; outBytes[8] = 0xc0; outBytes[9] = 0x0; outBytes[10] = 0x0; outBytes[11] = 0x0; outBytes[12] = 0x0; outBytes[13] = 0x0; outBytes[14] = 0x0; outBytes[15] = 0x46; outTemp = new System.Guid(outBytes);
-			pCPContainer.FindConnectionPoint(ref outTemp, out pCP);
+			System.Guid iid; byte[] iidBytes = new byte[16]; iidBytes[0] = 0x76; iidBytes[1] = 0x30; iidBytes[2] = 0x6; iidBytes[3] = 0x0; iidBytes[4] = 0x0; iidBytes[5] = 0x0; iidBytes[6] = 0x0; iidBytes[7] = 0x0; iidBytes[8] = 0xc0; iidBytes[9] = 0x0; iidBytes[10] = 0x0; iidBytes[11] = 0x0; iidBytes[12] = 0x0; iidBytes[13] = 0x0; iidBytes[14] = 0x0; iidBytes[15] = 0x46; iid = new System.Guid(iidBytes);
+			pCPContainer.FindConnectionPoint(ref iid, out pCP);
 			m_FoldersEventsCP = pCP;
 			m_aFoldersEventsHelpers = new ArrayList();
 		}
@@ -2997,8 +2997,8 @@ namespace Outlook {
 		void InitItemsEvents() {
 			UCOMIConnectionPoint pCP = null;
 			UCOMIConnectionPointContainer pCPContainer = (UCOMIConnectionPointContainer)this;
-			System.Guid outTemp; byte[] outBytes = new byte[16]; outBytes[0] = 0x77; outBytes[1] = 0x30; outBytes[2] = 0x6; outBytes[3] = 0x0; outBytes[4] = 0x0; outBytes[5] = 0x0; outBytes[6] = 0x0; outBytes[7] = 0x0; outBytes[8] = 0xc0; outBytes[9] = 0x0; outBytes[10] = 0x0; outBytes[11] = 0x0; outBytes[12] = 0x0; outBytes[13] = 0x0; outBytes[14] = 0x0; outBytes[15] = 0x46; outTemp = new System.Guid(outBytes);
-			pCPContainer.FindConnectionPoint(ref outTemp, out pCP);
+			System.Guid iid; byte[] iidBytes = new byte[16]; iidBytes[0] = 0x77; iidBytes[1] = 0x30; iidBytes[2] = 0x6; iidBytes[3] = 0x0; iidBytes[4] = 0x0; iidBytes[5] = 0x0; iidBytes[6] = 0x0; iidBytes[7] = 0x0; iidBytes[8] = 0xc0; iidBytes[9] = 0x0; iidBytes[10] = 0x0; iidBytes[11] = 0x0; iidBytes[12] = 0x0; iidBytes[13] = 0x0; iidBytes[14] = 0x0; iidBytes[15] = 0x46; iid = new System.Guid(iidBytes);
+			pCPContainer.FindConnectionPoint(ref iid, out pCP);
 			m_ItemsEventsCP = pCP;
 			m_aItemsEventsHelpers = new ArrayList();
 		}
