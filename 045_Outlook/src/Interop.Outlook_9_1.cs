@@ -1090,7 +1090,7 @@ namespace Outlook {
                     // Every handler gets its own sink and its own connection; one shared sink is
                     // never reused. If Advise throws, the sink is never added to the list, so the
                     // list holds no entry without a live cookie.
-                    this.m_ItemEventsCP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEventsCP.Advise(SH, out cookie);
                     // The cookie is kept on the sink because remove finds the sink by its delegate
                     // and then needs this cookie for Unadvise.
                     SH.m_dwCookie = cookie;
@@ -1169,7 +1169,7 @@ namespace Outlook {
                     }
                     ItemEvents_SinkHelper SH = new ItemEvents_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEventsCP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEventsCP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_AttachmentReadDelegate = value;
                     this.m_aItemEventsHelpers.Add(SH);
@@ -1218,7 +1218,7 @@ namespace Outlook {
                     }
                     ItemEvents_SinkHelper SH = new ItemEvents_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEventsCP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEventsCP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_AttachmentAddDelegate = value;
                     this.m_aItemEventsHelpers.Add(SH);
@@ -1266,7 +1266,7 @@ namespace Outlook {
                     }
                     ItemEvents_SinkHelper SH = new ItemEvents_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEventsCP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEventsCP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_BeforeCheckNamesDelegate = value;
                     this.m_aItemEventsHelpers.Add(SH);
@@ -1314,7 +1314,7 @@ namespace Outlook {
                     }
                     ItemEvents_SinkHelper SH = new ItemEvents_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEventsCP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEventsCP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_WriteDelegate = value;
                     this.m_aItemEventsHelpers.Add(SH);
@@ -1361,7 +1361,7 @@ namespace Outlook {
                     }
                     ItemEvents_SinkHelper SH = new ItemEvents_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEventsCP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEventsCP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_SendDelegate = value;
                     this.m_aItemEventsHelpers.Add(SH);
@@ -1408,7 +1408,7 @@ namespace Outlook {
                     }
                     ItemEvents_SinkHelper SH = new ItemEvents_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEventsCP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEventsCP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_ReplyAllDelegate = value;
                     this.m_aItemEventsHelpers.Add(SH);
@@ -1456,7 +1456,7 @@ namespace Outlook {
                     }
                     ItemEvents_SinkHelper SH = new ItemEvents_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEventsCP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEventsCP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_ReplyDelegate = value;
                     this.m_aItemEventsHelpers.Add(SH);
@@ -1503,7 +1503,7 @@ namespace Outlook {
                     }
                     ItemEvents_SinkHelper SH = new ItemEvents_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEventsCP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEventsCP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_ReadDelegate = value;
                     this.m_aItemEventsHelpers.Add(SH);
@@ -1551,7 +1551,7 @@ namespace Outlook {
                     }
                     ItemEvents_SinkHelper SH = new ItemEvents_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEventsCP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEventsCP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_PropertyChangeDelegate = value;
                     this.m_aItemEventsHelpers.Add(SH);
@@ -1599,7 +1599,7 @@ namespace Outlook {
                     }
                     ItemEvents_SinkHelper SH = new ItemEvents_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEventsCP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEventsCP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_CloseDelegate = value;
                     this.m_aItemEventsHelpers.Add(SH);
@@ -1646,7 +1646,7 @@ namespace Outlook {
                     }
                     ItemEvents_SinkHelper SH = new ItemEvents_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEventsCP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEventsCP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_ForwardDelegate = value;
                     this.m_aItemEventsHelpers.Add(SH);
@@ -1693,7 +1693,7 @@ namespace Outlook {
                     }
                     ItemEvents_SinkHelper SH = new ItemEvents_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEventsCP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEventsCP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_CustomPropertyChangeDelegate = value;
                     this.m_aItemEventsHelpers.Add(SH);
@@ -1740,7 +1740,7 @@ namespace Outlook {
                     }
                     ItemEvents_SinkHelper SH = new ItemEvents_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEventsCP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEventsCP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_CustomActionDelegate = value;
                     this.m_aItemEventsHelpers.Add(SH);
@@ -1788,7 +1788,7 @@ namespace Outlook {
                     }
                     ItemEvents_SinkHelper SH = new ItemEvents_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEventsCP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEventsCP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_OpenDelegate = value;
                     this.m_aItemEventsHelpers.Add(SH);
@@ -1859,7 +1859,7 @@ namespace Outlook {
                     // list is only unadvised on its own connection point.
                     ItemEvents_10_SinkHelper SH = new ItemEvents_10_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEvents_10CP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEvents_10CP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_BeforeDeleteDelegate = value;
                     this.m_aItemEvents_10Helpers.Add(SH);
@@ -1912,7 +1912,7 @@ namespace Outlook {
                     }
                     ItemEvents_10_SinkHelper SH = new ItemEvents_10_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEvents_10CP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEvents_10CP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_BeforeAttachmentSaveDelegate = value;
                     this.m_aItemEvents_10Helpers.Add(SH);
@@ -1959,7 +1959,7 @@ namespace Outlook {
                     }
                     ItemEvents_10_SinkHelper SH = new ItemEvents_10_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEvents_10CP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEvents_10CP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_AttachmentReadDelegate = value;
                     this.m_aItemEvents_10Helpers.Add(SH);
@@ -2006,7 +2006,7 @@ namespace Outlook {
                     }
                     ItemEvents_10_SinkHelper SH = new ItemEvents_10_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEvents_10CP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEvents_10CP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_AttachmentAddDelegate = value;
                     this.m_aItemEvents_10Helpers.Add(SH);
@@ -2053,7 +2053,7 @@ namespace Outlook {
                     }
                     ItemEvents_10_SinkHelper SH = new ItemEvents_10_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEvents_10CP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEvents_10CP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_BeforeCheckNamesDelegate = value;
                     this.m_aItemEvents_10Helpers.Add(SH);
@@ -2101,7 +2101,7 @@ namespace Outlook {
                     }
                     ItemEvents_10_SinkHelper SH = new ItemEvents_10_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEvents_10CP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEvents_10CP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_WriteDelegate = value;
                     this.m_aItemEvents_10Helpers.Add(SH);
@@ -2148,7 +2148,7 @@ namespace Outlook {
                     }
                     ItemEvents_10_SinkHelper SH = new ItemEvents_10_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEvents_10CP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEvents_10CP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_SendDelegate = value;
                     this.m_aItemEvents_10Helpers.Add(SH);
@@ -2195,7 +2195,7 @@ namespace Outlook {
                     }
                     ItemEvents_10_SinkHelper SH = new ItemEvents_10_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEvents_10CP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEvents_10CP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_ReplyAllDelegate = value;
                     this.m_aItemEvents_10Helpers.Add(SH);
@@ -2242,7 +2242,7 @@ namespace Outlook {
                     }
                     ItemEvents_10_SinkHelper SH = new ItemEvents_10_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEvents_10CP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEvents_10CP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_ReplyDelegate = value;
                     this.m_aItemEvents_10Helpers.Add(SH);
@@ -2289,7 +2289,7 @@ namespace Outlook {
                     }
                     ItemEvents_10_SinkHelper SH = new ItemEvents_10_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEvents_10CP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEvents_10CP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_ReadDelegate = value;
                     this.m_aItemEvents_10Helpers.Add(SH);
@@ -2336,7 +2336,7 @@ namespace Outlook {
                     }
                     ItemEvents_10_SinkHelper SH = new ItemEvents_10_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEvents_10CP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEvents_10CP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_PropertyChangeDelegate = value;
                     this.m_aItemEvents_10Helpers.Add(SH);
@@ -2383,7 +2383,7 @@ namespace Outlook {
                     }
                     ItemEvents_10_SinkHelper SH = new ItemEvents_10_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEvents_10CP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEvents_10CP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_CloseDelegate = value;
                     this.m_aItemEvents_10Helpers.Add(SH);
@@ -2430,7 +2430,7 @@ namespace Outlook {
                     }
                     ItemEvents_10_SinkHelper SH = new ItemEvents_10_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEvents_10CP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEvents_10CP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_ForwardDelegate = value;
                     this.m_aItemEvents_10Helpers.Add(SH);
@@ -2477,7 +2477,7 @@ namespace Outlook {
                     }
                     ItemEvents_10_SinkHelper SH = new ItemEvents_10_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEvents_10CP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEvents_10CP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_CustomPropertyChangeDelegate = value;
                     this.m_aItemEvents_10Helpers.Add(SH);
@@ -2524,7 +2524,7 @@ namespace Outlook {
                     }
                     ItemEvents_10_SinkHelper SH = new ItemEvents_10_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEvents_10CP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEvents_10CP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_CustomActionDelegate = value;
                     this.m_aItemEvents_10Helpers.Add(SH);
@@ -2572,7 +2572,7 @@ namespace Outlook {
                     }
                     ItemEvents_10_SinkHelper SH = new ItemEvents_10_SinkHelper();
                     int cookie = 0;
-                    this.m_ItemEvents_10CP.Advise(((object)(SH)), out cookie);
+                    this.m_ItemEvents_10CP.Advise(SH, out cookie);
                     SH.m_dwCookie = cookie;
                     SH.m_OpenDelegate = value;
                     this.m_aItemEvents_10Helpers.Add(SH);
