@@ -781,7 +781,7 @@ namespace Outlook
 
 		/// <summary>
 		/// This list is only non-null while at least one InspectorEvents_10 sink is advised. The
-		/// remove_ methods for this interface read it without a null check.
+		/// remove_ methods for this interface take a null list as empty.
 		/// </summary>
 		private System.Collections.ArrayList m_aInspectorEvents_10Helpers;
 
