@@ -9,8 +9,8 @@ namespace Outlook
     using System.Runtime.InteropServices;
 
     /// <summary>
-    /// Interfaces, enums and delegates that the library and its callers name and that the first
-    /// commit does not hold, with only the members called. The GUIDs 0E5A11C0-... and the DispIds
+    /// Interfaces, enums and delegates that the library and its callers name and that no other
+    /// file here declares, with only the members called. The GUIDs 0E5A11C0-... and the DispIds
     /// 0x7001 and up are this project's own; an event interface whose IID the connection-point code
     /// asks for carries that IID.
     /// </summary>
