@@ -97,7 +97,7 @@ namespace Outlook
                     // match, so the shift caused by RemoveAt never moves an entry the loop still
                     // has to visit.
                     int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     // An empty list skips the loop entirely. Removing a handler that was never
                     // added, or one that was already removed, falls through with no change.
                     if (0 < count)
@@ -105,7 +105,7 @@ namespace Outlook
                         do
                         {
                             Outlook.ItemEvents_SinkHelper helper = (Outlook.ItemEvents_SinkHelper)
-                              this.m_aItemEventsHelpers[exitLoopVar0];
+                              this.m_aItemEventsHelpers[index];
                             // The null check skips helpers that belong to other events. Delegate
                             // equality compares target and method, so a newly created delegate for
                             // the same method on the same object still matches. If a handler was
@@ -116,7 +116,7 @@ namespace Outlook
                                 // The helper is taken out of the list before its connection is
                                 // closed, so it is never reachable through the list once
                                 // unadvising has started.
-                                this.m_aItemEventsHelpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEventsHelpers.RemoveAt(index);
                                 // This ends the COM connection for this one helper only.
                                 // Connections for other helpers stay advised.
                                 this.m_ItemEventsCP.Unadvise(helper.m_dwCookie);
@@ -136,8 +136,8 @@ namespace Outlook
                                 // hold an equal delegate.
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -182,19 +182,19 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_SinkHelper helper = (Outlook.ItemEvents_SinkHelper)
-                              this.m_aItemEventsHelpers[exitLoopVar0];
+                              this.m_aItemEventsHelpers[index];
                             // Helpers added for other ItemEvents events hold null here and are
                             // passed over.
                             if ((null != helper.m_AttachmentReadDelegate) &&
                               helper.m_AttachmentReadDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEventsHelpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEventsHelpers.RemoveAt(index);
                                 this.m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -203,8 +203,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -248,19 +248,19 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_SinkHelper helper = (Outlook.ItemEvents_SinkHelper)
-                              this.m_aItemEventsHelpers[exitLoopVar0];
+                              this.m_aItemEventsHelpers[index];
                             // Only a helper added through AttachmentAdd can match here. An equal
                             // delegate added through another event never does.
                             if ((null != helper.m_AttachmentAddDelegate) &&
                               helper.m_AttachmentAddDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEventsHelpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEventsHelpers.RemoveAt(index);
                                 this.m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -269,8 +269,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -313,18 +313,18 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_SinkHelper helper = (Outlook.ItemEvents_SinkHelper)
-                              this.m_aItemEventsHelpers[exitLoopVar0];
+                              this.m_aItemEventsHelpers[index];
                             // Helpers from other events hold null in this field and are skipped.
                             if ((null != helper.m_BeforeCheckNamesDelegate) &&
                               helper.m_BeforeCheckNamesDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEventsHelpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEventsHelpers.RemoveAt(index);
                                 this.m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -333,8 +333,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -378,19 +378,19 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_SinkHelper helper = (Outlook.ItemEvents_SinkHelper)
-                              this.m_aItemEventsHelpers[exitLoopVar0];
+                              this.m_aItemEventsHelpers[index];
                             // The first helper, in insertion order, whose Write delegate equals
                             // the value is the one removed.
                             if ((null != helper.m_WriteDelegate) &&
                               helper.m_WriteDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEventsHelpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEventsHelpers.RemoveAt(index);
                                 this.m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -399,8 +399,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -444,19 +444,19 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_SinkHelper helper = (Outlook.ItemEvents_SinkHelper)
-                              this.m_aItemEventsHelpers[exitLoopVar0];
+                              this.m_aItemEventsHelpers[index];
                             // Helpers registered for events other than Send are skipped by the
                             // null check.
                             if ((null != helper.m_SendDelegate) &&
                               helper.m_SendDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEventsHelpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEventsHelpers.RemoveAt(index);
                                 this.m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -465,8 +465,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -510,19 +510,19 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_SinkHelper helper = (Outlook.ItemEvents_SinkHelper)
-                              this.m_aItemEventsHelpers[exitLoopVar0];
+                              this.m_aItemEventsHelpers[index];
                             // This matches only helpers whose ReplyAll delegate equals the value
                             // being removed.
                             if ((null != helper.m_ReplyAllDelegate) &&
                               helper.m_ReplyAllDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEventsHelpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEventsHelpers.RemoveAt(index);
                                 this.m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -531,8 +531,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -576,19 +576,19 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_SinkHelper helper = (Outlook.ItemEvents_SinkHelper)
-                              this.m_aItemEventsHelpers[exitLoopVar0];
+                              this.m_aItemEventsHelpers[index];
                             // Helpers added for ReplyAll hold null in this field, so they never
                             // match here.
                             if ((null != helper.m_ReplyDelegate) &&
                               helper.m_ReplyDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEventsHelpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEventsHelpers.RemoveAt(index);
                                 this.m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -597,8 +597,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -641,19 +641,19 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_SinkHelper helper = (Outlook.ItemEvents_SinkHelper)
-                              this.m_aItemEventsHelpers[exitLoopVar0];
+                              this.m_aItemEventsHelpers[index];
                             // The first helper whose Read delegate equals the value is removed,
                             // and the loop then stops.
                             if ((null != helper.m_ReadDelegate) &&
                               helper.m_ReadDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEventsHelpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEventsHelpers.RemoveAt(index);
                                 this.m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -662,8 +662,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -707,19 +707,19 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_SinkHelper helper = (Outlook.ItemEvents_SinkHelper)
-                              this.m_aItemEventsHelpers[exitLoopVar0];
+                              this.m_aItemEventsHelpers[index];
                             // Helpers added through CustomPropertyChange are skipped here because
                             // this field is null on them.
                             if ((null != helper.m_PropertyChangeDelegate) &&
                               helper.m_PropertyChangeDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEventsHelpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEventsHelpers.RemoveAt(index);
                                 this.m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -728,8 +728,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -773,19 +773,19 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_SinkHelper helper = (Outlook.ItemEvents_SinkHelper)
-                              this.m_aItemEventsHelpers[exitLoopVar0];
+                              this.m_aItemEventsHelpers[index];
                             // Helpers for other events are skipped, and only the first helper with
                             // an equal Close delegate is removed.
                             if ((null != helper.m_CloseDelegate) &&
                               helper.m_CloseDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEventsHelpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEventsHelpers.RemoveAt(index);
                                 this.m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -794,8 +794,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -838,19 +838,19 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_SinkHelper helper = (Outlook.ItemEvents_SinkHelper)
-                              this.m_aItemEventsHelpers[exitLoopVar0];
+                              this.m_aItemEventsHelpers[index];
                             // This matches only helpers whose Forward delegate equals the value
                             // being removed.
                             if ((null != helper.m_ForwardDelegate) &&
                               helper.m_ForwardDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEventsHelpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEventsHelpers.RemoveAt(index);
                                 this.m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -859,8 +859,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -903,19 +903,19 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_SinkHelper helper = (Outlook.ItemEvents_SinkHelper)
-                              this.m_aItemEventsHelpers[exitLoopVar0];
+                              this.m_aItemEventsHelpers[index];
                             // PropertyChange helpers hold null in this field and are never removed
                             // through this event.
                             if ((null != helper.m_CustomPropertyChangeDelegate) &&
                               helper.m_CustomPropertyChangeDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEventsHelpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEventsHelpers.RemoveAt(index);
                                 this.m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -924,8 +924,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -968,19 +968,19 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_SinkHelper helper = (Outlook.ItemEvents_SinkHelper)
-                              this.m_aItemEventsHelpers[exitLoopVar0];
+                              this.m_aItemEventsHelpers[index];
                             // The first helper with an equal CustomAction delegate is removed, and
                             // the others stay connected.
                             if ((null != helper.m_CustomActionDelegate) &&
                               helper.m_CustomActionDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEventsHelpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEventsHelpers.RemoveAt(index);
                                 this.m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -989,8 +989,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -1034,19 +1034,19 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEventsHelpers == null) ? 0 : this.m_aItemEventsHelpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_SinkHelper helper = (Outlook.ItemEvents_SinkHelper)
-                              this.m_aItemEventsHelpers[exitLoopVar0];
+                              this.m_aItemEventsHelpers[index];
                             // Helpers added for other ItemEvents events hold null here and are
                             // skipped.
                             if ((null != helper.m_OpenDelegate) &&
                               helper.m_OpenDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEventsHelpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEventsHelpers.RemoveAt(index);
                                 this.m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -1055,8 +1055,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -1136,17 +1136,17 @@ namespace Outlook
                     // The count is taken from the ItemEvents_10 list, and the ItemEvents list has
                     // no effect on this remove.
                     int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_10_SinkHelper helper = (Outlook.ItemEvents_10_SinkHelper)
-                              this.m_aItemEvents_10Helpers[exitLoopVar0];
+                              this.m_aItemEvents_10Helpers[index];
                             if ((null != helper.m_BeforeDeleteDelegate) &&
                               helper.m_BeforeDeleteDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEvents_10Helpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEvents_10Helpers.RemoveAt(index);
                                 this.m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                                 // A count of 1 means the ItemEvents_10 list is now empty. Only the
                                 // ItemEvents_10 fields are cleared; ItemEvents subscriptions stay
@@ -1158,8 +1158,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -1205,17 +1205,17 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_10_SinkHelper helper = (Outlook.ItemEvents_10_SinkHelper)
-                              this.m_aItemEvents_10Helpers[exitLoopVar0];
+                              this.m_aItemEvents_10Helpers[index];
                             if ((null != helper.m_BeforeAttachmentSaveDelegate) &&
                               helper.m_BeforeAttachmentSaveDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEvents_10Helpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEvents_10Helpers.RemoveAt(index);
                                 this.m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -1224,8 +1224,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -1269,17 +1269,17 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_10_SinkHelper helper = (Outlook.ItemEvents_10_SinkHelper)
-                              this.m_aItemEvents_10Helpers[exitLoopVar0];
+                              this.m_aItemEvents_10Helpers[index];
                             if ((null != helper.m_AttachmentReadDelegate) &&
                               helper.m_AttachmentReadDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEvents_10Helpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEvents_10Helpers.RemoveAt(index);
                                 this.m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -1288,8 +1288,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -1333,17 +1333,17 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_10_SinkHelper helper = (Outlook.ItemEvents_10_SinkHelper)
-                              this.m_aItemEvents_10Helpers[exitLoopVar0];
+                              this.m_aItemEvents_10Helpers[index];
                             if ((null != helper.m_AttachmentAddDelegate) &&
                               helper.m_AttachmentAddDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEvents_10Helpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEvents_10Helpers.RemoveAt(index);
                                 this.m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -1352,8 +1352,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -1397,17 +1397,17 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_10_SinkHelper helper = (Outlook.ItemEvents_10_SinkHelper)
-                              this.m_aItemEvents_10Helpers[exitLoopVar0];
+                              this.m_aItemEvents_10Helpers[index];
                             if ((null != helper.m_BeforeCheckNamesDelegate) &&
                               helper.m_BeforeCheckNamesDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEvents_10Helpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEvents_10Helpers.RemoveAt(index);
                                 this.m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -1416,8 +1416,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -1460,17 +1460,17 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_10_SinkHelper helper = (Outlook.ItemEvents_10_SinkHelper)
-                              this.m_aItemEvents_10Helpers[exitLoopVar0];
+                              this.m_aItemEvents_10Helpers[index];
                             if ((null != helper.m_WriteDelegate) &&
                               helper.m_WriteDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEvents_10Helpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEvents_10Helpers.RemoveAt(index);
                                 this.m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -1479,8 +1479,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -1523,17 +1523,17 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_10_SinkHelper helper = (Outlook.ItemEvents_10_SinkHelper)
-                              this.m_aItemEvents_10Helpers[exitLoopVar0];
+                              this.m_aItemEvents_10Helpers[index];
                             if ((null != helper.m_SendDelegate) &&
                               helper.m_SendDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEvents_10Helpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEvents_10Helpers.RemoveAt(index);
                                 this.m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -1542,8 +1542,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -1586,17 +1586,17 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_10_SinkHelper helper = (Outlook.ItemEvents_10_SinkHelper)
-                              this.m_aItemEvents_10Helpers[exitLoopVar0];
+                              this.m_aItemEvents_10Helpers[index];
                             if ((null != helper.m_ReplyAllDelegate) &&
                               helper.m_ReplyAllDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEvents_10Helpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEvents_10Helpers.RemoveAt(index);
                                 this.m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -1605,8 +1605,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -1649,17 +1649,17 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_10_SinkHelper helper = (Outlook.ItemEvents_10_SinkHelper)
-                              this.m_aItemEvents_10Helpers[exitLoopVar0];
+                              this.m_aItemEvents_10Helpers[index];
                             if ((null != helper.m_ReplyDelegate) &&
                               helper.m_ReplyDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEvents_10Helpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEvents_10Helpers.RemoveAt(index);
                                 this.m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -1668,8 +1668,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -1712,17 +1712,17 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_10_SinkHelper helper = (Outlook.ItemEvents_10_SinkHelper)
-                              this.m_aItemEvents_10Helpers[exitLoopVar0];
+                              this.m_aItemEvents_10Helpers[index];
                             if ((null != helper.m_ReadDelegate) &&
                               helper.m_ReadDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEvents_10Helpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEvents_10Helpers.RemoveAt(index);
                                 this.m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -1731,8 +1731,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -1775,17 +1775,17 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_10_SinkHelper helper = (Outlook.ItemEvents_10_SinkHelper)
-                              this.m_aItemEvents_10Helpers[exitLoopVar0];
+                              this.m_aItemEvents_10Helpers[index];
                             if ((null != helper.m_PropertyChangeDelegate) &&
                               helper.m_PropertyChangeDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEvents_10Helpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEvents_10Helpers.RemoveAt(index);
                                 this.m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -1794,8 +1794,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -1838,17 +1838,17 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_10_SinkHelper helper = (Outlook.ItemEvents_10_SinkHelper)
-                              this.m_aItemEvents_10Helpers[exitLoopVar0];
+                              this.m_aItemEvents_10Helpers[index];
                             if ((null != helper.m_CloseDelegate) &&
                               helper.m_CloseDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEvents_10Helpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEvents_10Helpers.RemoveAt(index);
                                 this.m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -1857,8 +1857,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -1901,17 +1901,17 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_10_SinkHelper helper = (Outlook.ItemEvents_10_SinkHelper)
-                              this.m_aItemEvents_10Helpers[exitLoopVar0];
+                              this.m_aItemEvents_10Helpers[index];
                             if ((null != helper.m_ForwardDelegate) &&
                               helper.m_ForwardDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEvents_10Helpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEvents_10Helpers.RemoveAt(index);
                                 this.m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -1920,8 +1920,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -1964,17 +1964,17 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_10_SinkHelper helper = (Outlook.ItemEvents_10_SinkHelper)
-                              this.m_aItemEvents_10Helpers[exitLoopVar0];
+                              this.m_aItemEvents_10Helpers[index];
                             if ((null != helper.m_CustomPropertyChangeDelegate) &&
                               helper.m_CustomPropertyChangeDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEvents_10Helpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEvents_10Helpers.RemoveAt(index);
                                 this.m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -1983,8 +1983,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -2027,17 +2027,17 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_10_SinkHelper helper = (Outlook.ItemEvents_10_SinkHelper)
-                              this.m_aItemEvents_10Helpers[exitLoopVar0];
+                              this.m_aItemEvents_10Helpers[index];
                             if ((null != helper.m_CustomActionDelegate) &&
                               helper.m_CustomActionDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEvents_10Helpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEvents_10Helpers.RemoveAt(index);
                                 this.m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -2046,8 +2046,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
@@ -2091,17 +2091,17 @@ namespace Outlook
                 try
                 {
                     int count = (this.m_aItemEvents_10Helpers == null) ? 0 : this.m_aItemEvents_10Helpers.Count;
-                    int exitLoopVar0 = 0;
+                    int index = 0;
                     if (0 < count)
                     {
                         do
                         {
                             Outlook.ItemEvents_10_SinkHelper helper = (Outlook.ItemEvents_10_SinkHelper)
-                              this.m_aItemEvents_10Helpers[exitLoopVar0];
+                              this.m_aItemEvents_10Helpers[index];
                             if ((null != helper.m_OpenDelegate) &&
                               helper.m_OpenDelegate.Equals(value) == true)
                             {
-                                this.m_aItemEvents_10Helpers.RemoveAt(exitLoopVar0);
+                                this.m_aItemEvents_10Helpers.RemoveAt(index);
                                 this.m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                                 if (count <= 1) 
                                 {
@@ -2110,8 +2110,8 @@ namespace Outlook
                                 }
                                 break;
                             }
-                            exitLoopVar0++;
-                        } while (exitLoopVar0 < count);
+                            index++;
+                        } while (index < count);
                     }
                 }
                 finally
