@@ -44,7 +44,7 @@ namespace Outlook
 			cpContainer.FindConnectionPoint(ref riid, out tmp_cp);
 			// The connection point and the helper list are assigned in the same call, so code that
 			// finds the connection point set can rely on the list being there.
-			m_ItemEventsCP = (System.Runtime.InteropServices.UCOMIConnectionPoint)tmp_cp;
+			m_ItemEventsCP = tmp_cp;
 			m_aItemEventsHelpers = new System.Collections.ArrayList();
 		}
 
@@ -1078,7 +1078,7 @@ namespace Outlook
 			cpContainer.FindConnectionPoint(ref riid, out tmp_cp);
 			// The connection point and its list are set together here, so ItemEvents_10 add
 			// methods can use the list once the connection point is not null.
-			m_ItemEvents_10CP = (System.Runtime.InteropServices.UCOMIConnectionPoint)tmp_cp;
+			m_ItemEvents_10CP = tmp_cp;
 			m_aItemEvents_10Helpers = new System.Collections.ArrayList();
 		}
 
