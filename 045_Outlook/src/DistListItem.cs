@@ -80,7 +80,7 @@ namespace Outlook {
                 tmp.m_dwCookie = cookie;
                 // Only the field for this event is set. The helper's other delegate fields stay
                 // null, which is what the remove loops rely on to tell helpers apart.
-                tmp.m_BeforeAttachmentSaveDelegate = (ItemEvents_BeforeAttachmentSaveEventHandler)eventHandler;
+                tmp.m_BeforeAttachmentSaveDelegate = eventHandler;
                 m_aItemEventsHelpers.Add(tmp);
             }
         }
@@ -138,7 +138,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEventsCP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_AttachmentReadDelegate = (ItemEvents_AttachmentReadEventHandler)eventHandler;
+                tmp.m_AttachmentReadDelegate = eventHandler;
                 m_aItemEventsHelpers.Add(tmp);
             }
         }
@@ -178,7 +178,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEventsCP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_AttachmentAddDelegate = (ItemEvents_AttachmentAddEventHandler)eventHandler;
+                tmp.m_AttachmentAddDelegate = eventHandler;
                 m_aItemEventsHelpers.Add(tmp);
             }
         }
@@ -214,7 +214,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEventsCP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_BeforeCheckNamesDelegate = (ItemEvents_BeforeCheckNamesEventHandler)eventHandler;
+                tmp.m_BeforeCheckNamesDelegate = eventHandler;
                 m_aItemEventsHelpers.Add(tmp);
             }
         }
@@ -250,7 +250,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEventsCP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_WriteDelegate = (ItemEvents_WriteEventHandler)eventHandler;
+                tmp.m_WriteDelegate = eventHandler;
                 m_aItemEventsHelpers.Add(tmp);
             }
         }
@@ -286,7 +286,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEventsCP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_SendDelegate = (ItemEvents_SendEventHandler)eventHandler;
+                tmp.m_SendDelegate = eventHandler;
                 m_aItemEventsHelpers.Add(tmp);
             }
         }
@@ -322,7 +322,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEventsCP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_ReplyAllDelegate = (ItemEvents_ReplyAllEventHandler)eventHandler;
+                tmp.m_ReplyAllDelegate = eventHandler;
                 m_aItemEventsHelpers.Add(tmp);
             }
         }
@@ -358,7 +358,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEventsCP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_ReplyDelegate = (ItemEvents_ReplyEventHandler)eventHandler;
+                tmp.m_ReplyDelegate = eventHandler;
                 m_aItemEventsHelpers.Add(tmp);
             }
         }
@@ -394,7 +394,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEventsCP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_ReadDelegate = (ItemEvents_ReadEventHandler)eventHandler;
+                tmp.m_ReadDelegate = eventHandler;
                 m_aItemEventsHelpers.Add(tmp);
             }
         }
@@ -430,7 +430,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEventsCP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_PropertyChangeDelegate = (ItemEvents_PropertyChangeEventHandler)eventHandler;
+                tmp.m_PropertyChangeDelegate = eventHandler;
                 m_aItemEventsHelpers.Add(tmp);
             }
         }
@@ -466,7 +466,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEventsCP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_CloseDelegate = (ItemEvents_CloseEventHandler)eventHandler;
+                tmp.m_CloseDelegate = eventHandler;
                 m_aItemEventsHelpers.Add(tmp);
             }
         }
@@ -502,7 +502,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEventsCP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_ForwardDelegate = (ItemEvents_ForwardEventHandler)eventHandler;
+                tmp.m_ForwardDelegate = eventHandler;
                 m_aItemEventsHelpers.Add(tmp);
             }
         }
@@ -538,7 +538,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEventsCP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_CustomPropertyChangeDelegate = (ItemEvents_CustomPropertyChangeEventHandler)eventHandler;
+                tmp.m_CustomPropertyChangeDelegate = eventHandler;
                 m_aItemEventsHelpers.Add(tmp);
             }
         }
@@ -574,7 +574,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEventsCP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_CustomActionDelegate = (ItemEvents_CustomActionEventHandler)eventHandler;
+                tmp.m_CustomActionDelegate = eventHandler;
                 m_aItemEventsHelpers.Add(tmp);
             }
         }
@@ -610,7 +610,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEventsCP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_OpenDelegate = (ItemEvents_OpenEventHandler)eventHandler;
+                tmp.m_OpenDelegate = eventHandler;
                 m_aItemEventsHelpers.Add(tmp);
             }
         }
@@ -662,7 +662,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEvents_10CP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_BeforeDeleteDelegate = (ItemEvents_10_BeforeDeleteEventHandler)eventHandler;
+                tmp.m_BeforeDeleteDelegate = eventHandler;
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
@@ -701,7 +701,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEvents_10CP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_BeforeAttachmentSaveDelegate = (ItemEvents_10_BeforeAttachmentSaveEventHandler)eventHandler;
+                tmp.m_BeforeAttachmentSaveDelegate = eventHandler;
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
@@ -738,7 +738,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEvents_10CP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_AttachmentReadDelegate = (ItemEvents_10_AttachmentReadEventHandler)eventHandler;
+                tmp.m_AttachmentReadDelegate = eventHandler;
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
@@ -771,7 +771,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEvents_10CP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_AttachmentAddDelegate = (ItemEvents_10_AttachmentAddEventHandler)eventHandler;
+                tmp.m_AttachmentAddDelegate = eventHandler;
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
@@ -804,7 +804,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEvents_10CP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_BeforeCheckNamesDelegate = (ItemEvents_10_BeforeCheckNamesEventHandler)eventHandler;
+                tmp.m_BeforeCheckNamesDelegate = eventHandler;
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
@@ -837,7 +837,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEvents_10CP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_WriteDelegate = (ItemEvents_10_WriteEventHandler)eventHandler;
+                tmp.m_WriteDelegate = eventHandler;
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
@@ -870,7 +870,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEvents_10CP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_SendDelegate = (ItemEvents_10_SendEventHandler)eventHandler;
+                tmp.m_SendDelegate = eventHandler;
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
@@ -903,7 +903,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEvents_10CP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_ReplyAllDelegate = (ItemEvents_10_ReplyAllEventHandler)eventHandler;
+                tmp.m_ReplyAllDelegate = eventHandler;
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
@@ -936,7 +936,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEvents_10CP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_ReplyDelegate = (ItemEvents_10_ReplyEventHandler)eventHandler;
+                tmp.m_ReplyDelegate = eventHandler;
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
@@ -969,7 +969,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEvents_10CP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_ReadDelegate = (ItemEvents_10_ReadEventHandler)eventHandler;
+                tmp.m_ReadDelegate = eventHandler;
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
@@ -1002,7 +1002,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEvents_10CP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_PropertyChangeDelegate = (ItemEvents_10_PropertyChangeEventHandler)eventHandler;
+                tmp.m_PropertyChangeDelegate = eventHandler;
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
@@ -1035,7 +1035,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEvents_10CP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_CloseDelegate = (ItemEvents_10_CloseEventHandler)eventHandler;
+                tmp.m_CloseDelegate = eventHandler;
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
@@ -1068,7 +1068,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEvents_10CP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_ForwardDelegate = (ItemEvents_10_ForwardEventHandler)eventHandler;
+                tmp.m_ForwardDelegate = eventHandler;
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
@@ -1101,7 +1101,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEvents_10CP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_CustomPropertyChangeDelegate = (ItemEvents_10_CustomPropertyChangeEventHandler)eventHandler;
+                tmp.m_CustomPropertyChangeDelegate = eventHandler;
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
@@ -1134,7 +1134,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEvents_10CP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_CustomActionDelegate = (ItemEvents_10_CustomActionEventHandler)eventHandler;
+                tmp.m_CustomActionDelegate = eventHandler;
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
@@ -1167,7 +1167,7 @@ namespace Outlook {
                 // Insert into the connection point.
                 m_ItemEvents_10CP.Advise(tmp, out cookie);
                 tmp.m_dwCookie = cookie;
-                tmp.m_OpenDelegate = (ItemEvents_10_OpenEventHandler)eventHandler;
+                tmp.m_OpenDelegate = eventHandler;
                 m_aItemEvents_10Helpers.Add(tmp);
             }
         }
