@@ -52,7 +52,7 @@ namespace Outlook {
                 // FindConnectionPoint reports failure by throwing. Nothing below runs then, so
                 // m_ItemEventsCP stays null and the next add tries again.
                 cpc.FindConnectionPoint(ref tmpGuid, out tmp);
-                m_ItemEventsCP = (UCOMIConnectionPoint)tmp;
+                m_ItemEventsCP = tmp;
             // The list is created only together with the connection point, so the two are null or
             // non-null together. Each add relies on this when it tests only the connection point.
             m_aItemEventsHelpers = new ArrayList();
@@ -643,7 +643,7 @@ namespace Outlook {
                 // ItemEvents_10_SinkHelper implements.
                 Guid tmpGuid = new Guid(new byte[] {0x2B,0x30,0x06,0x00,0x00,0x00,0x00,0x00,0xC0,0x00,0x00,0x00,0x00,0x00,0x00,0x46});
                 cpc.FindConnectionPoint(ref tmpGuid, out tmp);
-                m_ItemEvents_10CP = (UCOMIConnectionPoint)tmp;
+                m_ItemEvents_10CP = tmp;
             m_aItemEvents_10Helpers = new ArrayList();
         }
         /// <summary>
