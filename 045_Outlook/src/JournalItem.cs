@@ -60,7 +60,7 @@ namespace Outlook
             pCPC.FindConnectionPoint(ref GUID_ItemEvents, out pCP);
             // Cache the connection point first. Every later add for any ItemEvents event reuses it
             // until the last sink is removed.
-            this.m_ItemEventsCP = ((System.Runtime.InteropServices.UCOMIConnectionPoint)(pCP));
+            this.m_ItemEventsCP = pCP;
             // A new list each time. The old one was nulled together with the connection point, so
             // no stale sinks carry over.
             this.m_aItemEventsHelpers = new System.Collections.ArrayList();
@@ -1051,7 +1051,7 @@ namespace Outlook
             // On failure this throws and leaves both fields unset, so a later add retries the
             // lookup.
             pCPC.FindConnectionPoint(ref GUID_ItemEvents_10, out pCP);
-            this.m_ItemEvents_10CP = ((System.Runtime.InteropServices.UCOMIConnectionPoint)(pCP));
+            this.m_ItemEvents_10CP = pCP;
             this.m_aItemEvents_10Helpers = new System.Collections.ArrayList();
         }
 
