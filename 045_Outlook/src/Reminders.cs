@@ -65,8 +65,8 @@ namespace Outlook
                 {
                     // Count taken before the loop; the loop breaks right after RemoveAt, so
                     // indexing stays within bounds.
-                    int index = this.m_aReminderCollectionEventsHelpers == null ? 0 : this.m_aReminderCollectionEventsHelpers.Count;
-                    for(int i = 0; i < index; i++)
+                    int count = this.m_aReminderCollectionEventsHelpers == null ? 0 : this.m_aReminderCollectionEventsHelpers.Count;
+                    for(int i = 0; i < count; i++)
                     {
                         ReminderCollectionEvents_SinkHelper helper = (ReminderCollectionEvents_SinkHelper)this.m_aReminderCollectionEventsHelpers[i];
                         // Sinks of the other five events have null here and are skipped; an
@@ -79,7 +79,7 @@ namespace Outlook
                             this.m_ReminderCollectionEventsCP.Unadvise(helper.m_dwCookie);
                             // Count was 1 before removal, so this was the last sink of any event;
                             // both fields are cleared and the next add repeats the lookup.
-                            if (index <= 1)
+                            if (count <= 1)
                             {
                                 this.m_ReminderCollectionEventsCP = null;
                                 this.m_aReminderCollectionEventsHelpers = null;
@@ -126,15 +126,15 @@ namespace Outlook
                 try
                 {
                     // Same first-match removal and last-sink cleanup as Snooze.
-                    int index = this.m_aReminderCollectionEventsHelpers == null ? 0 : this.m_aReminderCollectionEventsHelpers.Count;
-                    for(int i = 0; i < index; i++)
+                    int count = this.m_aReminderCollectionEventsHelpers == null ? 0 : this.m_aReminderCollectionEventsHelpers.Count;
+                    for(int i = 0; i < count; i++)
                     {
                         ReminderCollectionEvents_SinkHelper helper = (ReminderCollectionEvents_SinkHelper)this.m_aReminderCollectionEventsHelpers[i];
                         if (helper.m_ReminderRemoveDelegate != null && helper.m_ReminderRemoveDelegate.Equals(value))
                         {
                             this.m_aReminderCollectionEventsHelpers.RemoveAt(i);
                             this.m_ReminderCollectionEventsCP.Unadvise(helper.m_dwCookie);
-                            if (index <= 1)
+                            if (count <= 1)
                             {
                                 this.m_ReminderCollectionEventsCP = null;
                                 this.m_aReminderCollectionEventsHelpers = null;
@@ -182,15 +182,15 @@ namespace Outlook
                 {
                     // Same first-match removal as Snooze; other events' sinks keep the connection
                     // point alive.
-                    int index = this.m_aReminderCollectionEventsHelpers == null ? 0 : this.m_aReminderCollectionEventsHelpers.Count;
-                    for(int i = 0; i < index; i++)
+                    int count = this.m_aReminderCollectionEventsHelpers == null ? 0 : this.m_aReminderCollectionEventsHelpers.Count;
+                    for(int i = 0; i < count; i++)
                     {
                         ReminderCollectionEvents_SinkHelper helper = (ReminderCollectionEvents_SinkHelper)this.m_aReminderCollectionEventsHelpers[i];
                         if (helper.m_ReminderFireDelegate != null && helper.m_ReminderFireDelegate.Equals(value))
                         {
                             this.m_aReminderCollectionEventsHelpers.RemoveAt(i);
                             this.m_ReminderCollectionEventsCP.Unadvise(helper.m_dwCookie);
-                            if (index <= 1)
+                            if (count <= 1)
                             {
                                 this.m_ReminderCollectionEventsCP = null;
                                 this.m_aReminderCollectionEventsHelpers = null;
@@ -237,15 +237,15 @@ namespace Outlook
                 try
                 {
                     // Same removal rules as Snooze.
-                    int index = this.m_aReminderCollectionEventsHelpers == null ? 0 : this.m_aReminderCollectionEventsHelpers.Count;
-                    for(int i = 0; i < index; i++)
+                    int count = this.m_aReminderCollectionEventsHelpers == null ? 0 : this.m_aReminderCollectionEventsHelpers.Count;
+                    for(int i = 0; i < count; i++)
                     {
                         ReminderCollectionEvents_SinkHelper helper = (ReminderCollectionEvents_SinkHelper)this.m_aReminderCollectionEventsHelpers[i];
                         if (helper.m_ReminderChangeDelegate != null && helper.m_ReminderChangeDelegate.Equals(value))
                         {
                             this.m_aReminderCollectionEventsHelpers.RemoveAt(i);
                             this.m_ReminderCollectionEventsCP.Unadvise(helper.m_dwCookie);
-                            if (index <= 1)
+                            if (count <= 1)
                             {
                                 this.m_ReminderCollectionEventsCP = null;
                                 this.m_aReminderCollectionEventsHelpers = null;
@@ -292,15 +292,15 @@ namespace Outlook
                 try
                 {
                     // Same removal rules as Snooze.
-                    int index = this.m_aReminderCollectionEventsHelpers == null ? 0 : this.m_aReminderCollectionEventsHelpers.Count;
-                    for(int i = 0; i < index; i++)
+                    int count = this.m_aReminderCollectionEventsHelpers == null ? 0 : this.m_aReminderCollectionEventsHelpers.Count;
+                    for(int i = 0; i < count; i++)
                     {
                         ReminderCollectionEvents_SinkHelper helper = (ReminderCollectionEvents_SinkHelper)this.m_aReminderCollectionEventsHelpers[i];
                         if (helper.m_ReminderAddDelegate != null && helper.m_ReminderAddDelegate.Equals(value))
                         {
                             this.m_aReminderCollectionEventsHelpers.RemoveAt(i);
                             this.m_ReminderCollectionEventsCP.Unadvise(helper.m_dwCookie);
-                            if (index <= 1)
+                            if (count <= 1)
                             {
                                 this.m_ReminderCollectionEventsCP = null;
                                 this.m_aReminderCollectionEventsHelpers = null;
@@ -348,15 +348,15 @@ namespace Outlook
                 try
                 {
                     // Same removal rules as Snooze.
-                    int index = this.m_aReminderCollectionEventsHelpers == null ? 0 : this.m_aReminderCollectionEventsHelpers.Count;
-                    for(int i = 0; i < index; i++)
+                    int count = this.m_aReminderCollectionEventsHelpers == null ? 0 : this.m_aReminderCollectionEventsHelpers.Count;
+                    for(int i = 0; i < count; i++)
                     {
                         ReminderCollectionEvents_SinkHelper helper = (ReminderCollectionEvents_SinkHelper)this.m_aReminderCollectionEventsHelpers[i];
                         if (helper.m_BeforeReminderShowDelegate != null && helper.m_BeforeReminderShowDelegate.Equals(value))
                         {
                             this.m_aReminderCollectionEventsHelpers.RemoveAt(i);
                             this.m_ReminderCollectionEventsCP.Unadvise(helper.m_dwCookie);
-                            if (index <= 1)
+                            if (count <= 1)
                             {
                                 this.m_ReminderCollectionEventsCP = null;
                                 this.m_aReminderCollectionEventsHelpers = null;
