@@ -72,8 +72,8 @@ namespace Outlook
                 {
                     // Count is taken before the loop; the loop stops at the first match, so the
                     // shrinking list is never indexed past its end.
-                    int index = this.m_aResultsEventsHelpers == null ? 0 : this.m_aResultsEventsHelpers.Count;
-                    for(int i = 0; i < index; i++)
+                    int count = this.m_aResultsEventsHelpers == null ? 0 : this.m_aResultsEventsHelpers.Count;
+                    for(int i = 0; i < count; i++)
                     {
                         ResultsEvents_SinkHelper helper = (ResultsEvents_SinkHelper)this.m_aResultsEventsHelpers[i];
                         // Sinks for other events hold null here and are skipped. Removing a
@@ -87,7 +87,7 @@ namespace Outlook
                             // Compares the count from before the removal: 1 means the list is now
                             // empty, so the connection point is dropped and the next add looks it
                             // up again.
-                            if (index <= 1)
+                            if (count <= 1)
                             {
                                 this.m_ResultsEventsCP = null;
                                 this.m_aResultsEventsHelpers = null;
@@ -135,15 +135,15 @@ namespace Outlook
                 {
                     // Same single-match removal as ItemRemove; the connection point is dropped
                     // only when the last sink of any event goes.
-                    int index = this.m_aResultsEventsHelpers == null ? 0 : this.m_aResultsEventsHelpers.Count;
-                    for(int i = 0; i < index; i++)
+                    int count = this.m_aResultsEventsHelpers == null ? 0 : this.m_aResultsEventsHelpers.Count;
+                    for(int i = 0; i < count; i++)
                     {
                         ResultsEvents_SinkHelper helper = (ResultsEvents_SinkHelper)this.m_aResultsEventsHelpers[i];
                         if (helper.m_ItemChangeDelegate != null && helper.m_ItemChangeDelegate.Equals(value))
                         {
                             this.m_aResultsEventsHelpers.RemoveAt(i);
                             this.m_ResultsEventsCP.Unadvise(helper.m_dwCookie);
-                            if (index <= 1)
+                            if (count <= 1)
                             {
                                 this.m_ResultsEventsCP = null;
                                 this.m_aResultsEventsHelpers = null;
@@ -190,15 +190,15 @@ namespace Outlook
                 try
                 {
                     // Same single-match removal as ItemRemove.
-                    int index = this.m_aResultsEventsHelpers == null ? 0 : this.m_aResultsEventsHelpers.Count;
-                    for(int i = 0; i < index; i++)
+                    int count = this.m_aResultsEventsHelpers == null ? 0 : this.m_aResultsEventsHelpers.Count;
+                    for(int i = 0; i < count; i++)
                     {
                         ResultsEvents_SinkHelper helper = (ResultsEvents_SinkHelper)this.m_aResultsEventsHelpers[i];
                         if (helper.m_ItemAddDelegate != null && helper.m_ItemAddDelegate.Equals(value))
                         {
                             this.m_aResultsEventsHelpers.RemoveAt(i);
                             this.m_ResultsEventsCP.Unadvise(helper.m_dwCookie);
-                            if (index <= 1)
+                            if (count <= 1)
                             {
                                 this.m_ResultsEventsCP = null;
                                 this.m_aResultsEventsHelpers = null;
