@@ -61,8 +61,8 @@ namespace Outlook
                 {
                     // The count from before the removal drives both the loop bound and the
                     // last-sink test below.
-                    int index = this.m_a_ViewsEventsHelpers == null ? 0 : this.m_a_ViewsEventsHelpers.Count;
-                    for(int i = 0; i < index; i++)
+                    int count = this.m_a_ViewsEventsHelpers == null ? 0 : this.m_a_ViewsEventsHelpers.Count;
+                    for(int i = 0; i < count; i++)
                     {
                         _ViewsEvents_SinkHelper helper = (_ViewsEvents_SinkHelper)this.m_a_ViewsEventsHelpers[i];
                         // A delegate not found, or held only by ViewAdd sinks, leaves everything
@@ -73,7 +73,7 @@ namespace Outlook
                             this.m__ViewsEventsCP.Unadvise(helper.m_dwCookie);
                             // True only when the removed sink was the last one, so clearing here
                             // cannot orphan other sinks.
-                            if (index <= 1)
+                            if (count <= 1)
                             {
                                 this.m__ViewsEventsCP = null;
                                 this.m_a_ViewsEventsHelpers = null;
@@ -121,15 +121,15 @@ namespace Outlook
                 try
                 {
                     // Removes only the first matching sink, as in ViewRemove.
-                    int index = this.m_a_ViewsEventsHelpers == null ? 0 : this.m_a_ViewsEventsHelpers.Count;
-                    for(int i = 0; i < index; i++)
+                    int count = this.m_a_ViewsEventsHelpers == null ? 0 : this.m_a_ViewsEventsHelpers.Count;
+                    for(int i = 0; i < count; i++)
                     {
                         _ViewsEvents_SinkHelper helper = (_ViewsEvents_SinkHelper)this.m_a_ViewsEventsHelpers[i];
                         if (helper.m_ViewAddDelegate != null && helper.m_ViewAddDelegate.Equals(value))
                         {
                             this.m_a_ViewsEventsHelpers.RemoveAt(i);
                             this.m__ViewsEventsCP.Unadvise(helper.m_dwCookie);
-                            if (index <= 1)
+                            if (count <= 1)
                             {
                                 this.m__ViewsEventsCP = null;
                                 this.m_a_ViewsEventsHelpers = null;
