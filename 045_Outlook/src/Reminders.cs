@@ -23,7 +23,7 @@ namespace Outlook
             Guid reminderCollectionEventsGuid = new Guid(new byte[] { 
                 178, 0x30, 6, 0, 0, 0, 0, 0, 0xc0, 0, 0, 0, 0, 0, 0, 70 });
             connectionPointContainer.FindConnectionPoint(ref reminderCollectionEventsGuid, out connectionPoint);
-            this.m_ReminderCollectionEventsCP = (UCOMIConnectionPoint)connectionPoint;
+            this.m_ReminderCollectionEventsCP = connectionPoint;
             // One list for all six events; removal searches it by the event's own delegate field.
             this.m_aReminderCollectionEventsHelpers = new ArrayList();
         }
