@@ -29,7 +29,7 @@ namespace Outlook
             // The out parameter is the connection point for that interface; all sinks of this
             // object share it.
             connectionPointContainer.FindConnectionPoint(ref resultsEventsGuid, out connectionPoint);
-            this.m_ResultsEventsCP = (UCOMIConnectionPoint)connectionPoint;
+            this.m_ResultsEventsCP = connectionPoint;
             // Holds every sink advised on this object, across all three events.
             this.m_aResultsEventsHelpers = new ArrayList();
         }
