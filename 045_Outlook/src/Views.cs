@@ -24,7 +24,7 @@ namespace Outlook
             Guid _ViewsEventsGuid = new Guid(new byte[] { 
                 0xa5, 0x30, 6, 0, 0, 0, 0, 0, 0xc0, 0, 0, 0, 0, 0, 0, 70 });
             connectionPointContainer.FindConnectionPoint(ref _ViewsEventsGuid, out connectionPoint);
-            this.m__ViewsEventsCP = (UCOMIConnectionPoint)connectionPoint;
+            this.m__ViewsEventsCP = connectionPoint;
             this.m_a_ViewsEventsHelpers = new ArrayList();
         }
 
