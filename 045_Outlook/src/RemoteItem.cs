@@ -50,7 +50,7 @@ namespace Outlook
 			// that same interface, or Advise will reject them.
 			System.Guid g = new System.Guid("0006303a-0000-0000-c000-000000000046");
 			ccp.FindConnectionPoint(ref g, out cp);
-			m_ItemEventsCP = (UCOMIConnectionPoint)cp;
+			m_ItemEventsCP = cp;
 			// A fresh list is created each time the connection point is bound. Any earlier list
 			// was dropped when its last helper was removed.
 			m_aItemEventsHelpers = new System.Collections.ArrayList();
@@ -886,7 +886,7 @@ namespace Outlook
 			// ItemEvents_10_SinkHelper must implement.
 			System.Guid g = new System.Guid("0006302b-0000-0000-c000-000000000046");
 			ccp.FindConnectionPoint(ref g, out cp);
-			m_ItemEvents_10CP = (UCOMIConnectionPoint)cp;
+			m_ItemEvents_10CP = cp;
 			// The list is recreated together with the connection point, so the two are never out
 			// of step.
 			m_aItemEvents_10Helpers = new System.Collections.ArrayList();
