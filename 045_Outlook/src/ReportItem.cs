@@ -36,7 +36,7 @@ namespace Outlook
             // The interop signature declares the identifier as a ref parameter, which is why it
             // needs a local variable rather than an expression.
             pCPC.FindConnectionPoint(ref guidItemEvents, out pCP);
-            this.m_ItemEventsCP = (System.Runtime.InteropServices.UCOMIConnectionPoint)pCP;
+            this.m_ItemEventsCP = pCP;
             // The list is created only after the lookup succeeds. If FindConnectionPoint throws,
             // both fields keep their old values, the connection point stays null, and the next add
             // tries the lookup again.
@@ -1091,7 +1091,7 @@ namespace Outlook
             // identifier, which is why the two interfaces have separate connection points.
             System.Guid guidItemEvents_10 = new System.Guid(0x0006302B, 0, 0, 0xC0, 0, 0, 0, 0, 0, 0, 0x46);
             pCPC.FindConnectionPoint(ref guidItemEvents_10, out pCP);
-            this.m_ItemEvents_10CP = (System.Runtime.InteropServices.UCOMIConnectionPoint)pCP;
+            this.m_ItemEvents_10CP = pCP;
             // As with InitItemEvents, the list is created only after FindConnectionPoint returns.
             // A failed lookup leaves the connection point null, and the next add retries it.
             this.m_aItemEvents_10Helpers = new System.Collections.ArrayList();
