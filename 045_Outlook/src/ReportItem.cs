@@ -1,7 +1,7 @@
 namespace Outlook
 {
     [System.Runtime.InteropServices.GuidAttribute("00061035-0000-0000-c000-000000000046")]
-    [System.Runtime.InteropServices.ClassInterfaceAttribute((System.Runtime.InteropServices.ClassInterfaceType)0)]
+    [System.Runtime.InteropServices.ClassInterfaceAttribute(System.Runtime.InteropServices.ClassInterfaceType.None)]
     public partial class ReportItem : Outlook.__ReportItem, Outlook.ItemEvents_Event, Outlook.ItemEvents_10_Event
     {
         /// <summary>
