@@ -102,8 +102,7 @@ namespace Outlook
 					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEventsHelpers[i];
-						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)o;
+						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						// The null test skips helpers that belong to other events. Delegate Equals
 						// matches on target and method, so a new delegate built from the same
 						// handler still finds the subscription. If nothing matches, the call does
@@ -157,8 +156,7 @@ namespace Outlook
 					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEventsHelpers[i];
-						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)o;
+						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						if (helper.m_AttachmentReadDelegate != null && helper.m_AttachmentReadDelegate.Equals(value))
 						{
 							m_aItemEventsHelpers.RemoveAt(i);
@@ -202,8 +200,7 @@ namespace Outlook
 					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEventsHelpers[i];
-						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)o;
+						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						if (helper.m_AttachmentAddDelegate != null && helper.m_AttachmentAddDelegate.Equals(value))
 						{
 							m_aItemEventsHelpers.RemoveAt(i);
@@ -247,8 +244,7 @@ namespace Outlook
 					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEventsHelpers[i];
-						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)o;
+						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						if (helper.m_BeforeCheckNamesDelegate != null && helper.m_BeforeCheckNamesDelegate.Equals(value))
 						{
 							m_aItemEventsHelpers.RemoveAt(i);
@@ -292,8 +288,7 @@ namespace Outlook
 					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEventsHelpers[i];
-						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)o;
+						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						if (helper.m_WriteDelegate != null && helper.m_WriteDelegate.Equals(value))
 						{
 							m_aItemEventsHelpers.RemoveAt(i);
@@ -337,8 +332,7 @@ namespace Outlook
 					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEventsHelpers[i];
-						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)o;
+						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						if (helper.m_SendDelegate != null && helper.m_SendDelegate.Equals(value))
 						{
 							m_aItemEventsHelpers.RemoveAt(i);
@@ -382,8 +376,7 @@ namespace Outlook
 					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEventsHelpers[i];
-						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)o;
+						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						if (helper.m_ReplyAllDelegate != null && helper.m_ReplyAllDelegate.Equals(value))
 						{
 							m_aItemEventsHelpers.RemoveAt(i);
@@ -427,8 +420,7 @@ namespace Outlook
 					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEventsHelpers[i];
-						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)o;
+						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						if (helper.m_ReplyDelegate != null && helper.m_ReplyDelegate.Equals(value))
 						{
 							m_aItemEventsHelpers.RemoveAt(i);
@@ -472,8 +464,7 @@ namespace Outlook
 					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEventsHelpers[i];
-						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)o;
+						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						if (helper.m_ReadDelegate != null && helper.m_ReadDelegate.Equals(value))
 						{
 							m_aItemEventsHelpers.RemoveAt(i);
@@ -517,8 +508,7 @@ namespace Outlook
 					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEventsHelpers[i];
-						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)o;
+						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						if (helper.m_PropertyChangeDelegate != null && helper.m_PropertyChangeDelegate.Equals(value))
 						{
 							m_aItemEventsHelpers.RemoveAt(i);
@@ -562,8 +552,7 @@ namespace Outlook
 					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEventsHelpers[i];
-						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)o;
+						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						if (helper.m_CloseDelegate != null && helper.m_CloseDelegate.Equals(value))
 						{
 							m_aItemEventsHelpers.RemoveAt(i);
@@ -607,8 +596,7 @@ namespace Outlook
 					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEventsHelpers[i];
-						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)o;
+						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						if (helper.m_ForwardDelegate != null && helper.m_ForwardDelegate.Equals(value))
 						{
 							m_aItemEventsHelpers.RemoveAt(i);
@@ -652,8 +640,7 @@ namespace Outlook
 					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEventsHelpers[i];
-						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)o;
+						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						if (helper.m_CustomPropertyChangeDelegate != null && helper.m_CustomPropertyChangeDelegate.Equals(value))
 						{
 							m_aItemEventsHelpers.RemoveAt(i);
@@ -697,8 +684,7 @@ namespace Outlook
 					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEventsHelpers[i];
-						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)o;
+						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						if (helper.m_CustomActionDelegate != null && helper.m_CustomActionDelegate.Equals(value))
 						{
 							m_aItemEventsHelpers.RemoveAt(i);
@@ -742,8 +728,7 @@ namespace Outlook
 					int aLen = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEventsHelpers[i];
-						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)o;
+						ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						if (helper.m_OpenDelegate != null && helper.m_OpenDelegate.Equals(value))
 						{
 							m_aItemEventsHelpers.RemoveAt(i);
@@ -817,8 +802,7 @@ namespace Outlook
 					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEvents_10Helpers[i];
-						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)o;
+						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if (helper.m_BeforeDeleteDelegate != null && helper.m_BeforeDeleteDelegate.Equals(value))
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
@@ -866,8 +850,7 @@ namespace Outlook
 					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEvents_10Helpers[i];
-						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)o;
+						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if (helper.m_BeforeAttachmentSaveDelegate != null && helper.m_BeforeAttachmentSaveDelegate.Equals(value))
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
@@ -912,8 +895,7 @@ namespace Outlook
 					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEvents_10Helpers[i];
-						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)o;
+						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if (helper.m_AttachmentReadDelegate != null && helper.m_AttachmentReadDelegate.Equals(value))
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
@@ -957,8 +939,7 @@ namespace Outlook
 					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEvents_10Helpers[i];
-						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)o;
+						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if (helper.m_AttachmentAddDelegate != null && helper.m_AttachmentAddDelegate.Equals(value))
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
@@ -1002,8 +983,7 @@ namespace Outlook
 					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEvents_10Helpers[i];
-						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)o;
+						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if (helper.m_BeforeCheckNamesDelegate != null && helper.m_BeforeCheckNamesDelegate.Equals(value))
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
@@ -1048,8 +1028,7 @@ namespace Outlook
 					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEvents_10Helpers[i];
-						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)o;
+						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if (helper.m_WriteDelegate != null && helper.m_WriteDelegate.Equals(value))
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
@@ -1093,8 +1072,7 @@ namespace Outlook
 					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEvents_10Helpers[i];
-						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)o;
+						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if (helper.m_SendDelegate != null && helper.m_SendDelegate.Equals(value))
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
@@ -1138,8 +1116,7 @@ namespace Outlook
 					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEvents_10Helpers[i];
-						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)o;
+						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if (helper.m_ReplyAllDelegate != null && helper.m_ReplyAllDelegate.Equals(value))
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
@@ -1183,8 +1160,7 @@ namespace Outlook
 					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEvents_10Helpers[i];
-						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)o;
+						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if (helper.m_ReplyDelegate != null && helper.m_ReplyDelegate.Equals(value))
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
@@ -1228,8 +1204,7 @@ namespace Outlook
 					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEvents_10Helpers[i];
-						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)o;
+						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if (helper.m_ReadDelegate != null && helper.m_ReadDelegate.Equals(value))
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
@@ -1273,8 +1248,7 @@ namespace Outlook
 					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEvents_10Helpers[i];
-						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)o;
+						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if (helper.m_PropertyChangeDelegate != null && helper.m_PropertyChangeDelegate.Equals(value))
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
@@ -1318,8 +1292,7 @@ namespace Outlook
 					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEvents_10Helpers[i];
-						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)o;
+						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if (helper.m_CloseDelegate != null && helper.m_CloseDelegate.Equals(value))
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
@@ -1363,8 +1336,7 @@ namespace Outlook
 					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEvents_10Helpers[i];
-						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)o;
+						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if (helper.m_ForwardDelegate != null && helper.m_ForwardDelegate.Equals(value))
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
@@ -1408,8 +1380,7 @@ namespace Outlook
 					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEvents_10Helpers[i];
-						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)o;
+						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if (helper.m_CustomPropertyChangeDelegate != null && helper.m_CustomPropertyChangeDelegate.Equals(value))
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
@@ -1453,8 +1424,7 @@ namespace Outlook
 					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEvents_10Helpers[i];
-						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)o;
+						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if (helper.m_CustomActionDelegate != null && helper.m_CustomActionDelegate.Equals(value))
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
@@ -1498,8 +1468,7 @@ namespace Outlook
 					int aLen = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
 					for (int i = 0; i < aLen; i++)
 					{
-						object o = m_aItemEvents_10Helpers[i];
-						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)o;
+						ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if (helper.m_OpenDelegate != null && helper.m_OpenDelegate.Equals(value))
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
