@@ -59,7 +59,7 @@ namespace Outlook
 
 			// The two fields are set together, so a non-null connection point always has a list to
 			// go with it.
-			m_ItemEventsCP = (UCOMIConnectionPoint)cp;
+			m_ItemEventsCP = cp;
 			m_aItemEventsHelpers = new ArrayList();
 		}
 
@@ -765,7 +765,7 @@ namespace Outlook
 			// uninitialized.
 			cpc.FindConnectionPoint(ref riid, out cp);
 
-			m_ItemEvents_10CP = (UCOMIConnectionPoint)cp;
+			m_ItemEvents_10CP = cp;
 			m_aItemEvents_10Helpers = new ArrayList();
 		}
 
