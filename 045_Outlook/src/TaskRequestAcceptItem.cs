@@ -3,7 +3,7 @@ namespace Outlook
     
     #pragma warning disable 1591
 
-    [System.Runtime.InteropServices.ClassInterfaceAttribute(((System.Runtime.InteropServices.ClassInterfaceType)(0)))]
+    [System.Runtime.InteropServices.ClassInterfaceAttribute(System.Runtime.InteropServices.ClassInterfaceType.None)]
     [System.Runtime.InteropServices.GuidAttribute("00061052-0000-0000-C000-000000000046")]
     public partial class TaskRequestAcceptItem : Outlook.__TaskRequestAcceptItem,
         Outlook.ItemEvents_Event, Outlook.ItemEvents_10_Event
