@@ -33,7 +33,7 @@ namespace Outlook
         {
             System.Runtime.InteropServices.UCOMIConnectionPoint pCP = null;
             // Get the Connection point container from this
-            System.Runtime.InteropServices.UCOMIConnectionPointContainer pCPContainer = (System.Runtime.InteropServices.UCOMIConnectionPointContainer)(object)this;
+            System.Runtime.InteropServices.UCOMIConnectionPointContainer pCPContainer = (System.Runtime.InteropServices.UCOMIConnectionPointContainer)this;
             // Interface ID of the ItemEvents source interface.
             System.Guid outgoingInterfaceID = new System.Guid("0006303A-0000-0000-C000-000000000046");
             // Get the connection point for that outgoing interface
@@ -925,7 +925,7 @@ namespace Outlook
         {
             System.Runtime.InteropServices.UCOMIConnectionPoint pCP = null;
             // Get the Connection point container from this
-            System.Runtime.InteropServices.UCOMIConnectionPointContainer pCPContainer = (System.Runtime.InteropServices.UCOMIConnectionPointContainer)(object)this;
+            System.Runtime.InteropServices.UCOMIConnectionPointContainer pCPContainer = (System.Runtime.InteropServices.UCOMIConnectionPointContainer)this;
             // Interface ID of the ItemEvents_10 source interface.
             System.Guid outgoingInterfaceID = new System.Guid("0006302B-0000-0000-C000-000000000046");
             // Get the connection point for that outgoing interface
