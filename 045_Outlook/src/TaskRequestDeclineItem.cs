@@ -35,7 +35,7 @@ namespace Outlook
 			// FindConnectionPoint picks the outgoing interface by the id above. ItemEvents_10 uses
 			// a different id and so gets its own connection point and its own cookies.
 			cpc.FindConnectionPoint(ref tmpGuid, out cp);
-			m_ItemEventsCP = (UCOMIConnectionPoint) cp;
+			m_ItemEventsCP = cp;
 			// The list is created in the same step that sets the connection point. The two fields
 			// are either both null or both set. The remove methods depend on this when they clear
 			// them together.
@@ -772,7 +772,7 @@ namespace Outlook
 			// connection point.
 			Guid tmpGuid = new Guid(0x0006302B, 0x0000, 0x0000, 0xc0, 0x00, 0x00, 0x00, 0x00, 0x00, 0x00, 0x46);
 			cpc.FindConnectionPoint(ref tmpGuid, out cp);
-			m_ItemEvents_10CP = (UCOMIConnectionPoint) cp;
+			m_ItemEvents_10CP = cp;
 			// Created together with m_ItemEvents_10CP, so both fields are null or set as a pair.
 			m_aItemEvents_10Helpers = new System.Collections.ArrayList();
 		}
