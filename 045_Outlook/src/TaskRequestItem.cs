@@ -90,8 +90,8 @@ namespace Outlook
 					// The count is taken before any removal. A value of 1 or less then means the
 					// list held only the sink being removed, so nothing is left attached for this
 					// family afterwards.
-					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						// Sinks created for other ItemEvents events share this list and have a
@@ -107,7 +107,7 @@ namespace Outlook
 							// When this was the last sink, both fields are cleared. The next add
 							// then calls InitItemEvents again instead of reusing the old
 							// connection point.
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEventsCP = null;
 								m_aItemEventsHelpers = null;
@@ -145,8 +145,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						if ( aSink.m_AttachmentReadDelegate != null &&
@@ -154,7 +154,7 @@ namespace Outlook
 						{
 							m_aItemEventsHelpers.RemoveAt(i);
 							m_ItemEventsCP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEventsCP = null;
 								m_aItemEventsHelpers = null;
@@ -189,8 +189,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						if ( aSink.m_AttachmentAddDelegate != null &&
@@ -198,7 +198,7 @@ namespace Outlook
 						{
 							m_aItemEventsHelpers.RemoveAt(i);
 							m_ItemEventsCP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEventsCP = null;
 								m_aItemEventsHelpers = null;
@@ -233,8 +233,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						if ( aSink.m_BeforeCheckNamesDelegate != null &&
@@ -242,7 +242,7 @@ namespace Outlook
 						{
 							m_aItemEventsHelpers.RemoveAt(i);
 							m_ItemEventsCP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEventsCP = null;
 								m_aItemEventsHelpers = null;
@@ -277,8 +277,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						if ( aSink.m_WriteDelegate != null &&
@@ -286,7 +286,7 @@ namespace Outlook
 						{
 							m_aItemEventsHelpers.RemoveAt(i);
 							m_ItemEventsCP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEventsCP = null;
 								m_aItemEventsHelpers = null;
@@ -321,8 +321,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						if ( aSink.m_SendDelegate != null &&
@@ -330,7 +330,7 @@ namespace Outlook
 						{
 							m_aItemEventsHelpers.RemoveAt(i);
 							m_ItemEventsCP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEventsCP = null;
 								m_aItemEventsHelpers = null;
@@ -365,8 +365,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						if ( aSink.m_ReplyAllDelegate != null &&
@@ -374,7 +374,7 @@ namespace Outlook
 						{
 							m_aItemEventsHelpers.RemoveAt(i);
 							m_ItemEventsCP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEventsCP = null;
 								m_aItemEventsHelpers = null;
@@ -409,8 +409,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						if ( aSink.m_ReplyDelegate != null &&
@@ -418,7 +418,7 @@ namespace Outlook
 						{
 							m_aItemEventsHelpers.RemoveAt(i);
 							m_ItemEventsCP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEventsCP = null;
 								m_aItemEventsHelpers = null;
@@ -453,8 +453,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						if ( aSink.m_ReadDelegate != null &&
@@ -462,7 +462,7 @@ namespace Outlook
 						{
 							m_aItemEventsHelpers.RemoveAt(i);
 							m_ItemEventsCP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEventsCP = null;
 								m_aItemEventsHelpers = null;
@@ -497,8 +497,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						if ( aSink.m_PropertyChangeDelegate != null &&
@@ -506,7 +506,7 @@ namespace Outlook
 						{
 							m_aItemEventsHelpers.RemoveAt(i);
 							m_ItemEventsCP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEventsCP = null;
 								m_aItemEventsHelpers = null;
@@ -541,8 +541,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						if ( aSink.m_CloseDelegate != null &&
@@ -550,7 +550,7 @@ namespace Outlook
 						{
 							m_aItemEventsHelpers.RemoveAt(i);
 							m_ItemEventsCP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEventsCP = null;
 								m_aItemEventsHelpers = null;
@@ -585,8 +585,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						if ( aSink.m_ForwardDelegate != null &&
@@ -594,7 +594,7 @@ namespace Outlook
 						{
 							m_aItemEventsHelpers.RemoveAt(i);
 							m_ItemEventsCP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEventsCP = null;
 								m_aItemEventsHelpers = null;
@@ -629,8 +629,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						if ( aSink.m_CustomPropertyChangeDelegate != null &&
@@ -638,7 +638,7 @@ namespace Outlook
 						{
 							m_aItemEventsHelpers.RemoveAt(i);
 							m_ItemEventsCP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEventsCP = null;
 								m_aItemEventsHelpers = null;
@@ -673,8 +673,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						if ( aSink.m_CustomActionDelegate != null &&
@@ -682,7 +682,7 @@ namespace Outlook
 						{
 							m_aItemEventsHelpers.RemoveAt(i);
 							m_ItemEventsCP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEventsCP = null;
 								m_aItemEventsHelpers = null;
@@ -718,8 +718,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_SinkHelper aSink = (ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
 						if ( aSink.m_OpenDelegate != null &&
@@ -727,7 +727,7 @@ namespace Outlook
 						{
 							m_aItemEventsHelpers.RemoveAt(i);
 							m_ItemEventsCP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEventsCP = null;
 								m_aItemEventsHelpers = null;
@@ -791,8 +791,8 @@ namespace Outlook
 					// The count is captured before removal for the same reason as in the
 					// ItemEvents family. A value of 1 or less means this remove empties the
 					// ItemEvents_10 list.
-					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if ( aSink.m_BeforeDeleteDelegate != null &&
@@ -800,7 +800,7 @@ namespace Outlook
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
 							m_ItemEvents_10CP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								// Only the ItemEvents_10 connection is reset here. Handlers in the
 								// ItemEvents family stay attached.
@@ -839,8 +839,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if ( aSink.m_BeforeAttachmentSaveDelegate != null &&
@@ -848,7 +848,7 @@ namespace Outlook
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
 							m_ItemEvents_10CP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEvents_10CP = null;
 								m_aItemEvents_10Helpers = null;
@@ -884,8 +884,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if ( aSink.m_AttachmentReadDelegate != null &&
@@ -893,7 +893,7 @@ namespace Outlook
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
 							m_ItemEvents_10CP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEvents_10CP = null;
 								m_aItemEvents_10Helpers = null;
@@ -928,8 +928,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if ( aSink.m_AttachmentAddDelegate != null &&
@@ -937,7 +937,7 @@ namespace Outlook
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
 							m_ItemEvents_10CP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEvents_10CP = null;
 								m_aItemEvents_10Helpers = null;
@@ -972,8 +972,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if ( aSink.m_BeforeCheckNamesDelegate != null &&
@@ -981,7 +981,7 @@ namespace Outlook
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
 							m_ItemEvents_10CP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEvents_10CP = null;
 								m_aItemEvents_10Helpers = null;
@@ -1016,8 +1016,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if ( aSink.m_WriteDelegate != null &&
@@ -1025,7 +1025,7 @@ namespace Outlook
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
 							m_ItemEvents_10CP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEvents_10CP = null;
 								m_aItemEvents_10Helpers = null;
@@ -1060,8 +1060,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if ( aSink.m_SendDelegate != null &&
@@ -1069,7 +1069,7 @@ namespace Outlook
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
 							m_ItemEvents_10CP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEvents_10CP = null;
 								m_aItemEvents_10Helpers = null;
@@ -1104,8 +1104,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if ( aSink.m_ReplyAllDelegate != null &&
@@ -1113,7 +1113,7 @@ namespace Outlook
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
 							m_ItemEvents_10CP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEvents_10CP = null;
 								m_aItemEvents_10Helpers = null;
@@ -1148,8 +1148,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if ( aSink.m_ReplyDelegate != null &&
@@ -1157,7 +1157,7 @@ namespace Outlook
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
 							m_ItemEvents_10CP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEvents_10CP = null;
 								m_aItemEvents_10Helpers = null;
@@ -1192,8 +1192,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if ( aSink.m_ReadDelegate != null &&
@@ -1201,7 +1201,7 @@ namespace Outlook
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
 							m_ItemEvents_10CP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEvents_10CP = null;
 								m_aItemEvents_10Helpers = null;
@@ -1236,8 +1236,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if ( aSink.m_PropertyChangeDelegate != null &&
@@ -1245,7 +1245,7 @@ namespace Outlook
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
 							m_ItemEvents_10CP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEvents_10CP = null;
 								m_aItemEvents_10Helpers = null;
@@ -1280,8 +1280,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if ( aSink.m_CloseDelegate != null &&
@@ -1289,7 +1289,7 @@ namespace Outlook
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
 							m_ItemEvents_10CP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEvents_10CP = null;
 								m_aItemEvents_10Helpers = null;
@@ -1324,8 +1324,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if ( aSink.m_ForwardDelegate != null &&
@@ -1333,7 +1333,7 @@ namespace Outlook
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
 							m_ItemEvents_10CP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEvents_10CP = null;
 								m_aItemEvents_10Helpers = null;
@@ -1368,8 +1368,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if ( aSink.m_CustomPropertyChangeDelegate != null &&
@@ -1377,7 +1377,7 @@ namespace Outlook
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
 							m_ItemEvents_10CP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEvents_10CP = null;
 								m_aItemEvents_10Helpers = null;
@@ -1412,8 +1412,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if ( aSink.m_CustomActionDelegate != null &&
@@ -1421,7 +1421,7 @@ namespace Outlook
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
 							m_ItemEvents_10CP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEvents_10CP = null;
 								m_aItemEvents_10Helpers = null;
@@ -1456,8 +1456,8 @@ namespace Outlook
 			{
 				lock(this)
 				{
-					int nIndex = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
-					for(int i = 0; i < nIndex; i++)
+					int nCount = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
+					for(int i = 0; i < nCount; i++)
 					{
 						ItemEvents_10_SinkHelper aSink = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 						if ( aSink.m_OpenDelegate != null &&
@@ -1465,7 +1465,7 @@ namespace Outlook
 						{
 							m_aItemEvents_10Helpers.RemoveAt(i);
 							m_ItemEvents_10CP.Unadvise(aSink.m_dwCookie);
-							if (nIndex <= 1)
+							if (nCount <= 1)
 							{
 								m_ItemEvents_10CP = null;
 								m_aItemEvents_10Helpers = null;
