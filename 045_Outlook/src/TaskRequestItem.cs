@@ -39,7 +39,7 @@ namespace Outlook
 			// FindConnectionPoint fails if the object has no connection point for that interface.
 			// In that case the exception leaves both fields null, and the next add tries again.
 			cpc.FindConnectionPoint(ref aGuid, out cp);
-			m_ItemEventsCP = (UCOMIConnectionPoint)cp;
+			m_ItemEventsCP = cp;
 			m_aItemEventsHelpers = new ArrayList();
 		}
 		/// <summary>
@@ -760,7 +760,7 @@ namespace Outlook
 			UCOMIConnectionPointContainer cpc = (UCOMIConnectionPointContainer)this;
 			Guid aGuid = new Guid(0x0006302B, 0x0000, 0x0000, 0xC0, 0x00, 0x00, 0x00, 0x00, 0x00, 0x00, 0x46);
 			cpc.FindConnectionPoint(ref aGuid, out cp);
-			m_ItemEvents_10CP = (UCOMIConnectionPoint)cp;
+			m_ItemEvents_10CP = cp;
 			m_aItemEvents_10Helpers = new ArrayList();
 		}
 		/// <summary>
