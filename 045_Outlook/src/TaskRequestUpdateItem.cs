@@ -96,7 +96,7 @@ public class TaskRequestUpdateItem :
 					// Only helpers whose field for this event is set are candidates, and the match
 					// uses Delegate.Equals. A handler added twice has two helpers, and each remove
 					// detaches only the first one.
-					if ( null != helper.m_BeforeAttachmentSaveDelegate && ((Delegate)helper.m_BeforeAttachmentSaveDelegate).Equals(value))
+					if ( null != helper.m_BeforeAttachmentSaveDelegate && helper.m_BeforeAttachmentSaveDelegate.Equals(value))
 					{
 						// Removing at i while looping is fine because the loop breaks right after.
 						// The shifted indices are never visited.
@@ -149,7 +149,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
-					if ( null != helper.m_AttachmentReadDelegate && ((Delegate)helper.m_AttachmentReadDelegate).Equals(value))
+					if ( null != helper.m_AttachmentReadDelegate && helper.m_AttachmentReadDelegate.Equals(value))
 					{
 						m_aItemEventsHelpers.RemoveAt(i);
 						m_ItemEventsCP.Unadvise(helper.m_dwCookie);
@@ -193,7 +193,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
-					if ( null != helper.m_AttachmentAddDelegate && ((Delegate)helper.m_AttachmentAddDelegate).Equals(value))
+					if ( null != helper.m_AttachmentAddDelegate && helper.m_AttachmentAddDelegate.Equals(value))
 					{
 						m_aItemEventsHelpers.RemoveAt(i);
 						m_ItemEventsCP.Unadvise(helper.m_dwCookie);
@@ -237,7 +237,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
-					if ( null != helper.m_BeforeCheckNamesDelegate && ((Delegate)helper.m_BeforeCheckNamesDelegate).Equals(value))
+					if ( null != helper.m_BeforeCheckNamesDelegate && helper.m_BeforeCheckNamesDelegate.Equals(value))
 					{
 						m_aItemEventsHelpers.RemoveAt(i);
 						m_ItemEventsCP.Unadvise(helper.m_dwCookie);
@@ -280,7 +280,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
-					if ( null != helper.m_WriteDelegate && ((Delegate)helper.m_WriteDelegate).Equals(value))
+					if ( null != helper.m_WriteDelegate && helper.m_WriteDelegate.Equals(value))
 					{
 						m_aItemEventsHelpers.RemoveAt(i);
 						m_ItemEventsCP.Unadvise(helper.m_dwCookie);
@@ -323,7 +323,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
-					if ( null != helper.m_SendDelegate && ((Delegate)helper.m_SendDelegate).Equals(value))
+					if ( null != helper.m_SendDelegate && helper.m_SendDelegate.Equals(value))
 					{
 						m_aItemEventsHelpers.RemoveAt(i);
 						m_ItemEventsCP.Unadvise(helper.m_dwCookie);
@@ -366,7 +366,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
-					if ( null != helper.m_ReplyAllDelegate && ((Delegate)helper.m_ReplyAllDelegate).Equals(value))
+					if ( null != helper.m_ReplyAllDelegate && helper.m_ReplyAllDelegate.Equals(value))
 					{
 						m_aItemEventsHelpers.RemoveAt(i);
 						m_ItemEventsCP.Unadvise(helper.m_dwCookie);
@@ -409,7 +409,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
-					if ( null != helper.m_ReplyDelegate && ((Delegate)helper.m_ReplyDelegate).Equals(value))
+					if ( null != helper.m_ReplyDelegate && helper.m_ReplyDelegate.Equals(value))
 					{
 						m_aItemEventsHelpers.RemoveAt(i);
 						m_ItemEventsCP.Unadvise(helper.m_dwCookie);
@@ -452,7 +452,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
-					if ( null != helper.m_ReadDelegate && ((Delegate)helper.m_ReadDelegate).Equals(value))
+					if ( null != helper.m_ReadDelegate && helper.m_ReadDelegate.Equals(value))
 					{
 						m_aItemEventsHelpers.RemoveAt(i);
 						m_ItemEventsCP.Unadvise(helper.m_dwCookie);
@@ -496,7 +496,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
-					if ( null != helper.m_PropertyChangeDelegate && ((Delegate)helper.m_PropertyChangeDelegate).Equals(value))
+					if ( null != helper.m_PropertyChangeDelegate && helper.m_PropertyChangeDelegate.Equals(value))
 					{
 						m_aItemEventsHelpers.RemoveAt(i);
 						m_ItemEventsCP.Unadvise(helper.m_dwCookie);
@@ -539,7 +539,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
-					if ( null != helper.m_CloseDelegate && ((Delegate)helper.m_CloseDelegate).Equals(value))
+					if ( null != helper.m_CloseDelegate && helper.m_CloseDelegate.Equals(value))
 					{
 						m_aItemEventsHelpers.RemoveAt(i);
 						m_ItemEventsCP.Unadvise(helper.m_dwCookie);
@@ -582,7 +582,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
-					if ( null != helper.m_ForwardDelegate && ((Delegate)helper.m_ForwardDelegate).Equals(value))
+					if ( null != helper.m_ForwardDelegate && helper.m_ForwardDelegate.Equals(value))
 					{
 						m_aItemEventsHelpers.RemoveAt(i);
 						m_ItemEventsCP.Unadvise(helper.m_dwCookie);
@@ -626,7 +626,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
-					if ( null != helper.m_CustomPropertyChangeDelegate && ((Delegate)helper.m_CustomPropertyChangeDelegate).Equals(value))
+					if ( null != helper.m_CustomPropertyChangeDelegate && helper.m_CustomPropertyChangeDelegate.Equals(value))
 					{
 						m_aItemEventsHelpers.RemoveAt(i);
 						m_ItemEventsCP.Unadvise(helper.m_dwCookie);
@@ -669,7 +669,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
-					if ( null != helper.m_CustomActionDelegate && ((Delegate)helper.m_CustomActionDelegate).Equals(value))
+					if ( null != helper.m_CustomActionDelegate && helper.m_CustomActionDelegate.Equals(value))
 					{
 						m_aItemEventsHelpers.RemoveAt(i);
 						m_ItemEventsCP.Unadvise(helper.m_dwCookie);
@@ -712,7 +712,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_SinkHelper helper=(ItemEvents_SinkHelper)m_aItemEventsHelpers[i];
-					if ( null != helper.m_OpenDelegate && ((Delegate)helper.m_OpenDelegate).Equals(value))
+					if ( null != helper.m_OpenDelegate && helper.m_OpenDelegate.Equals(value))
 					{
 						m_aItemEventsHelpers.RemoveAt(i);
 						m_ItemEventsCP.Unadvise(helper.m_dwCookie);
@@ -796,7 +796,7 @@ public class TaskRequestUpdateItem :
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
 					// The match uses Delegate.Equals on this event's field. The earliest equal
 					// subscription is the one detached.
-					if ( null != helper.m_BeforeDeleteDelegate && ((Delegate)helper.m_BeforeDeleteDelegate).Equals(value))
+					if ( null != helper.m_BeforeDeleteDelegate && helper.m_BeforeDeleteDelegate.Equals(value))
 					{
 						m_aItemEvents_10Helpers.RemoveAt(i);
 						m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
@@ -842,7 +842,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
-					if ( null != helper.m_BeforeAttachmentSaveDelegate && ((Delegate)helper.m_BeforeAttachmentSaveDelegate).Equals(value))
+					if ( null != helper.m_BeforeAttachmentSaveDelegate && helper.m_BeforeAttachmentSaveDelegate.Equals(value))
 					{
 						m_aItemEvents_10Helpers.RemoveAt(i);
 						m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
@@ -886,7 +886,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
-					if ( null != helper.m_AttachmentReadDelegate && ((Delegate)helper.m_AttachmentReadDelegate).Equals(value))
+					if ( null != helper.m_AttachmentReadDelegate && helper.m_AttachmentReadDelegate.Equals(value))
 					{
 						m_aItemEvents_10Helpers.RemoveAt(i);
 						m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
@@ -930,7 +930,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
-					if ( null != helper.m_AttachmentAddDelegate && ((Delegate)helper.m_AttachmentAddDelegate).Equals(value))
+					if ( null != helper.m_AttachmentAddDelegate && helper.m_AttachmentAddDelegate.Equals(value))
 					{
 						m_aItemEvents_10Helpers.RemoveAt(i);
 						m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
@@ -974,7 +974,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
-					if ( null != helper.m_BeforeCheckNamesDelegate && ((Delegate)helper.m_BeforeCheckNamesDelegate).Equals(value))
+					if ( null != helper.m_BeforeCheckNamesDelegate && helper.m_BeforeCheckNamesDelegate.Equals(value))
 					{
 						m_aItemEvents_10Helpers.RemoveAt(i);
 						m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
@@ -1017,7 +1017,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
-					if ( null != helper.m_WriteDelegate && ((Delegate)helper.m_WriteDelegate).Equals(value))
+					if ( null != helper.m_WriteDelegate && helper.m_WriteDelegate.Equals(value))
 					{
 						m_aItemEvents_10Helpers.RemoveAt(i);
 						m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
@@ -1060,7 +1060,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
-					if ( null != helper.m_SendDelegate && ((Delegate)helper.m_SendDelegate).Equals(value))
+					if ( null != helper.m_SendDelegate && helper.m_SendDelegate.Equals(value))
 					{
 						m_aItemEvents_10Helpers.RemoveAt(i);
 						m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
@@ -1103,7 +1103,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
-					if ( null != helper.m_ReplyAllDelegate && ((Delegate)helper.m_ReplyAllDelegate).Equals(value))
+					if ( null != helper.m_ReplyAllDelegate && helper.m_ReplyAllDelegate.Equals(value))
 					{
 						m_aItemEvents_10Helpers.RemoveAt(i);
 						m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
@@ -1146,7 +1146,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
-					if ( null != helper.m_ReplyDelegate && ((Delegate)helper.m_ReplyDelegate).Equals(value))
+					if ( null != helper.m_ReplyDelegate && helper.m_ReplyDelegate.Equals(value))
 					{
 						m_aItemEvents_10Helpers.RemoveAt(i);
 						m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
@@ -1189,7 +1189,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
-					if ( null != helper.m_ReadDelegate && ((Delegate)helper.m_ReadDelegate).Equals(value))
+					if ( null != helper.m_ReadDelegate && helper.m_ReadDelegate.Equals(value))
 					{
 						m_aItemEvents_10Helpers.RemoveAt(i);
 						m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
@@ -1232,7 +1232,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
-					if ( null != helper.m_PropertyChangeDelegate && ((Delegate)helper.m_PropertyChangeDelegate).Equals(value))
+					if ( null != helper.m_PropertyChangeDelegate && helper.m_PropertyChangeDelegate.Equals(value))
 					{
 						m_aItemEvents_10Helpers.RemoveAt(i);
 						m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
@@ -1275,7 +1275,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
-					if ( null != helper.m_CloseDelegate && ((Delegate)helper.m_CloseDelegate).Equals(value))
+					if ( null != helper.m_CloseDelegate && helper.m_CloseDelegate.Equals(value))
 					{
 						m_aItemEvents_10Helpers.RemoveAt(i);
 						m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
@@ -1318,7 +1318,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
-					if ( null != helper.m_ForwardDelegate && ((Delegate)helper.m_ForwardDelegate).Equals(value))
+					if ( null != helper.m_ForwardDelegate && helper.m_ForwardDelegate.Equals(value))
 					{
 						m_aItemEvents_10Helpers.RemoveAt(i);
 						m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
@@ -1362,7 +1362,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
-					if ( null != helper.m_CustomPropertyChangeDelegate && ((Delegate)helper.m_CustomPropertyChangeDelegate).Equals(value))
+					if ( null != helper.m_CustomPropertyChangeDelegate && helper.m_CustomPropertyChangeDelegate.Equals(value))
 					{
 						m_aItemEvents_10Helpers.RemoveAt(i);
 						m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
@@ -1405,7 +1405,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
-					if ( null != helper.m_CustomActionDelegate && ((Delegate)helper.m_CustomActionDelegate).Equals(value))
+					if ( null != helper.m_CustomActionDelegate && helper.m_CustomActionDelegate.Equals(value))
 					{
 						m_aItemEvents_10Helpers.RemoveAt(i);
 						m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
@@ -1448,7 +1448,7 @@ public class TaskRequestUpdateItem :
 				for(int i=0;i<nCount;i++)
 				{
 					ItemEvents_10_SinkHelper helper=(ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[i];
-					if ( null != helper.m_OpenDelegate && ((Delegate)helper.m_OpenDelegate).Equals(value))
+					if ( null != helper.m_OpenDelegate && helper.m_OpenDelegate.Equals(value))
 					{
 						m_aItemEvents_10Helpers.RemoveAt(i);
 						m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
