@@ -42,7 +42,7 @@ public class TaskRequestUpdateItem :
 		// neither field is assigned, so the next add tries again.
 		icpc.FindConnectionPoint(ref GuidItemEvents, out icp);
 
-		m_ItemEventsCP=(UCOMIConnectionPoint)icp;
+		m_ItemEventsCP=icp;
 		// The list is created after the connection point is stored. Both fields therefore become
 		// non-null together, which is the state every add relies on.
 		m_aItemEventsHelpers = new System.Collections.ArrayList();
@@ -755,7 +755,7 @@ public class TaskRequestUpdateItem :
 		Guid GuidItemEvents_10=new Guid(0x0006302B, 0x0000, 0x0000, (byte)0xC0, 0x00, 0x00, 0x00, 0x00, 0x00, 0x00, 0x46);
 		icpc.FindConnectionPoint(ref GuidItemEvents_10, out icp);
 
-		m_ItemEvents_10CP=(UCOMIConnectionPoint)icp;
+		m_ItemEvents_10CP=icp;
 		m_aItemEvents_10Helpers = new System.Collections.ArrayList();
     }
 
