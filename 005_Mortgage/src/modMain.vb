@@ -6,9 +6,8 @@ Module modMain
         Dim Principal As Double
 
         Console.Write("Enter loan amount:")
-        Dim line As String = Console.ReadLine()
         ' Empty or non-numeric input throws here.
-        Principal = CDbl(line)          ' Convert user input string to double
+        Principal = CDbl(Console.ReadLine())          ' Convert user input string to double
         OutputMortgageTable(Principal)
 
         Console.Write("Press ENTER to continue")
