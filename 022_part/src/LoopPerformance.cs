@@ -21,8 +21,6 @@ public class LoopPerformance
     public static string UserName()
     {
         // Read on every call, so each line reflects the current Environment.UserName value.
-        string userName = System.Environment.UserName;
-        string text = userName;
-        return text;
+        return System.Environment.UserName;
     }
 }
