@@ -23,8 +23,6 @@ public class LoopPerformance
 	}
 	public static string UserName()
 	{
-		string UserName = System.Environment.UserName;
-		string ret = UserName;
-		return ret;
+		return System.Environment.UserName;
 	}
 }
