@@ -12,7 +12,6 @@ public class ShortCircuiting
     public static bool Test(String sInput)
     {
         System.Console.WriteLine(sInput);
-        bool test = false;
-        return test;
+        return false;
     }
 }
