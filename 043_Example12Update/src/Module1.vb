@@ -173,7 +173,7 @@ Module Module1
         Dim intRowCount As Integer
         Dim objColumn As DataColumn
         Dim objRow As DataRow
-        Dim intTo, intFrom, intCnt As Integer
+        Dim intTo, intLastRow, intCnt As Integer
 
         intTo = objTable.Columns.Count - 1
         For intCnt = 0 To intTo
@@ -181,8 +181,8 @@ Module Module1
             Console.Write("{0}:{1} ", objColumn.ColumnName, objColumn.DataType().Name)
         Next
         Console.WriteLine()
-        intFrom = objTable.Rows.Count - 1
-        For intRowCount = 0 To intFrom
+        intLastRow = objTable.Rows.Count - 1
+        For intRowCount = 0 To intLastRow
             objRow = objTable.Rows(intRowCount)
             Select Case objRow.RowState
                 Case DataRowState.Deleted
