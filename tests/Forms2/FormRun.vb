@@ -89,8 +89,8 @@ Public Class FormRun
             Sub()
                 If fill IsNot Nothing Then fill(dialog)
                 ' Mono's message box draws its text itself, from this field.
-                Dim text = dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                message = If(text Is Nothing, dialog.Text, CStr(text.GetValue(dialog)))
+                Dim textField = dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                message = If(textField Is Nothing, dialog.Text, CStr(textField.GetValue(dialog)))
                 clicked = All(dialog).OfType(Of Button)().First(Function(b) b.Text = button)
             End Sub)), dialog)
         ' Not waited for: the click may open the next dialog.
