@@ -32,9 +32,9 @@ Public Class PerfLiteTests
                 Dim m = CType(f, frmMain)
                 ' Two presses of the Left key, through the slider's own message handling.
                 Dim press = Message.Create(m.trkSpeed.Handle, &H100, New IntPtr(Keys.Left), IntPtr.Zero)
-                Dim handle = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-                handle.Invoke(m.trkSpeed, {press})
-                handle.Invoke(m.trkSpeed, {press})
+                Dim wndProc = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                wndProc.Invoke(m.trkSpeed, {press})
+                wndProc.Invoke(m.trkSpeed, {press})
                 Assert.Equal(8, m.trkSpeed.Value)
                 Assert.Equal(800, m.tmrClock.Interval)
                 m.Close()
