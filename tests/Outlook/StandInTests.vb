@@ -36,8 +36,8 @@ Public Class StandInTests
         program.Start()
         Dim form = Until(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault())
         ' Form1's Load makes the watcher (WithEvents objOMW), which subscribes to the inbox's items.
-        Dim watcher = GetType(OutlookMessageWatcher.Form1).GetField("_objOMW", BindingFlags.Instance Or BindingFlags.NonPublic)
-        Until(Function() watcher.GetValue(form))
+        Dim watcherField = GetType(OutlookMessageWatcher.Form1).GetField("_objOMW", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Until(Function() watcherField.GetValue(form))
         Dim list = CType(form.Controls.Find("lbMailItems", True)(0), ListBox)
         Dim subjects = Function() CType(form.Invoke(Function() list.Items.Cast(Of String)().ToArray()), String())
 
