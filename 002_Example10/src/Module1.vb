@@ -63,6 +63,7 @@ Module Module1
 
             Catch e
                 Console.WriteLine(e.Message)
+                cn.Close()
             End Try
 
             Console.ReadLine()
