@@ -26,6 +26,7 @@ Public Class RegistrationPage
     End Sub
 
     Public Sub cmdRegister_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdRegister.Click
+        If Not Page.IsValid Then Exit Sub
 
         ' The alias is HTML-encoded so any markup the visitor types appears as plain text instead
         ' of being rendered into the page.
