@@ -32,6 +32,10 @@ Module Module1
             End Try
         End If
 
+        oCommand.Dispose()
+        oConnection.Close()
+        oConnection.Dispose()
+
     End Sub
 
 End Module

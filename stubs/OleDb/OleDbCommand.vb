@@ -38,6 +38,10 @@ Namespace Global.System.Data.OleDb
             Return New OleDbDataReader(Inner.ExecuteReader())
         End Function
 
+        Public Sub Dispose()
+            Inner.Dispose()
+        End Sub
+
     End Class
 
 End Namespace

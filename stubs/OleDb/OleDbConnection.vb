@@ -34,6 +34,10 @@ Namespace Global.System.Data.OleDb
             Inner.Close()
         End Sub
 
+        Public Sub Dispose()
+            Inner.Dispose()
+        End Sub
+
     End Class
 
 End Namespace
