@@ -90,6 +90,7 @@ Public Class frmMain
             g.Clear(SystemColors.Control)
         End If
         g.DrawLine(penFore, m_sngX, 0, m_sngX, sngHeight)
+        g.Dispose()
 
     End Sub
 
