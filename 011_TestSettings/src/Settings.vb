@@ -82,12 +82,14 @@ Public Class Settings
 			oDoc.Load(FileName)
 
 			' iterate through child elements of appSettings
-			Dim oElm As XmlElement = oDoc.DocumentElement().FirstChild()
-			' A missing or unparsable file, or a child that is not an element, throws into the
-			' catch; Items then keeps whatever was read, possibly nothing.
+			Dim oElm As XmlNode = oDoc.DocumentElement().FirstChild()
+			' A missing or unparsable file throws into the catch; children that are not elements
+			' are skipped. Items then keeps whatever was read, possibly nothing.
 			While Not IsNothing(oElm)
 				' save items in hashtable
-				m_oItems.Add(oElm.Name, oElm.InnerText)
+				If oElm.NodeType = XmlNodeType.Element Then
+					m_oItems.Add(oElm.Name, oElm.InnerText)
+				End If
 
 				' move to next element
 				oElm = oElm.NextSibling()
