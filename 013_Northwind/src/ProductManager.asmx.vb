@@ -113,6 +113,8 @@ Public Class ProductManager
             Return True
         Catch
             Return False
+        Finally
+            conn.Close()
         End Try
 
     End Function

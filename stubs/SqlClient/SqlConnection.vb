@@ -16,6 +16,10 @@ Namespace Global.System.Data.SqlClient
             Inner.Open()
         End Sub
 
+        Public Sub Close()
+            Inner.Close()
+        End Sub
+
     End Class
 
 End Namespace
