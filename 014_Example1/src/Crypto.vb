@@ -48,11 +48,20 @@ Public Class Crypto
         Dim sResult As String
         If CType(sender, System.Windows.Forms.Button).Name = "btnEncrypt" Then
             'Encryption
-            sResult = Convert.ToBase64String(des.CreateEncryptor.TransformFinalBlock(Encoding.ASCII.GetBytes(sSource), 0, sSource.Length))
+            Dim bPlain As Byte() = Encoding.UTF8.GetBytes(sSource)
+            sResult = Convert.ToBase64String(des.CreateEncryptor.TransformFinalBlock(bPlain, 0, bPlain.Length))
         Else
             'Decryption
-            Dim bCipher As Byte() = Convert.FromBase64String(sSource)
-            sResult = New String(Encoding.ASCII.GetChars(des.CreateDecryptor.TransformFinalBlock(bCipher, 0, bCipher.Length)))
+            Try
+                Dim bCipher As Byte() = Convert.FromBase64String(sSource)
+                sResult = New String(Encoding.UTF8.GetChars(des.CreateDecryptor.TransformFinalBlock(bCipher, 0, bCipher.Length)))
+            Catch ex As FormatException
+                MessageBox.Show("Source text is not valid encrypted data.", "Decryption Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Exit Sub
+            Catch ex As CryptographicException
+                MessageBox.Show("Unable to decrypt the source text with this password.", "Decryption Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Exit Sub
+            End Try
         End If
 
         'Display results
