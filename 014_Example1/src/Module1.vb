@@ -10,6 +10,8 @@ Module Module1
             cn.Open()
         Catch ex As Exception
             Console.WriteLine(ex.Message)
+        Finally
+            cn.Dispose()
         End Try
         ' Runs after success or failure, keeping the console open until Enter is pressed.
         Console.ReadLine()
