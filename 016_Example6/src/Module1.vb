@@ -27,7 +27,7 @@ Module Module1
 
         ' Skips the query when Open failed above, because that error has already been printed.
         If iConn.State = ConnectionState.Open Then
-            Dim iReader As OleDbDataReader
+            Dim iReader As OleDbDataReader = Nothing
 
             Try
                 iReader = iCmd.ExecuteReader()
@@ -42,8 +42,13 @@ Module Module1
             Catch ex As Exception
                 Console.WriteLine(ex.Message)
                 Console.ReadLine()
+            Finally
+                If Not iReader Is Nothing Then
+                    iReader.Close()
+                End If
             End Try
 
         End If
+        iConn.Close()
     End Sub
 End Module
