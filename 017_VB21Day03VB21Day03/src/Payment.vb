@@ -27,6 +27,11 @@ Module Payment
 		Dim iPeriods As Integer = Years * 12
 		' One easy way to compute powers, instead of looping:
 		decPow = CType(Math.Pow(Convert.ToDouble(1 + decInterestRate), iPeriods), Decimal)
+		' With no growth over the term the loan is simply split across the periods.
+		If decPow = 1 Then
+			If iPeriods = 0 Then Return LoanAmount
+			Return LoanAmount / iPeriods
+		End If
 		' Standard amortisation formula, P * r * (1 + r)^n / ((1 + r)^n - 1). For 1000 at 12%
 		' over 1 year, r = 0.01 and n = 12, giving about 88.85.
 		decPayment = LoanAmount * ((decInterestRate * decPow) / (decPow - 1))
