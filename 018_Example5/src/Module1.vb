@@ -34,6 +34,8 @@ Module Module1
                 Console.WriteLine(ex.Message)
                 ' Pause so the error stays readable before the program ends.
                 Console.ReadLine()
+            Finally
+                cnn.Close()
             End Try
         End If
     End Sub
