@@ -68,6 +68,8 @@ Module Module1
                 "{0} Rows", ds.Tables("Disc").Rows.Count)
             Catch ex As Exception
                 Console.WriteLine(ex.Message)
+            Finally
+                objConnection.Close()
             End Try
             Console.ReadLine()
         End If
