@@ -42,6 +42,7 @@ Module Module1
             Console.WriteLine(e.Message)
             Console.ReadLine()
          End Try
+         connection.Close()
       End If
 
    End Sub
