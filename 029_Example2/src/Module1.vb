@@ -17,6 +17,7 @@ Module Module1
 
         ' Waits for Enter so output stays visible before exit.
         Console.ReadLine()
+        oConn.Close()
 
     End Sub
 
