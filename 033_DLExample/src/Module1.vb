@@ -49,6 +49,7 @@ Module Module1
 
             Console.ReadLine()
         End If
+        cn.Close()
     End Sub
 
     Sub DisplayTable(ByRef objTable As DataTable)
