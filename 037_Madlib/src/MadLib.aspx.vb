@@ -42,8 +42,10 @@ Public Class MadLib
         ' includes midnight, so a date is followed by a time such as 12:00:00 AM.
         strResult = "Diary of " & Server.HtmlEncode(txtName.Text) & " for " & DateTime.Today.ToString & "<br>"
         strResult = strResult & "On " & Server.HtmlEncode(txtDate.Text) & " I started to program in Visual Basic.NET. "
-        ' If no emotion is selected, SelectedItem is Nothing and reading its Text throws.
-        strResult = strResult & "I'm " & Server.HtmlEncode(rlstEmotion.SelectedItem.Text) & "! "
+        ' If no emotion is selected, SelectedItem is Nothing and an empty emotion is used.
+        Dim strEmotion As String = ""
+        If Not rlstEmotion.SelectedItem Is Nothing Then strEmotion = rlstEmotion.SelectedItem.Text
+        strResult = strResult & "I'm " & Server.HtmlEncode(strEmotion) & "! "
         strResult = strResult & "I think I'm going to go out and " & Server.HtmlEncode(txtVerb.Text)
         ' The number is inserted as typed and never parsed, so any text is accepted here.
         strResult = strResult & " my new " & Server.HtmlEncode(txtNumber.Text)
