@@ -19,9 +19,11 @@ Sub Main()
         If sUrl.Trim() <> "/?" Then
             Dim myRequest As WebRequest
             myRequest = WebRequest.Create(sUrl)
-            Dim myResponse As WebResponse = myRequest.GetResponse()
-            Dim sr As New StreamReader(myResponse.GetResponseStream())
-            sBuffer = sr.ReadToEnd()
+            Using myResponse As WebResponse = myRequest.GetResponse()
+                Using sr As New StreamReader(myResponse.GetResponseStream())
+                    sBuffer = sr.ReadToEnd()
+                End Using
+            End Using
         Else
             sBuffer = "   Usage: Get <URL>" & System.Environment.NewLine & "      example: GET http://www.microsoft.com"
         End If
