@@ -159,6 +159,8 @@ Module Module1
 
             Catch objException As Exception
                 Console.WriteLine(objException.Message)
+            Finally
+                objADOConnection.Close()
             End Try
 
             Console.Write("Press Return to End.")
