@@ -71,6 +71,8 @@ Module Module1
 
             Catch err As Exception
                 Console.WriteLine(err.Message)
+            Finally
+                cnCD.Close()
             End Try
 
             Console.Write("Press Return to End.")
