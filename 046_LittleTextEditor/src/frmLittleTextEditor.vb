@@ -77,6 +77,10 @@ Partial Public Class frmLittleTextEditor
                     sCurrentFile = sFileName
                 End If
             End With
+        ElseIf sFileName <> "" Then
+            Dim objFileWriter As StreamWriter = New StreamWriter(sFileName)
+            objFileWriter.Write(rtfContents.Text)
+            objFileWriter.Close()
         End If
     End Sub
 
