@@ -11,11 +11,13 @@ Module DalvaVo
             'Create the web request
             Dim objReq As WebRequest = WebRequest.Create(siteUrl)
             'Get Response
-            Dim objResponse As WebResponse = objReq.GetResponse()
-            'Attach reader to the response
-            Dim sr As New StreamReader(objResponse.GetResponseStream())
-            'read stream
-            value = sr.ReadToEnd()
+            Using objResponse As WebResponse = objReq.GetResponse()
+                'Attach reader to the response
+                Using sr As New StreamReader(objResponse.GetResponseStream())
+                    'read stream
+                    value = sr.ReadToEnd()
+                End Using
+            End Using
         Catch uriEx As UriFormatException
             value = "Error in URL Format: [" + siteUrl + "]" + _
                     Environment.NewLine + uriEx.Message
