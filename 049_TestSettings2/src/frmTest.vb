@@ -25,11 +25,13 @@ Partial Public Class frmTest
         .LoadReader()
       End If
 
-      ' A missing key converts to 0.
-      Me.Left = CInt(.Items("left"))
-      Me.Top = CInt(.Items("top"))
-      Me.Height = CInt(.Items("height"))
-      Me.Width = CInt(.Items("width"))
+      ' A missing key converts to 0, so the designed bounds are kept when no size was saved.
+      If CInt(.Items("width")) > 0 AndAlso CInt(.Items("height")) > 0 Then
+        Me.Left = CInt(.Items("left"))
+        Me.Top = CInt(.Items("top"))
+        Me.Height = CInt(.Items("height"))
+        Me.Width = CInt(.Items("width"))
+      End If
       ' Setting the index raises SelectedIndexChanged, which restores the background colour.
       cboColor.SelectedIndex = CInt(.Items("color"))
     End With
