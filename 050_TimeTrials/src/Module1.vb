@@ -41,6 +41,8 @@ Module Module1
         console.readline()
 		Catch Ex As Exception
         Console.WriteLine(Ex.Message)
+		Finally
+          Connection.Close()
 		End Try
 		console.readline()
         End If
