@@ -46,6 +46,8 @@ Module Module1
             Catch e As Exception
                 System.Console.WriteLine(e.Message)
 
+            Finally
+                oConnection.Close()
             End Try
 
             'Wait for the user before the program ends.

@@ -52,6 +52,8 @@ Module Module1
                 DisplayTable(objTable)
             Catch ex As Exception
                 Console.WriteLine(ex.Message)
+            Finally
+                objConnection.Close()
             End Try
             Console.ReadLine()
         End If

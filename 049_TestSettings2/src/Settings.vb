@@ -79,10 +79,12 @@ Public Class Settings
       ' Any failure is swallowed, leaving Items with the entries read before it.
       oSubtree.Load(FileName)
 
-      Dim oElement As XmlElement = oSubtree.DocumentElement.FirstChild
+      Dim oElement As XmlNode = oSubtree.DocumentElement.FirstChild
       While Not IsNothing(oElement)
-        m_oItems.Add(oElement.Name, oElement.InnerText)
-        oElement = CType(oElement.NextSibling, XmlElement)
+        If oElement.NodeType = XmlNodeType.Element Then
+          m_oItems.Add(oElement.Name, oElement.InnerText)
+        End If
+        oElement = oElement.NextSibling
       End While
     Catch oEx As Exception
     Finally
