@@ -45,6 +45,8 @@ Public Class ConsoleTests
         Assert.Contains("at 12% interest.", r.Output)
         Assert.Contains("Your monthly payment would be: ", r.Output)
         Assert.Contains("88.85", r.Output)
+        ' With no interest the loan is split evenly over the months.
+        Assert.Contains("100.00", Run(Exe("017_VB21Day03VB21Day03", "VB21Day03VB21Day03"), input:="1200" & vbLf & "0" & vbLf & "1" & vbLf).Output)
     End Sub
 
     <Fact>

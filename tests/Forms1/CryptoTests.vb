@@ -48,4 +48,24 @@ Public Class CryptoTests
             End Sub)
         ui.Run(AddressOf Crypto.Main)
     End Sub
+
+    <Fact>
+    Public Sub DecryptOfTextThatIsNotCiphertextIsRefused()
+        Dim ui As New Ui()
+        ui.When("Form1",
+            Sub(f)
+                Dim c = CType(f, Crypto)
+                c.txtPassword.Text = "key12345iv678901"
+                c.txtSource.Text = "not encrypted!"
+                c.btnDecrypt.PerformClick()
+                Assert.Equal("", c.txtResult.Text)
+                c.Close()
+            End Sub)
+        ui.When("Decryption Failed",
+            Sub(box)
+                Assert.Equal("Source text is not valid encrypted data.", Ui.Message(box))
+                Ui.Press(box, "OK")
+            End Sub)
+        ui.Run(AddressOf Crypto.Main)
+    End Sub
 End Class

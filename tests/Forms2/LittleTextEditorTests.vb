@@ -50,6 +50,9 @@ Public Class LittleTextEditorTests
         Assert.Equal("edited text", File.ReadAllText(opened))
         Click("btnSave", Reply("Yes"), Reply("Save", chosen))
         Assert.Equal("edited text", File.ReadAllText(chosen))
+        run.Do(Sub() editor.Text = "edited again")
+        Click("btnSave", Reply("No"))
+        Assert.Equal("edited again", File.ReadAllText(chosen))
     End Sub
 
     <Fact>

@@ -25,6 +25,7 @@ Public Class WebTests
         Assert.Equal("Enter a password.", page.Span("reqPassword"))
         page.Post("txtName=Ann", "txtAlias=Tom", "txtPassword1=secret", "txtPassword2=other", "cmdRegister=Register")
         Assert.Equal("The passwords do not match.", page.Span("cmpPassword"))
+        Assert.Equal("", page.Span("lblSummary"))
     End Sub
 
     <Fact>
