@@ -40,7 +40,7 @@ namespace Outlook {
         /// and again after the last remove has cleared the state.
         /// </summary>
         private void InitItemEvents() {
-                UCOMIConnectionPoint tmp = null;
+                UCOMIConnectionPoint cp = null;
         // This class is a COM-backed object, so the cast goes through COM and asks the item for
         // its connection point container. This lets the item's outgoing events be looked up by
         // interface id.
@@ -48,11 +48,11 @@ namespace Outlook {
                 // The id of the outgoing event interface whose connection point this set uses. It
                 // must match the interface that ItemEvents_SinkHelper implements, or events reach
                 // a sink that cannot handle them.
-                Guid tmpGuid = new Guid(new byte[] {0x3A,0x30,0x06,0x00,0x00,0x00,0x00,0x00,0xC0,0x00,0x00,0x00,0x00,0x00,0x00,0x46});
+                Guid iid = new Guid(new byte[] {0x3A,0x30,0x06,0x00,0x00,0x00,0x00,0x00,0xC0,0x00,0x00,0x00,0x00,0x00,0x00,0x46});
                 // FindConnectionPoint reports failure by throwing. Nothing below runs then, so
                 // m_ItemEventsCP stays null and the next add tries again.
-                cpc.FindConnectionPoint(ref tmpGuid, out tmp);
-                m_ItemEventsCP = tmp;
+                cpc.FindConnectionPoint(ref iid, out cp);
+                m_ItemEventsCP = cp;
             // The list is created only together with the connection point, so the two are null or
             // non-null together. Each add relies on this when it tests only the connection point.
             m_aItemEventsHelpers = new ArrayList();
@@ -70,18 +70,18 @@ namespace Outlook {
                     InitItemEvents();
                     
                 // Create  sink helper.
-                ItemEvents_SinkHelper tmp = new ItemEvents_SinkHelper();
+                ItemEvents_SinkHelper helper = new ItemEvents_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEventsCP.Advise(tmp, out cookie);
+                m_ItemEventsCP.Advise(helper, out cookie);
                 // The cookie is the only key Unadvise accepts for this sink. It must be stored on
                 // the helper that was advised, or that sink can never be detached.
-                tmp.m_dwCookie = cookie;
+                helper.m_dwCookie = cookie;
                 // Only the field for this event is set. The helper's other delegate fields stay
                 // null, which is what the remove loops rely on to tell helpers apart.
-                tmp.m_BeforeAttachmentSaveDelegate = eventHandler;
-                m_aItemEventsHelpers.Add(tmp);
+                helper.m_BeforeAttachmentSaveDelegate = eventHandler;
+                m_aItemEventsHelpers.Add(helper);
             }
         }
         /// <summary>
@@ -94,16 +94,16 @@ namespace Outlook {
                 // the stale count is never used to index the shorter list.
                 int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
+                    ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
                     // One helper type carries a field for each event in this set, and an add fills
                     // in only one of them. The null check skips helpers made for other events.
                     // Equals compares the method and the target, so a newly built delegate for the
                     // same method on the same object still matches the one that was added.
-                    if (tmp.m_BeforeAttachmentSaveDelegate != null && tmp.m_BeforeAttachmentSaveDelegate.Equals(eventHandler)) {
+                    if (helper.m_BeforeAttachmentSaveDelegate != null && helper.m_BeforeAttachmentSaveDelegate.Equals(eventHandler)) {
                         // The helper leaves the list before Unadvise. If Unadvise throws, the
                         // handler is still no longer tracked here.
                         m_aItemEventsHelpers.RemoveAt(index);
-                        m_ItemEventsCP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                         // count was read before RemoveAt, so 1 here means the removed helper was
                         // the only subscriber left in this event set. Clearing both the connection
                         // point and the list puts the object back in its unsubscribed state, so
@@ -132,14 +132,14 @@ namespace Outlook {
                     InitItemEvents();
                     
                 // Create  sink helper.
-                ItemEvents_SinkHelper tmp = new ItemEvents_SinkHelper();
+                ItemEvents_SinkHelper helper = new ItemEvents_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEventsCP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_AttachmentReadDelegate = eventHandler;
-                m_aItemEventsHelpers.Add(tmp);
+                m_ItemEventsCP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_AttachmentReadDelegate = eventHandler;
+                m_aItemEventsHelpers.Add(helper);
             }
         }
         /// <summary>
@@ -150,10 +150,10 @@ namespace Outlook {
             lock(this) {
                 int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
-                    if (tmp.m_AttachmentReadDelegate != null && tmp.m_AttachmentReadDelegate.Equals(eventHandler)) {
+                    ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
+                    if (helper.m_AttachmentReadDelegate != null && helper.m_AttachmentReadDelegate.Equals(eventHandler)) {
                         m_aItemEventsHelpers.RemoveAt(index);
-                        m_ItemEventsCP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEventsCP = null;
                             m_aItemEventsHelpers = null;
@@ -172,24 +172,24 @@ namespace Outlook {
                     InitItemEvents();
                     
                 // Create  sink helper.
-                ItemEvents_SinkHelper tmp = new ItemEvents_SinkHelper();
+                ItemEvents_SinkHelper helper = new ItemEvents_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEventsCP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_AttachmentAddDelegate = eventHandler;
-                m_aItemEventsHelpers.Add(tmp);
+                m_ItemEventsCP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_AttachmentAddDelegate = eventHandler;
+                m_aItemEventsHelpers.Add(helper);
             }
         }
         public virtual void remove_AttachmentAdd(ItemEvents_AttachmentAddEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
-                    if (tmp.m_AttachmentAddDelegate != null && tmp.m_AttachmentAddDelegate.Equals(eventHandler)) {
+                    ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
+                    if (helper.m_AttachmentAddDelegate != null && helper.m_AttachmentAddDelegate.Equals(eventHandler)) {
                         m_aItemEventsHelpers.RemoveAt(index);
-                        m_ItemEventsCP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEventsCP = null;
                             m_aItemEventsHelpers = null;
@@ -208,24 +208,24 @@ namespace Outlook {
                     InitItemEvents();
                     
                 // Create  sink helper.
-                ItemEvents_SinkHelper tmp = new ItemEvents_SinkHelper();
+                ItemEvents_SinkHelper helper = new ItemEvents_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEventsCP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_BeforeCheckNamesDelegate = eventHandler;
-                m_aItemEventsHelpers.Add(tmp);
+                m_ItemEventsCP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_BeforeCheckNamesDelegate = eventHandler;
+                m_aItemEventsHelpers.Add(helper);
             }
         }
         public virtual void remove_BeforeCheckNames(ItemEvents_BeforeCheckNamesEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
-                    if (tmp.m_BeforeCheckNamesDelegate != null && tmp.m_BeforeCheckNamesDelegate.Equals(eventHandler)) {
+                    ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
+                    if (helper.m_BeforeCheckNamesDelegate != null && helper.m_BeforeCheckNamesDelegate.Equals(eventHandler)) {
                         m_aItemEventsHelpers.RemoveAt(index);
-                        m_ItemEventsCP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEventsCP = null;
                             m_aItemEventsHelpers = null;
@@ -244,24 +244,24 @@ namespace Outlook {
                     InitItemEvents();
                     
                 // Create  sink helper.
-                ItemEvents_SinkHelper tmp = new ItemEvents_SinkHelper();
+                ItemEvents_SinkHelper helper = new ItemEvents_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEventsCP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_WriteDelegate = eventHandler;
-                m_aItemEventsHelpers.Add(tmp);
+                m_ItemEventsCP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_WriteDelegate = eventHandler;
+                m_aItemEventsHelpers.Add(helper);
             }
         }
         public virtual void remove_Write(ItemEvents_WriteEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
-                    if (tmp.m_WriteDelegate != null && tmp.m_WriteDelegate.Equals(eventHandler)) {
+                    ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
+                    if (helper.m_WriteDelegate != null && helper.m_WriteDelegate.Equals(eventHandler)) {
                         m_aItemEventsHelpers.RemoveAt(index);
-                        m_ItemEventsCP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEventsCP = null;
                             m_aItemEventsHelpers = null;
@@ -280,24 +280,24 @@ namespace Outlook {
                     InitItemEvents();
                     
                 // Create  sink helper.
-                ItemEvents_SinkHelper tmp = new ItemEvents_SinkHelper();
+                ItemEvents_SinkHelper helper = new ItemEvents_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEventsCP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_SendDelegate = eventHandler;
-                m_aItemEventsHelpers.Add(tmp);
+                m_ItemEventsCP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_SendDelegate = eventHandler;
+                m_aItemEventsHelpers.Add(helper);
             }
         }
         public virtual void remove_Send(ItemEvents_SendEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
-                    if (tmp.m_SendDelegate != null && tmp.m_SendDelegate.Equals(eventHandler)) {
+                    ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
+                    if (helper.m_SendDelegate != null && helper.m_SendDelegate.Equals(eventHandler)) {
                         m_aItemEventsHelpers.RemoveAt(index);
-                        m_ItemEventsCP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEventsCP = null;
                             m_aItemEventsHelpers = null;
@@ -316,24 +316,24 @@ namespace Outlook {
                     InitItemEvents();
                     
                 // Create  sink helper.
-                ItemEvents_SinkHelper tmp = new ItemEvents_SinkHelper();
+                ItemEvents_SinkHelper helper = new ItemEvents_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEventsCP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_ReplyAllDelegate = eventHandler;
-                m_aItemEventsHelpers.Add(tmp);
+                m_ItemEventsCP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_ReplyAllDelegate = eventHandler;
+                m_aItemEventsHelpers.Add(helper);
             }
         }
         public virtual void remove_ReplyAll(ItemEvents_ReplyAllEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
-                    if (tmp.m_ReplyAllDelegate != null && tmp.m_ReplyAllDelegate.Equals(eventHandler)) {
+                    ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
+                    if (helper.m_ReplyAllDelegate != null && helper.m_ReplyAllDelegate.Equals(eventHandler)) {
                         m_aItemEventsHelpers.RemoveAt(index);
-                        m_ItemEventsCP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEventsCP = null;
                             m_aItemEventsHelpers = null;
@@ -352,24 +352,24 @@ namespace Outlook {
                     InitItemEvents();
                     
                 // Create  sink helper.
-                ItemEvents_SinkHelper tmp = new ItemEvents_SinkHelper();
+                ItemEvents_SinkHelper helper = new ItemEvents_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEventsCP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_ReplyDelegate = eventHandler;
-                m_aItemEventsHelpers.Add(tmp);
+                m_ItemEventsCP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_ReplyDelegate = eventHandler;
+                m_aItemEventsHelpers.Add(helper);
             }
         }
         public virtual void remove_Reply(ItemEvents_ReplyEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
-                    if (tmp.m_ReplyDelegate != null && tmp.m_ReplyDelegate.Equals(eventHandler)) {
+                    ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
+                    if (helper.m_ReplyDelegate != null && helper.m_ReplyDelegate.Equals(eventHandler)) {
                         m_aItemEventsHelpers.RemoveAt(index);
-                        m_ItemEventsCP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEventsCP = null;
                             m_aItemEventsHelpers = null;
@@ -388,24 +388,24 @@ namespace Outlook {
                     InitItemEvents();
                     
                 // Create  sink helper.
-                ItemEvents_SinkHelper tmp = new ItemEvents_SinkHelper();
+                ItemEvents_SinkHelper helper = new ItemEvents_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEventsCP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_ReadDelegate = eventHandler;
-                m_aItemEventsHelpers.Add(tmp);
+                m_ItemEventsCP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_ReadDelegate = eventHandler;
+                m_aItemEventsHelpers.Add(helper);
             }
         }
         public virtual void remove_Read(ItemEvents_ReadEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
-                    if (tmp.m_ReadDelegate != null && tmp.m_ReadDelegate.Equals(eventHandler)) {
+                    ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
+                    if (helper.m_ReadDelegate != null && helper.m_ReadDelegate.Equals(eventHandler)) {
                         m_aItemEventsHelpers.RemoveAt(index);
-                        m_ItemEventsCP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEventsCP = null;
                             m_aItemEventsHelpers = null;
@@ -424,24 +424,24 @@ namespace Outlook {
                     InitItemEvents();
                     
                 // Create  sink helper.
-                ItemEvents_SinkHelper tmp = new ItemEvents_SinkHelper();
+                ItemEvents_SinkHelper helper = new ItemEvents_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEventsCP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_PropertyChangeDelegate = eventHandler;
-                m_aItemEventsHelpers.Add(tmp);
+                m_ItemEventsCP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_PropertyChangeDelegate = eventHandler;
+                m_aItemEventsHelpers.Add(helper);
             }
         }
         public virtual void remove_PropertyChange(ItemEvents_PropertyChangeEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
-                    if (tmp.m_PropertyChangeDelegate != null && tmp.m_PropertyChangeDelegate.Equals(eventHandler)) {
+                    ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
+                    if (helper.m_PropertyChangeDelegate != null && helper.m_PropertyChangeDelegate.Equals(eventHandler)) {
                         m_aItemEventsHelpers.RemoveAt(index);
-                        m_ItemEventsCP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEventsCP = null;
                             m_aItemEventsHelpers = null;
@@ -460,24 +460,24 @@ namespace Outlook {
                     InitItemEvents();
                     
                 // Create  sink helper.
-                ItemEvents_SinkHelper tmp = new ItemEvents_SinkHelper();
+                ItemEvents_SinkHelper helper = new ItemEvents_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEventsCP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_CloseDelegate = eventHandler;
-                m_aItemEventsHelpers.Add(tmp);
+                m_ItemEventsCP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_CloseDelegate = eventHandler;
+                m_aItemEventsHelpers.Add(helper);
             }
         }
         public virtual void remove_Close(ItemEvents_CloseEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
-                    if (tmp.m_CloseDelegate != null && tmp.m_CloseDelegate.Equals(eventHandler)) {
+                    ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
+                    if (helper.m_CloseDelegate != null && helper.m_CloseDelegate.Equals(eventHandler)) {
                         m_aItemEventsHelpers.RemoveAt(index);
-                        m_ItemEventsCP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEventsCP = null;
                             m_aItemEventsHelpers = null;
@@ -496,24 +496,24 @@ namespace Outlook {
                     InitItemEvents();
                     
                 // Create  sink helper.
-                ItemEvents_SinkHelper tmp = new ItemEvents_SinkHelper();
+                ItemEvents_SinkHelper helper = new ItemEvents_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEventsCP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_ForwardDelegate = eventHandler;
-                m_aItemEventsHelpers.Add(tmp);
+                m_ItemEventsCP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_ForwardDelegate = eventHandler;
+                m_aItemEventsHelpers.Add(helper);
             }
         }
         public virtual void remove_Forward(ItemEvents_ForwardEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
-                    if (tmp.m_ForwardDelegate != null && tmp.m_ForwardDelegate.Equals(eventHandler)) {
+                    ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
+                    if (helper.m_ForwardDelegate != null && helper.m_ForwardDelegate.Equals(eventHandler)) {
                         m_aItemEventsHelpers.RemoveAt(index);
-                        m_ItemEventsCP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEventsCP = null;
                             m_aItemEventsHelpers = null;
@@ -532,24 +532,24 @@ namespace Outlook {
                     InitItemEvents();
                     
                 // Create  sink helper.
-                ItemEvents_SinkHelper tmp = new ItemEvents_SinkHelper();
+                ItemEvents_SinkHelper helper = new ItemEvents_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEventsCP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_CustomPropertyChangeDelegate = eventHandler;
-                m_aItemEventsHelpers.Add(tmp);
+                m_ItemEventsCP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_CustomPropertyChangeDelegate = eventHandler;
+                m_aItemEventsHelpers.Add(helper);
             }
         }
         public virtual void remove_CustomPropertyChange(ItemEvents_CustomPropertyChangeEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
-                    if (tmp.m_CustomPropertyChangeDelegate != null && tmp.m_CustomPropertyChangeDelegate.Equals(eventHandler)) {
+                    ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
+                    if (helper.m_CustomPropertyChangeDelegate != null && helper.m_CustomPropertyChangeDelegate.Equals(eventHandler)) {
                         m_aItemEventsHelpers.RemoveAt(index);
-                        m_ItemEventsCP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEventsCP = null;
                             m_aItemEventsHelpers = null;
@@ -568,24 +568,24 @@ namespace Outlook {
                     InitItemEvents();
                     
                 // Create  sink helper.
-                ItemEvents_SinkHelper tmp = new ItemEvents_SinkHelper();
+                ItemEvents_SinkHelper helper = new ItemEvents_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEventsCP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_CustomActionDelegate = eventHandler;
-                m_aItemEventsHelpers.Add(tmp);
+                m_ItemEventsCP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_CustomActionDelegate = eventHandler;
+                m_aItemEventsHelpers.Add(helper);
             }
         }
         public virtual void remove_CustomAction(ItemEvents_CustomActionEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
-                    if (tmp.m_CustomActionDelegate != null && tmp.m_CustomActionDelegate.Equals(eventHandler)) {
+                    ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
+                    if (helper.m_CustomActionDelegate != null && helper.m_CustomActionDelegate.Equals(eventHandler)) {
                         m_aItemEventsHelpers.RemoveAt(index);
-                        m_ItemEventsCP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEventsCP = null;
                             m_aItemEventsHelpers = null;
@@ -604,24 +604,24 @@ namespace Outlook {
                     InitItemEvents();
                     
                 // Create  sink helper.
-                ItemEvents_SinkHelper tmp = new ItemEvents_SinkHelper();
+                ItemEvents_SinkHelper helper = new ItemEvents_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEventsCP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_OpenDelegate = eventHandler;
-                m_aItemEventsHelpers.Add(tmp);
+                m_ItemEventsCP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_OpenDelegate = eventHandler;
+                m_aItemEventsHelpers.Add(helper);
             }
         }
         public virtual void remove_Open(ItemEvents_OpenEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEventsHelpers == null ? 0 : m_aItemEventsHelpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_SinkHelper tmp = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
-                    if (tmp.m_OpenDelegate != null && tmp.m_OpenDelegate.Equals(eventHandler)) {
+                    ItemEvents_SinkHelper helper = (ItemEvents_SinkHelper)m_aItemEventsHelpers[index];
+                    if (helper.m_OpenDelegate != null && helper.m_OpenDelegate.Equals(eventHandler)) {
                         m_aItemEventsHelpers.RemoveAt(index);
-                        m_ItemEventsCP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEventsCP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEventsCP = null;
                             m_aItemEventsHelpers = null;
@@ -637,13 +637,13 @@ namespace Outlook {
         /// paired with m_ItemEvents_10CP for the null test in each _10 add.
         /// </summary>
         private void InitItemEvents_10() {
-                UCOMIConnectionPoint tmp = null;
+                UCOMIConnectionPoint cp = null;
         UCOMIConnectionPointContainer cpc = (UCOMIConnectionPointContainer)this;
                 // The id of the _10 outgoing interface. It must match what
                 // ItemEvents_10_SinkHelper implements.
-                Guid tmpGuid = new Guid(new byte[] {0x2B,0x30,0x06,0x00,0x00,0x00,0x00,0x00,0xC0,0x00,0x00,0x00,0x00,0x00,0x00,0x46});
-                cpc.FindConnectionPoint(ref tmpGuid, out tmp);
-                m_ItemEvents_10CP = tmp;
+                Guid iid = new Guid(new byte[] {0x2B,0x30,0x06,0x00,0x00,0x00,0x00,0x00,0xC0,0x00,0x00,0x00,0x00,0x00,0x00,0x46});
+                cpc.FindConnectionPoint(ref iid, out cp);
+                m_ItemEvents_10CP = cp;
             m_aItemEvents_10Helpers = new ArrayList();
         }
         /// <summary>
@@ -656,24 +656,24 @@ namespace Outlook {
                     InitItemEvents_10();
                     
                 // Create  sink helper.
-                ItemEvents_10_SinkHelper tmp = new ItemEvents_10_SinkHelper();
+                ItemEvents_10_SinkHelper helper = new ItemEvents_10_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEvents_10CP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_BeforeDeleteDelegate = eventHandler;
-                m_aItemEvents_10Helpers.Add(tmp);
+                m_ItemEvents_10CP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_BeforeDeleteDelegate = eventHandler;
+                m_aItemEvents_10Helpers.Add(helper);
             }
         }
         public virtual void remove_BeforeDelete(ItemEvents_10_BeforeDeleteEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
-                    if (tmp.m_BeforeDeleteDelegate != null && tmp.m_BeforeDeleteDelegate.Equals(eventHandler)) {
+                    ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
+                    if (helper.m_BeforeDeleteDelegate != null && helper.m_BeforeDeleteDelegate.Equals(eventHandler)) {
                         m_aItemEvents_10Helpers.RemoveAt(index);
-                        m_ItemEvents_10CP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                         // Same rule as the first set: this clears only the _10 state, and the
                         // first set's connection point stays advised.
                         if (count == 1) {  // Removed the last item.
@@ -695,14 +695,14 @@ namespace Outlook {
                     InitItemEvents_10();
                     
                 // Create  sink helper.
-                ItemEvents_10_SinkHelper tmp = new ItemEvents_10_SinkHelper();
+                ItemEvents_10_SinkHelper helper = new ItemEvents_10_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEvents_10CP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_BeforeAttachmentSaveDelegate = eventHandler;
-                m_aItemEvents_10Helpers.Add(tmp);
+                m_ItemEvents_10CP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_BeforeAttachmentSaveDelegate = eventHandler;
+                m_aItemEvents_10Helpers.Add(helper);
             }
         }
         /// <summary>
@@ -713,10 +713,10 @@ namespace Outlook {
             lock(this) {
                 int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
-                    if (tmp.m_BeforeAttachmentSaveDelegate != null && tmp.m_BeforeAttachmentSaveDelegate.Equals(eventHandler)) {
+                    ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
+                    if (helper.m_BeforeAttachmentSaveDelegate != null && helper.m_BeforeAttachmentSaveDelegate.Equals(eventHandler)) {
                         m_aItemEvents_10Helpers.RemoveAt(index);
-                        m_ItemEvents_10CP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEvents_10CP = null;
                             m_aItemEvents_10Helpers = null;
@@ -732,24 +732,24 @@ namespace Outlook {
                     InitItemEvents_10();
                     
                 // Create  sink helper.
-                ItemEvents_10_SinkHelper tmp = new ItemEvents_10_SinkHelper();
+                ItemEvents_10_SinkHelper helper = new ItemEvents_10_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEvents_10CP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_AttachmentReadDelegate = eventHandler;
-                m_aItemEvents_10Helpers.Add(tmp);
+                m_ItemEvents_10CP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_AttachmentReadDelegate = eventHandler;
+                m_aItemEvents_10Helpers.Add(helper);
             }
         }
         public virtual void remove_ItemEvents_10_AttachmentRead(ItemEvents_10_AttachmentReadEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
-                    if (tmp.m_AttachmentReadDelegate != null && tmp.m_AttachmentReadDelegate.Equals(eventHandler)) {
+                    ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
+                    if (helper.m_AttachmentReadDelegate != null && helper.m_AttachmentReadDelegate.Equals(eventHandler)) {
                         m_aItemEvents_10Helpers.RemoveAt(index);
-                        m_ItemEvents_10CP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEvents_10CP = null;
                             m_aItemEvents_10Helpers = null;
@@ -765,24 +765,24 @@ namespace Outlook {
                     InitItemEvents_10();
                     
                 // Create  sink helper.
-                ItemEvents_10_SinkHelper tmp = new ItemEvents_10_SinkHelper();
+                ItemEvents_10_SinkHelper helper = new ItemEvents_10_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEvents_10CP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_AttachmentAddDelegate = eventHandler;
-                m_aItemEvents_10Helpers.Add(tmp);
+                m_ItemEvents_10CP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_AttachmentAddDelegate = eventHandler;
+                m_aItemEvents_10Helpers.Add(helper);
             }
         }
         public virtual void remove_ItemEvents_10_AttachmentAdd(ItemEvents_10_AttachmentAddEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
-                    if (tmp.m_AttachmentAddDelegate != null && tmp.m_AttachmentAddDelegate.Equals(eventHandler)) {
+                    ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
+                    if (helper.m_AttachmentAddDelegate != null && helper.m_AttachmentAddDelegate.Equals(eventHandler)) {
                         m_aItemEvents_10Helpers.RemoveAt(index);
-                        m_ItemEvents_10CP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEvents_10CP = null;
                             m_aItemEvents_10Helpers = null;
@@ -798,24 +798,24 @@ namespace Outlook {
                     InitItemEvents_10();
                     
                 // Create  sink helper.
-                ItemEvents_10_SinkHelper tmp = new ItemEvents_10_SinkHelper();
+                ItemEvents_10_SinkHelper helper = new ItemEvents_10_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEvents_10CP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_BeforeCheckNamesDelegate = eventHandler;
-                m_aItemEvents_10Helpers.Add(tmp);
+                m_ItemEvents_10CP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_BeforeCheckNamesDelegate = eventHandler;
+                m_aItemEvents_10Helpers.Add(helper);
             }
         }
         public virtual void remove_ItemEvents_10_BeforeCheckNames(ItemEvents_10_BeforeCheckNamesEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
-                    if (tmp.m_BeforeCheckNamesDelegate != null && tmp.m_BeforeCheckNamesDelegate.Equals(eventHandler)) {
+                    ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
+                    if (helper.m_BeforeCheckNamesDelegate != null && helper.m_BeforeCheckNamesDelegate.Equals(eventHandler)) {
                         m_aItemEvents_10Helpers.RemoveAt(index);
-                        m_ItemEvents_10CP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEvents_10CP = null;
                             m_aItemEvents_10Helpers = null;
@@ -831,24 +831,24 @@ namespace Outlook {
                     InitItemEvents_10();
                     
                 // Create  sink helper.
-                ItemEvents_10_SinkHelper tmp = new ItemEvents_10_SinkHelper();
+                ItemEvents_10_SinkHelper helper = new ItemEvents_10_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEvents_10CP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_WriteDelegate = eventHandler;
-                m_aItemEvents_10Helpers.Add(tmp);
+                m_ItemEvents_10CP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_WriteDelegate = eventHandler;
+                m_aItemEvents_10Helpers.Add(helper);
             }
         }
         public virtual void remove_ItemEvents_10_Write(ItemEvents_10_WriteEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
-                    if (tmp.m_WriteDelegate != null && tmp.m_WriteDelegate.Equals(eventHandler)) {
+                    ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
+                    if (helper.m_WriteDelegate != null && helper.m_WriteDelegate.Equals(eventHandler)) {
                         m_aItemEvents_10Helpers.RemoveAt(index);
-                        m_ItemEvents_10CP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEvents_10CP = null;
                             m_aItemEvents_10Helpers = null;
@@ -864,24 +864,24 @@ namespace Outlook {
                     InitItemEvents_10();
                     
                 // Create  sink helper.
-                ItemEvents_10_SinkHelper tmp = new ItemEvents_10_SinkHelper();
+                ItemEvents_10_SinkHelper helper = new ItemEvents_10_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEvents_10CP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_SendDelegate = eventHandler;
-                m_aItemEvents_10Helpers.Add(tmp);
+                m_ItemEvents_10CP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_SendDelegate = eventHandler;
+                m_aItemEvents_10Helpers.Add(helper);
             }
         }
         public virtual void remove_ItemEvents_10_Send(ItemEvents_10_SendEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
-                    if (tmp.m_SendDelegate != null && tmp.m_SendDelegate.Equals(eventHandler)) {
+                    ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
+                    if (helper.m_SendDelegate != null && helper.m_SendDelegate.Equals(eventHandler)) {
                         m_aItemEvents_10Helpers.RemoveAt(index);
-                        m_ItemEvents_10CP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEvents_10CP = null;
                             m_aItemEvents_10Helpers = null;
@@ -897,24 +897,24 @@ namespace Outlook {
                     InitItemEvents_10();
                     
                 // Create  sink helper.
-                ItemEvents_10_SinkHelper tmp = new ItemEvents_10_SinkHelper();
+                ItemEvents_10_SinkHelper helper = new ItemEvents_10_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEvents_10CP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_ReplyAllDelegate = eventHandler;
-                m_aItemEvents_10Helpers.Add(tmp);
+                m_ItemEvents_10CP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_ReplyAllDelegate = eventHandler;
+                m_aItemEvents_10Helpers.Add(helper);
             }
         }
         public virtual void remove_ItemEvents_10_ReplyAll(ItemEvents_10_ReplyAllEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
-                    if (tmp.m_ReplyAllDelegate != null && tmp.m_ReplyAllDelegate.Equals(eventHandler)) {
+                    ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
+                    if (helper.m_ReplyAllDelegate != null && helper.m_ReplyAllDelegate.Equals(eventHandler)) {
                         m_aItemEvents_10Helpers.RemoveAt(index);
-                        m_ItemEvents_10CP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEvents_10CP = null;
                             m_aItemEvents_10Helpers = null;
@@ -930,24 +930,24 @@ namespace Outlook {
                     InitItemEvents_10();
                     
                 // Create  sink helper.
-                ItemEvents_10_SinkHelper tmp = new ItemEvents_10_SinkHelper();
+                ItemEvents_10_SinkHelper helper = new ItemEvents_10_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEvents_10CP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_ReplyDelegate = eventHandler;
-                m_aItemEvents_10Helpers.Add(tmp);
+                m_ItemEvents_10CP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_ReplyDelegate = eventHandler;
+                m_aItemEvents_10Helpers.Add(helper);
             }
         }
         public virtual void remove_ItemEvents_10_Reply(ItemEvents_10_ReplyEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
-                    if (tmp.m_ReplyDelegate != null && tmp.m_ReplyDelegate.Equals(eventHandler)) {
+                    ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
+                    if (helper.m_ReplyDelegate != null && helper.m_ReplyDelegate.Equals(eventHandler)) {
                         m_aItemEvents_10Helpers.RemoveAt(index);
-                        m_ItemEvents_10CP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEvents_10CP = null;
                             m_aItemEvents_10Helpers = null;
@@ -963,24 +963,24 @@ namespace Outlook {
                     InitItemEvents_10();
                     
                 // Create  sink helper.
-                ItemEvents_10_SinkHelper tmp = new ItemEvents_10_SinkHelper();
+                ItemEvents_10_SinkHelper helper = new ItemEvents_10_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEvents_10CP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_ReadDelegate = eventHandler;
-                m_aItemEvents_10Helpers.Add(tmp);
+                m_ItemEvents_10CP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_ReadDelegate = eventHandler;
+                m_aItemEvents_10Helpers.Add(helper);
             }
         }
         public virtual void remove_ItemEvents_10_Read(ItemEvents_10_ReadEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
-                    if (tmp.m_ReadDelegate != null && tmp.m_ReadDelegate.Equals(eventHandler)) {
+                    ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
+                    if (helper.m_ReadDelegate != null && helper.m_ReadDelegate.Equals(eventHandler)) {
                         m_aItemEvents_10Helpers.RemoveAt(index);
-                        m_ItemEvents_10CP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEvents_10CP = null;
                             m_aItemEvents_10Helpers = null;
@@ -996,24 +996,24 @@ namespace Outlook {
                     InitItemEvents_10();
                     
                 // Create  sink helper.
-                ItemEvents_10_SinkHelper tmp = new ItemEvents_10_SinkHelper();
+                ItemEvents_10_SinkHelper helper = new ItemEvents_10_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEvents_10CP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_PropertyChangeDelegate = eventHandler;
-                m_aItemEvents_10Helpers.Add(tmp);
+                m_ItemEvents_10CP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_PropertyChangeDelegate = eventHandler;
+                m_aItemEvents_10Helpers.Add(helper);
             }
         }
         public virtual void remove_ItemEvents_10_PropertyChange(ItemEvents_10_PropertyChangeEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
-                    if (tmp.m_PropertyChangeDelegate != null && tmp.m_PropertyChangeDelegate.Equals(eventHandler)) {
+                    ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
+                    if (helper.m_PropertyChangeDelegate != null && helper.m_PropertyChangeDelegate.Equals(eventHandler)) {
                         m_aItemEvents_10Helpers.RemoveAt(index);
-                        m_ItemEvents_10CP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEvents_10CP = null;
                             m_aItemEvents_10Helpers = null;
@@ -1029,24 +1029,24 @@ namespace Outlook {
                     InitItemEvents_10();
                     
                 // Create  sink helper.
-                ItemEvents_10_SinkHelper tmp = new ItemEvents_10_SinkHelper();
+                ItemEvents_10_SinkHelper helper = new ItemEvents_10_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEvents_10CP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_CloseDelegate = eventHandler;
-                m_aItemEvents_10Helpers.Add(tmp);
+                m_ItemEvents_10CP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_CloseDelegate = eventHandler;
+                m_aItemEvents_10Helpers.Add(helper);
             }
         }
         public virtual void remove_ItemEvents_10_Close(ItemEvents_10_CloseEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
-                    if (tmp.m_CloseDelegate != null && tmp.m_CloseDelegate.Equals(eventHandler)) {
+                    ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
+                    if (helper.m_CloseDelegate != null && helper.m_CloseDelegate.Equals(eventHandler)) {
                         m_aItemEvents_10Helpers.RemoveAt(index);
-                        m_ItemEvents_10CP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEvents_10CP = null;
                             m_aItemEvents_10Helpers = null;
@@ -1062,24 +1062,24 @@ namespace Outlook {
                     InitItemEvents_10();
                     
                 // Create  sink helper.
-                ItemEvents_10_SinkHelper tmp = new ItemEvents_10_SinkHelper();
+                ItemEvents_10_SinkHelper helper = new ItemEvents_10_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEvents_10CP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_ForwardDelegate = eventHandler;
-                m_aItemEvents_10Helpers.Add(tmp);
+                m_ItemEvents_10CP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_ForwardDelegate = eventHandler;
+                m_aItemEvents_10Helpers.Add(helper);
             }
         }
         public virtual void remove_ItemEvents_10_Forward(ItemEvents_10_ForwardEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
-                    if (tmp.m_ForwardDelegate != null && tmp.m_ForwardDelegate.Equals(eventHandler)) {
+                    ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
+                    if (helper.m_ForwardDelegate != null && helper.m_ForwardDelegate.Equals(eventHandler)) {
                         m_aItemEvents_10Helpers.RemoveAt(index);
-                        m_ItemEvents_10CP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEvents_10CP = null;
                             m_aItemEvents_10Helpers = null;
@@ -1095,24 +1095,24 @@ namespace Outlook {
                     InitItemEvents_10();
                     
                 // Create  sink helper.
-                ItemEvents_10_SinkHelper tmp = new ItemEvents_10_SinkHelper();
+                ItemEvents_10_SinkHelper helper = new ItemEvents_10_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEvents_10CP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_CustomPropertyChangeDelegate = eventHandler;
-                m_aItemEvents_10Helpers.Add(tmp);
+                m_ItemEvents_10CP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_CustomPropertyChangeDelegate = eventHandler;
+                m_aItemEvents_10Helpers.Add(helper);
             }
         }
         public virtual void remove_ItemEvents_10_CustomPropertyChange(ItemEvents_10_CustomPropertyChangeEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
-                    if (tmp.m_CustomPropertyChangeDelegate != null && tmp.m_CustomPropertyChangeDelegate.Equals(eventHandler)) {
+                    ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
+                    if (helper.m_CustomPropertyChangeDelegate != null && helper.m_CustomPropertyChangeDelegate.Equals(eventHandler)) {
                         m_aItemEvents_10Helpers.RemoveAt(index);
-                        m_ItemEvents_10CP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEvents_10CP = null;
                             m_aItemEvents_10Helpers = null;
@@ -1128,24 +1128,24 @@ namespace Outlook {
                     InitItemEvents_10();
                     
                 // Create  sink helper.
-                ItemEvents_10_SinkHelper tmp = new ItemEvents_10_SinkHelper();
+                ItemEvents_10_SinkHelper helper = new ItemEvents_10_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEvents_10CP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_CustomActionDelegate = eventHandler;
-                m_aItemEvents_10Helpers.Add(tmp);
+                m_ItemEvents_10CP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_CustomActionDelegate = eventHandler;
+                m_aItemEvents_10Helpers.Add(helper);
             }
         }
         public virtual void remove_ItemEvents_10_CustomAction(ItemEvents_10_CustomActionEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
-                    if (tmp.m_CustomActionDelegate != null && tmp.m_CustomActionDelegate.Equals(eventHandler)) {
+                    ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
+                    if (helper.m_CustomActionDelegate != null && helper.m_CustomActionDelegate.Equals(eventHandler)) {
                         m_aItemEvents_10Helpers.RemoveAt(index);
-                        m_ItemEvents_10CP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEvents_10CP = null;
                             m_aItemEvents_10Helpers = null;
@@ -1161,24 +1161,24 @@ namespace Outlook {
                     InitItemEvents_10();
                     
                 // Create  sink helper.
-                ItemEvents_10_SinkHelper tmp = new ItemEvents_10_SinkHelper();
+                ItemEvents_10_SinkHelper helper = new ItemEvents_10_SinkHelper();
                 int cookie = 0;
 
                 // Insert into the connection point.
-                m_ItemEvents_10CP.Advise(tmp, out cookie);
-                tmp.m_dwCookie = cookie;
-                tmp.m_OpenDelegate = eventHandler;
-                m_aItemEvents_10Helpers.Add(tmp);
+                m_ItemEvents_10CP.Advise(helper, out cookie);
+                helper.m_dwCookie = cookie;
+                helper.m_OpenDelegate = eventHandler;
+                m_aItemEvents_10Helpers.Add(helper);
             }
         }
         public virtual void remove_ItemEvents_10_Open(ItemEvents_10_OpenEventHandler eventHandler) {
             lock(this) {
                 int count = m_aItemEvents_10Helpers == null ? 0 : m_aItemEvents_10Helpers.Count;
                 for (int index = 0; index < count; index ++) {
-                    ItemEvents_10_SinkHelper tmp = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
-                    if (tmp.m_OpenDelegate != null && tmp.m_OpenDelegate.Equals(eventHandler)) {
+                    ItemEvents_10_SinkHelper helper = (ItemEvents_10_SinkHelper)m_aItemEvents_10Helpers[index];
+                    if (helper.m_OpenDelegate != null && helper.m_OpenDelegate.Equals(eventHandler)) {
                         m_aItemEvents_10Helpers.RemoveAt(index);
-                        m_ItemEvents_10CP.Unadvise(tmp.m_dwCookie);
+                        m_ItemEvents_10CP.Unadvise(helper.m_dwCookie);
                         if (count == 1) {  // Removed the last item.
                             m_ItemEvents_10CP = null;
                             m_aItemEvents_10Helpers = null;

@@ -718,8 +718,8 @@ namespace Outlook
 			// The interface id is built from raw bytes and passed by ref, as FindConnectionPoint
 			// requires. The bytes must match the source interface that ItemEvents_SinkHelper
 			// implements, or Advise will reject the sink.
-			Guid tmp = new Guid(new System.Byte[]{58,48,6,0,0,0,0,0,192,0,0,0,0,0,0,70});
-			cpc.FindConnectionPoint(ref tmp, out cp);
+			Guid iid = new Guid(new System.Byte[]{58,48,6,0,0,0,0,0,192,0,0,0,0,0,0,70});
+			cpc.FindConnectionPoint(ref iid, out cp);
 			m_ItemEventsCP = cp;
 			
 			// The list is created only here, together with the connection point. The add methods
@@ -1460,8 +1460,8 @@ namespace Outlook
 			System.Runtime.InteropServices.UCOMIConnectionPoint cp = null;
 			UCOMIConnectionPointContainer cpc = (UCOMIConnectionPointContainer)this;
 			// This id must match the interface that ItemEvents_10_SinkHelper implements.
-			Guid tmp = new Guid(new System.Byte[]{43,48,6,0,0,0,0,0,192,0,0,0,0,0,0,70});
-			cpc.FindConnectionPoint(ref tmp, out cp);
+			Guid iid = new Guid(new System.Byte[]{43,48,6,0,0,0,0,0,192,0,0,0,0,0,0,70});
+			cpc.FindConnectionPoint(ref iid, out cp);
 			m_ItemEvents_10CP = cp;
 			
 			m_aItemEvents_10Helpers = new ArrayList();
