@@ -28,42 +28,24 @@ Public Class CryptoTests
         Assert.Equal("Meet me at noon.", plain)
     End Sub
 
-    <Fact>
-    Public Sub PasswordOfAnotherLengthIsRefused()
-        Dim c As Crypto = Nothing
-        Dim ui As New Ui()
-        ui.When("Form1",
-            Sub(f)
-                c = CType(f, Crypto)
-                c.txtPassword.Text = "fifteen chars.."
-                c.txtSource.Text = "text"
-                c.btnEncrypt.PerformClick()
-                Assert.Equal("", c.txtResult.Text)
-                c.Close()
-            End Sub)
-        ui.When("Invalid Password",
-            Sub(box)
-                Assert.Equal("Password must be exactly 16 characters long!", Ui.Message(box))
-                Ui.Press(box, "OK")
-            End Sub)
-        ui.Run(AddressOf Crypto.Main)
-    End Sub
-
-    <Fact>
-    Public Sub DecryptOfTextThatIsNotCiphertextIsRefused()
+    ''' <summary>A password of another length, and text to decrypt that is not ciphertext, each give their message box and no result.</summary>
+    <Theory>
+    <InlineData("fifteen chars..", "text", "btnEncrypt", "Invalid Password", "Password must be exactly 16 characters long!")>
+    <InlineData("key12345iv678901", "not encrypted!", "btnDecrypt", "Decryption Failed", "Source text is not valid encrypted data.")>
+    Public Sub RefusedInputGivesItsMessageAndNoResult(password As String, source As String, button As String, title As String, message As String)
         Dim ui As New Ui()
         ui.When("Form1",
             Sub(f)
                 Dim c = CType(f, Crypto)
-                c.txtPassword.Text = "key12345iv678901"
-                c.txtSource.Text = "not encrypted!"
-                c.btnDecrypt.PerformClick()
+                c.txtPassword.Text = password
+                c.txtSource.Text = source
+                CType(c.Controls.Find(button, True).Single(), Button).PerformClick()
                 Assert.Equal("", c.txtResult.Text)
                 c.Close()
             End Sub)
-        ui.When("Decryption Failed",
+        ui.When(title,
             Sub(box)
-                Assert.Equal("Source text is not valid encrypted data.", Ui.Message(box))
+                Assert.Equal(message, Ui.Message(box))
                 Ui.Press(box, "OK")
             End Sub)
         ui.Run(AddressOf Crypto.Main)
