@@ -87,16 +87,15 @@ Public Class frmNote
         If dlgOpen.ShowDialog() = DialogResult.OK Then
 
             Try
-                ' Get the FileName from the Dialog Box
-                FileName = dlgOpen.FileName
-
                 ' Open the File
-                fStream = System.IO.File.OpenRead(FileName)
+                fStream = System.IO.File.OpenRead(dlgOpen.FileName)
                 ' Create a StreamReader
                 sReader = New System.IO.StreamReader(fStream)
                 ' Read from the file and stuff it into
                 ' the edit control
                 txtText.Text = sReader.ReadToEnd
+                ' Get the FileName from the Dialog Box, once its text is shown
+                FileName = dlgOpen.FileName
                 Dirty = False
             Catch exFIO As Exception
                 MessageBox.Show(exFIO.Message, "Error Opening File", _

@@ -58,17 +58,24 @@ Public Class frmFiler
                 MessageBoxIcon.Question, _
                 MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
 
-                ' File.Move will not replace an existing file, so the destination is deleted
-                ' first, and only when Overwrite is checked.
-                If File.Exists(Dest) Then
-                    If chkOverwrite.Checked = True Then
-                        File.Delete(Dest)
-                    Else
-                        MessageBox.Show("Move aborted, destination exists")
-                        Exit Sub
+                Try
+                    ' File.Move will not replace an existing file, so with Overwrite checked the
+                    ' source is copied over the destination and then deleted; a failed copy
+                    ' leaves the destination as it was.
+                    If File.Exists(Dest) Then
+                        If chkOverwrite.Checked = True Then
+                            File.Copy(Src, Dest, True)
+                            File.Delete(Src)
+                            Exit Sub
+                        Else
+                            MessageBox.Show("Move aborted, destination exists")
+                            Exit Sub
+                        End If
                     End If
-                End If
-                File.Move(Src, Dest)
+                    File.Move(Src, Dest)
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message)
+                End Try
             End If
         End If
     End Sub
@@ -86,8 +93,13 @@ Public Class frmFiler
                 MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
 
                 ' The confirmation is the only guard; File.Delete removes the file directly
-                ' rather than sending it to the Recycle Bin.
-                File.Delete(Src)
+                ' rather than sending it to the Recycle Bin. A file that cannot be deleted
+                ' shows the error.
+                Try
+                    File.Delete(Src)
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message)
+                End Try
             End If
         End If
     End Sub

@@ -58,6 +58,19 @@ Public Class NoteTests
         Assert.Equal("Dear Sir, hello", IO.File.ReadAllText(file))
     End Sub
 
+    <Fact>
+    Public Sub OpenThatFailsKeepsTheNameOfTheShownText()
+        Dim file = Path.GetTempFileName()
+        Using lock As New FileStream(file, FileMode.Open, FileAccess.Read, FileShare.None)
+            Dim ui As New Ui()
+            ui.When("Note - Untitled", Sub(f) Click(f, "File", "Open..."))
+            ui.When("Open", Sub(d) Ui.Choose(d, file))
+            ui.When("Error Opening File", Sub(box) Ui.Press(box, "OK"))
+            ui.When("Note - Untitled", Sub(f) f.Close())
+            ui.Run(AddressOf frmNote.Main)
+        End Using
+    End Sub
+
     ''' <summary>Answers the unsaved-changes question.</summary>
     Private Shared Function Answer(reply As String) As Action(Of Form)
         Return Sub(box)

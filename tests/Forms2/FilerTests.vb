@@ -68,6 +68,19 @@ Public Class FilerTests
     End Sub
 
     <Fact>
+    Public Sub MoveAndDeleteShowTheErrorWhenTheyFail()
+        Using run = StartFiler()
+            ' A destination box left empty: the move fails and the source stays.
+            run.Do(Sub() run.Find(Of TextBox)("txtDestination").Text = "")
+            Click(run, "btnMove", "Yes", "OK")
+            Assert.True(File.Exists(source))
+            ' A file that may not be deleted.
+            run.Do(Sub() run.Find(Of TextBox)("txtSource").Text = "/proc/version")
+            Assert.Contains("/proc/version", Click(run, "btnDelete", "Yes", "OK")(1))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DeleteDeletesOnlyWhenConfirmed()
         Using run = StartFiler()
             Assert.Equal({String.Format("Are you sure you want to delete {0}?", source)}, Click(run, "btnDelete", "No"))
